@@ -1,0 +1,294 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmWW_GeneratorVoltage
+    Inherits System.Windows.Forms.Form
+
+    'Form 重写 Dispose，以清理组件列表。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+    '注意: 以下过程是 Windows 窗体设计器所必需的
+    '可以使用 Windows 窗体设计器修改它。
+    '不要使用代码编辑器修改它。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmWW_GeneratorVoltage))
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox
+        Me.Panel4 = New System.Windows.Forms.Panel
+        Me.ComboBox3 = New System.Windows.Forms.ComboBox
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.EditConfig_1 = New UserControl.EditConfig_
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.Panel3 = New System.Windows.Forms.Panel
+        Me.ComboBox2 = New System.Windows.Forms.ComboBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.EditConfig_4 = New UserControl.EditConfig_
+        Me.GroupBox6 = New System.Windows.Forms.GroupBox
+        Me.Panel2 = New System.Windows.Forms.Panel
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.EditConfig_3 = New UserControl.EditConfig_
+        Me.Panel1.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.Panel4.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.Panel3.SuspendLayout()
+        Me.GroupBox6.SuspendLayout()
+        Me.Panel2.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Panel1
+        '
+        Me.Panel1.AccessibleDescription = Nothing
+        Me.Panel1.AccessibleName = Nothing
+        resources.ApplyResources(Me.Panel1, "Panel1")
+        Me.Panel1.BackgroundImage = Nothing
+        Me.Panel1.Controls.Add(Me.GroupBox2)
+        Me.Panel1.Controls.Add(Me.GroupBox1)
+        Me.Panel1.Controls.Add(Me.GroupBox6)
+        Me.Panel1.Font = Nothing
+        Me.Panel1.Name = "Panel1"
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.AccessibleDescription = Nothing
+        Me.GroupBox2.AccessibleName = Nothing
+        resources.ApplyResources(Me.GroupBox2, "GroupBox2")
+        Me.GroupBox2.BackgroundImage = Nothing
+        Me.GroupBox2.Controls.Add(Me.Panel4)
+        Me.GroupBox2.ForeColor = System.Drawing.Color.Blue
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.TabStop = False
+        '
+        'Panel4
+        '
+        Me.Panel4.AccessibleDescription = Nothing
+        Me.Panel4.AccessibleName = Nothing
+        resources.ApplyResources(Me.Panel4, "Panel4")
+        Me.Panel4.BackgroundImage = Nothing
+        Me.Panel4.Controls.Add(Me.ComboBox3)
+        Me.Panel4.Controls.Add(Me.Label3)
+        Me.Panel4.Controls.Add(Me.EditConfig_1)
+        Me.Panel4.ForeColor = System.Drawing.Color.Black
+        Me.Panel4.Name = "Panel4"
+        '
+        'ComboBox3
+        '
+        Me.ComboBox3.AccessibleDescription = Nothing
+        Me.ComboBox3.AccessibleName = Nothing
+        resources.ApplyResources(Me.ComboBox3, "ComboBox3")
+        Me.ComboBox3.BackgroundImage = Nothing
+        Me.ComboBox3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox3.FormattingEnabled = True
+        Me.ComboBox3.Name = "ComboBox3"
+        '
+        'Label3
+        '
+        Me.Label3.AccessibleDescription = Nothing
+        Me.Label3.AccessibleName = Nothing
+        resources.ApplyResources(Me.Label3, "Label3")
+        Me.Label3.ForeColor = System.Drawing.Color.Black
+        Me.Label3.Name = "Label3"
+        '
+        'EditConfig_1
+        '
+        Me.EditConfig_1.AccessibleDescription = Nothing
+        Me.EditConfig_1.AccessibleName = Nothing
+        resources.ApplyResources(Me.EditConfig_1, "EditConfig_1")
+        Me.EditConfig_1.BackgroundImage = Nothing
+        Me.EditConfig_1.CName = "发电电压不平衡阈值"
+        Me.EditConfig_1.CNTScale = CType(1, Long)
+        Me.EditConfig_1.CNumIncrement = 1
+        Me.EditConfig_1.CNumMax = 200
+        Me.EditConfig_1.CNumMin = 0
+        Me.EditConfig_1.CNumPoint = 0
+        Me.EditConfig_1.CNumRightMove = CType(2, Long)
+        Me.EditConfig_1.CRange = "(0-200) %"
+        Me.EditConfig_1.CRangeRightMove = 0
+        Me.EditConfig_1.CTrackMax = 200
+        Me.EditConfig_1.CTrackMin = 0
+        Me.EditConfig_1.CUnit = "%"
+        Me.EditConfig_1.CValue = CType(30, Long)
+        Me.EditConfig_1.CView = "CView"
+        Me.EditConfig_1.CViewStyle = UserControl.EditConfig_.CVType.ComboBox
+        Me.EditConfig_1.Name = "EditConfig_1"
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.AccessibleDescription = Nothing
+        Me.GroupBox1.AccessibleName = Nothing
+        resources.ApplyResources(Me.GroupBox1, "GroupBox1")
+        Me.GroupBox1.BackgroundImage = Nothing
+        Me.GroupBox1.Controls.Add(Me.Panel3)
+        Me.GroupBox1.ForeColor = System.Drawing.Color.Blue
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.TabStop = False
+        '
+        'Panel3
+        '
+        Me.Panel3.AccessibleDescription = Nothing
+        Me.Panel3.AccessibleName = Nothing
+        resources.ApplyResources(Me.Panel3, "Panel3")
+        Me.Panel3.BackgroundImage = Nothing
+        Me.Panel3.Controls.Add(Me.ComboBox2)
+        Me.Panel3.Controls.Add(Me.Label2)
+        Me.Panel3.Controls.Add(Me.EditConfig_4)
+        Me.Panel3.ForeColor = System.Drawing.Color.Black
+        Me.Panel3.Name = "Panel3"
+        '
+        'ComboBox2
+        '
+        Me.ComboBox2.AccessibleDescription = Nothing
+        Me.ComboBox2.AccessibleName = Nothing
+        resources.ApplyResources(Me.ComboBox2, "ComboBox2")
+        Me.ComboBox2.BackgroundImage = Nothing
+        Me.ComboBox2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox2.FormattingEnabled = True
+        Me.ComboBox2.Name = "ComboBox2"
+        '
+        'Label2
+        '
+        Me.Label2.AccessibleDescription = Nothing
+        Me.Label2.AccessibleName = Nothing
+        resources.ApplyResources(Me.Label2, "Label2")
+        Me.Label2.ForeColor = System.Drawing.Color.Black
+        Me.Label2.Name = "Label2"
+        '
+        'EditConfig_4
+        '
+        Me.EditConfig_4.AccessibleDescription = Nothing
+        Me.EditConfig_4.AccessibleName = Nothing
+        resources.ApplyResources(Me.EditConfig_4, "EditConfig_4")
+        Me.EditConfig_4.BackgroundImage = Nothing
+        Me.EditConfig_4.CName = "发电欠压阈值"
+        Me.EditConfig_4.CNTScale = CType(1, Long)
+        Me.EditConfig_4.CNumIncrement = 1
+        Me.EditConfig_4.CNumMax = 60000
+        Me.EditConfig_4.CNumMin = 30
+        Me.EditConfig_4.CNumPoint = 0
+        Me.EditConfig_4.CNumRightMove = CType(2, Long)
+        Me.EditConfig_4.CRange = "(30-60000) V"
+        Me.EditConfig_4.CRangeRightMove = 0
+        Me.EditConfig_4.CTrackMax = 60000
+        Me.EditConfig_4.CTrackMin = 30
+        Me.EditConfig_4.CUnit = "V"
+        Me.EditConfig_4.CValue = CType(30, Long)
+        Me.EditConfig_4.CView = "CView"
+        Me.EditConfig_4.CViewStyle = UserControl.EditConfig_.CVType.ComboBox
+        Me.EditConfig_4.Name = "EditConfig_4"
+        '
+        'GroupBox6
+        '
+        Me.GroupBox6.AccessibleDescription = Nothing
+        Me.GroupBox6.AccessibleName = Nothing
+        resources.ApplyResources(Me.GroupBox6, "GroupBox6")
+        Me.GroupBox6.BackgroundImage = Nothing
+        Me.GroupBox6.Controls.Add(Me.Panel2)
+        Me.GroupBox6.ForeColor = System.Drawing.Color.Blue
+        Me.GroupBox6.Name = "GroupBox6"
+        Me.GroupBox6.TabStop = False
+        '
+        'Panel2
+        '
+        Me.Panel2.AccessibleDescription = Nothing
+        Me.Panel2.AccessibleName = Nothing
+        resources.ApplyResources(Me.Panel2, "Panel2")
+        Me.Panel2.BackgroundImage = Nothing
+        Me.Panel2.Controls.Add(Me.ComboBox1)
+        Me.Panel2.Controls.Add(Me.Label1)
+        Me.Panel2.Controls.Add(Me.EditConfig_3)
+        Me.Panel2.ForeColor = System.Drawing.Color.Black
+        Me.Panel2.Name = "Panel2"
+        '
+        'ComboBox1
+        '
+        Me.ComboBox1.AccessibleDescription = Nothing
+        Me.ComboBox1.AccessibleName = Nothing
+        resources.ApplyResources(Me.ComboBox1, "ComboBox1")
+        Me.ComboBox1.BackgroundImage = Nothing
+        Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBox1.FormattingEnabled = True
+        Me.ComboBox1.Name = "ComboBox1"
+        '
+        'Label1
+        '
+        Me.Label1.AccessibleDescription = Nothing
+        Me.Label1.AccessibleName = Nothing
+        resources.ApplyResources(Me.Label1, "Label1")
+        Me.Label1.ForeColor = System.Drawing.Color.Black
+        Me.Label1.Name = "Label1"
+        '
+        'EditConfig_3
+        '
+        Me.EditConfig_3.AccessibleDescription = Nothing
+        Me.EditConfig_3.AccessibleName = Nothing
+        resources.ApplyResources(Me.EditConfig_3, "EditConfig_3")
+        Me.EditConfig_3.BackgroundImage = Nothing
+        Me.EditConfig_3.CName = "发电过压阈值"
+        Me.EditConfig_3.CNTScale = CType(1, Long)
+        Me.EditConfig_3.CNumIncrement = 1
+        Me.EditConfig_3.CNumMax = 60000
+        Me.EditConfig_3.CNumMin = 30
+        Me.EditConfig_3.CNumPoint = 0
+        Me.EditConfig_3.CNumRightMove = CType(2, Long)
+        Me.EditConfig_3.CRange = "(30-60000) V"
+        Me.EditConfig_3.CRangeRightMove = 0
+        Me.EditConfig_3.CTrackMax = 60000
+        Me.EditConfig_3.CTrackMin = 30
+        Me.EditConfig_3.CUnit = "V"
+        Me.EditConfig_3.CValue = CType(30, Long)
+        Me.EditConfig_3.CView = "CView"
+        Me.EditConfig_3.CViewStyle = UserControl.EditConfig_.CVType.ComboBox
+        Me.EditConfig_3.Name = "EditConfig_3"
+        '
+        'FrmWW_GeneratorVoltage
+        '
+        Me.AccessibleDescription = Nothing
+        Me.AccessibleName = Nothing
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        resources.ApplyResources(Me, "$this")
+        Me.BackgroundImage = Nothing
+        Me.Controls.Add(Me.Panel1)
+        Me.Icon = Nothing
+        Me.Name = "FrmWW_GeneratorVoltage"
+        Me.Panel1.ResumeLayout(False)
+        Me.GroupBox2.ResumeLayout(False)
+        Me.Panel4.ResumeLayout(False)
+        Me.Panel4.PerformLayout()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.Panel3.ResumeLayout(False)
+        Me.Panel3.PerformLayout()
+        Me.GroupBox6.ResumeLayout(False)
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel2.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents EditConfig_3 As UserControl.EditConfig_
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents EditConfig_4 As UserControl.EditConfig_
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents EditConfig_1 As UserControl.EditConfig_
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+End Class

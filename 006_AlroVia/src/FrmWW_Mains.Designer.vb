@@ -1,0 +1,180 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmWW_Mains
+    Inherits System.Windows.Forms.Form
+
+    'Form 重写 Dispose，以清理组件列表。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+    '注意:以下过程是 Windows 窗体设计器所必需的
+    '可以使用 Windows 窗体设计器修改它。
+    '不要使用代码编辑器修改它。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmWW_Mains))
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.EditConfig_2 = New UserControl.EditConfig_()
+        Me.EditConfig_4 = New UserControl.EditConfig_()
+        Me.EditConfig_3 = New UserControl.EditConfig_()
+        Me.Panel1.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.Panel2.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Panel1
+        '
+        resources.ApplyResources(Me.Panel1, "Panel1")
+        Me.Panel1.Controls.Add(Me.GroupBox1)
+        Me.Panel1.Name = "Panel1"
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.CheckBox1)
+        Me.GroupBox1.Controls.Add(Me.EditConfig_2)
+        Me.GroupBox1.Controls.Add(Me.GroupBox2)
+        Me.GroupBox1.Controls.Add(Me.ComboBox1)
+        Me.GroupBox1.Controls.Add(Me.Label1)
+        resources.ApplyResources(Me.GroupBox1, "GroupBox1")
+        Me.GroupBox1.ForeColor = System.Drawing.Color.Blue
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.TabStop = False
+        '
+        'CheckBox1
+        '
+        resources.ApplyResources(Me.CheckBox1, "CheckBox1")
+        Me.CheckBox1.Checked = True
+        Me.CheckBox1.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CheckBox1.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.UseVisualStyleBackColor = True
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Controls.Add(Me.Panel2)
+        resources.ApplyResources(Me.GroupBox2, "GroupBox2")
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.TabStop = False
+        '
+        'Panel2
+        '
+        Me.Panel2.Controls.Add(Me.EditConfig_4)
+        Me.Panel2.Controls.Add(Me.EditConfig_3)
+        resources.ApplyResources(Me.Panel2, "Panel2")
+        Me.Panel2.Name = "Panel2"
+        '
+        'ComboBox1
+        '
+        Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        resources.ApplyResources(Me.ComboBox1, "ComboBox1")
+        Me.ComboBox1.FormattingEnabled = True
+        Me.ComboBox1.Name = "ComboBox1"
+        '
+        'Label1
+        '
+        resources.ApplyResources(Me.Label1, "Label1")
+        Me.Label1.ForeColor = System.Drawing.Color.Black
+        Me.Label1.Name = "Label1"
+        '
+        'EditConfig_2
+        '
+        Me.EditConfig_2.CName = "额定电压"
+        Me.EditConfig_2.CNTScale = CType(1, Long)
+        Me.EditConfig_2.CNumIncrement = 1.0R
+        Me.EditConfig_2.CNumMax = 30000.0R
+        Me.EditConfig_2.CNumMin = 30.0R
+        Me.EditConfig_2.CNumPoint = 0.0R
+        Me.EditConfig_2.CNumRightMove = CType(0, Long)
+        Me.EditConfig_2.CRange = "(30-30000) V"
+        Me.EditConfig_2.CRangeRightMove = CType(0, Long)
+        Me.EditConfig_2.CTrackMax = 30000.0R
+        Me.EditConfig_2.CTrackMin = 30.0R
+        Me.EditConfig_2.CUnit = "V"
+        Me.EditConfig_2.CValue = CType(30, Long)
+        Me.EditConfig_2.CView = "CView"
+        Me.EditConfig_2.CViewStyle = UserControl.EditConfig_.CVType.CVTextBox_Config
+        resources.ApplyResources(Me.EditConfig_2, "EditConfig_2")
+        Me.EditConfig_2.Name = "EditConfig_2"
+        '
+        'EditConfig_4
+        '
+        Me.EditConfig_4.CName = "电压互感器次级"
+        Me.EditConfig_4.CNTScale = CType(1, Long)
+        Me.EditConfig_4.CNumIncrement = 1.0R
+        Me.EditConfig_4.CNumMax = 1000.0R
+        Me.EditConfig_4.CNumMin = 30.0R
+        Me.EditConfig_4.CNumPoint = 0.0R
+        Me.EditConfig_4.CNumRightMove = CType(0, Long)
+        Me.EditConfig_4.CRange = "(30-1000) V"
+        Me.EditConfig_4.CRangeRightMove = CType(0, Long)
+        Me.EditConfig_4.CTrackMax = 1000.0R
+        Me.EditConfig_4.CTrackMin = 30.0R
+        Me.EditConfig_4.CUnit = "V"
+        Me.EditConfig_4.CValue = CType(30, Long)
+        Me.EditConfig_4.CView = "CView"
+        Me.EditConfig_4.CViewStyle = UserControl.EditConfig_.CVType.CVTextBox_Config
+        resources.ApplyResources(Me.EditConfig_4, "EditConfig_4")
+        Me.EditConfig_4.Name = "EditConfig_4"
+        '
+        'EditConfig_3
+        '
+        Me.EditConfig_3.CName = "电压互感器初级"
+        Me.EditConfig_3.CNTScale = CType(1, Long)
+        Me.EditConfig_3.CNumIncrement = 1.0R
+        Me.EditConfig_3.CNumMax = 30000.0R
+        Me.EditConfig_3.CNumMin = 30.0R
+        Me.EditConfig_3.CNumPoint = 0.0R
+        Me.EditConfig_3.CNumRightMove = CType(0, Long)
+        Me.EditConfig_3.CRange = "(30-30000) V"
+        Me.EditConfig_3.CRangeRightMove = CType(0, Long)
+        Me.EditConfig_3.CTrackMax = 30000.0R
+        Me.EditConfig_3.CTrackMin = 30.0R
+        Me.EditConfig_3.CUnit = "V"
+        Me.EditConfig_3.CValue = CType(30, Long)
+        Me.EditConfig_3.CView = "CView"
+        Me.EditConfig_3.CViewStyle = UserControl.EditConfig_.CVType.CVTextBox_Config
+        resources.ApplyResources(Me.EditConfig_3, "EditConfig_3")
+        Me.EditConfig_3.Name = "EditConfig_3"
+        '
+        'FrmWW_Mains
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        resources.ApplyResources(Me, "$this")
+        Me.Controls.Add(Me.Panel1)
+        Me.Name = "FrmWW_Mains"
+        Me.Panel1.ResumeLayout(False)
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        Me.GroupBox2.ResumeLayout(False)
+        Me.Panel2.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents EditConfig_2 As UserControl.EditConfig_
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents EditConfig_4 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_3 As UserControl.EditConfig_
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+End Class
