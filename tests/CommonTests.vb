@@ -1,6 +1,26 @@
+Imports CommonPrj
+
 Public Class CommonTests
     <Fact>
-    Public Sub PicDataArr_starts_empty()
-        Assert.Null(CommonPrj.PicDataArr.InitPicData_1600)
+    Public Sub Calc_CRC_gives_the_Modbus_CRC_of_a_read_frame()
+        ' 01 03 00 00 00 0A is sent with the CRC bytes C5 CD (low byte first).
+        Common.CRCH = &HFF : Common.CRCL = &HFF
+        For Each b As Byte In New Byte() {&H1, &H3, &H0, &H0, &H0, &HA}
+            Common.Calc_CRC(b)
+        Next
+        Assert.Equal(CByte(&HC5), Common.CRCL)
+        Assert.Equal(CByte(&HCD), Common.CRCH)
+    End Sub
+
+    <Fact>
+    Public Sub Enum_aliases_carry_the_values_the_parts_compare_with()
+        Assert.Equal(0, CInt(Common._Language.中文))
+        Assert.Equal(2, CInt(Common._Language.Taiwan))
+        Assert.Equal(Common._Language.en_US, Common._Language.English)
+        Assert.Equal(0, CInt(Common.ReadPWResult.Error))
+        Assert.Equal(2, CInt(Common.ReadPWResult.operate_cancel))
+        Assert.Equal(Common._AlarmType.Shutdown, Common._AlarmType.SD)
+        Assert.Equal(Common._AlarmType.Safety, Common._AlarmType._EmPty)
+        Assert.Equal(3, CInt(Common.eComType.TCPIP))
     End Sub
 End Class

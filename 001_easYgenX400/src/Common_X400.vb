@@ -108,9 +108,9 @@ Module Common_X400
 
                 If USB_Com Then
                     ' A failed USB write is retried once after 5 ms before the call is abandoned.
-                    If USB_HID_X400.WriteReport(bytSendBuf) = 0 Then
+                    If USB_HID.WriteReport(bytSendBuf) = 0 Then
                         System.Threading.Thread.Sleep(5)
-                        If USB_HID_X400.WriteReport(bytSendBuf) = 0 Then GoTo Err_ReadData
+                        If USB_HID.WriteReport(bytSendBuf) = 0 Then GoTo Err_ReadData
                     End If
                 Else
                     COM.WriteTimeout = 1000 '超时
@@ -136,7 +136,7 @@ Module Common_X400
                 Tmr_Rxd.Enabled = True
                 If USB_Com Then
                     Do
-                        If USB_HID_X400.ReadReport(bytSendBuf) = True Then Exit Do
+                        If USB_HID.ReadReport(bytSendBuf) = True Then Exit Do
                         System.Windows.Forms.Application.DoEvents()
                         If Tmr_Rxd_Flag Then Exit Do
                     Loop
@@ -308,7 +308,7 @@ Err_ReadData:
                 End If
 
                 If USB_Com Then
-                    If USB_HID_X400.WriteReport(bytSendBuf) = 0 Then
+                    If USB_HID.WriteReport(bytSendBuf) = 0 Then
                         GoTo ERR_ReadData
                     End If
                 End If
@@ -323,7 +323,7 @@ Err_ReadData:
                 Tmr_Rxd.Interval = 2000
                 Tmr_Rxd.Enabled = True
                 Do
-                    If USB_HID_X400.ReadReport(bytSendBuf) = True Then
+                    If USB_HID.ReadReport(bytSendBuf) = True Then
                         Exit Do
                     End If
                     If Tmr_Rxd_Flag Then Exit Do
@@ -384,17 +384,6 @@ ERR_ReadData:
             Return ParaSet_X400.info_Text_E(inftxt)
         End If
     End Function
-    Public Sub AddComboItem(ByRef Combo As System.Windows.Forms.ComboBox, ByVal Str_C() As String, ByVal Str_TW() As String, ByVal Str_E() As String)
-        ' Cleared first so repeated calls replace the list instead of appending to it.
-        Combo.Items.Clear()
-        If Language = _Language.Chinese Then
-            Combo.Items.AddRange(Str_C)
-        ElseIf Language = _Language.TraditionalChinese Then
-            Combo.Items.AddRange(Str_TW)
-        Else
-            Combo.Items.AddRange(Str_E)
-        End If
-    End Sub
 
     ''' <summary>
     ''' Formats Sec * multiple as d/h/min/s; e.g. 3725 gives "1h 2min 5s", 3600 gives "1h " and

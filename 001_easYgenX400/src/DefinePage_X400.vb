@@ -470,6 +470,12 @@ Public Class DefinePage_X400
         End If
     End Sub
 
+    ''' <summary>Starts tracking a press on the move handle: a box of the drag size around the pointer.</summary>
+    Private Sub PictureBox2_MouseDown(sender As Object, e As MouseEventArgs)
+        Dim dragSize As Size = SystemInformation.DragSize
+        dragBoxFromMouseDown = New Rectangle(New Point(e.X - (dragSize.Width \ 2), e.Y - (dragSize.Height \ 2)), dragSize)
+    End Sub
+
     Private Sub PictureBox2_MouseUp(sender As Object, e As MouseEventArgs) Handles PictureBox2.MouseUp
         ' Clearing the box means a new press is needed before the next drag.
         dragBoxFromMouseDown = Nothing

@@ -33,7 +33,7 @@ Public Class FrmWW_Configure_breakers
 
 
         ' The items must exist before ReadValue sets SelectedIndex from the table.
-        Common_X400.AddComboItem(Me.ComboBox1, ParaSet_X400.ATS_Action_C, ParaSet_X400.ATS_Action_TW, ParaSet_X400.ATS_Action_E)
+        AddComboItem(Me.ComboBox1, ParaSet_X400.ATS_Action_C, ParaSet_X400.ATS_Action_TW, ParaSet_X400.ATS_Action_E)
 
         Linguister()
 

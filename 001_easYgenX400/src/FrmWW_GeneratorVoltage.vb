@@ -22,9 +22,9 @@ Public Class FrmWW_GeneratorVoltage
     Private Sub Frm_Mains_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The combos must be filled before ReadValue, because setting SelectedIndex on an empty
         ' list throws.
-        Common_X400.AddComboItem(Me.ComboBox1, ParaSet_X400.Sensor_Action_C, ParaSet_X400.Sensor_Action_TW, ParaSet_X400.Sensor_Action_E)
-        Common_X400.AddComboItem(Me.ComboBox2, ParaSet_X400.Sensor_Action_C, ParaSet_X400.Sensor_Action_TW, ParaSet_X400.Sensor_Action_E)
-        Common_X400.AddComboItem(Me.ComboBox3, ParaSet_X400.Sensor_Action_C, ParaSet_X400.Sensor_Action_TW, ParaSet_X400.Sensor_Action_E)
+        AddComboItem(Me.ComboBox1, ParaSet_X400.Sensor_Action_C, ParaSet_X400.Sensor_Action_TW, ParaSet_X400.Sensor_Action_E)
+        AddComboItem(Me.ComboBox2, ParaSet_X400.Sensor_Action_C, ParaSet_X400.Sensor_Action_TW, ParaSet_X400.Sensor_Action_E)
+        AddComboItem(Me.ComboBox3, ParaSet_X400.Sensor_Action_C, ParaSet_X400.Sensor_Action_TW, ParaSet_X400.Sensor_Action_E)
 
         '调用语言
         Linguister()

@@ -17,7 +17,7 @@ Public Class FrmWW_Power
     Private Sub Frm_Mains_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The combo items must exist before ReadValue sets SelectedIndex, or the index is out of
         ' range.
-        Common_X400.AddComboItem(ComboBox2, ParaSet_X400.Maintenance_Action_C, ParaSet_X400.Maintenance_Action_TW, ParaSet_X400.Maintenance_Action_E)
+        AddComboItem(ComboBox2, ParaSet_X400.Maintenance_Action_C, ParaSet_X400.Maintenance_Action_TW, ParaSet_X400.Maintenance_Action_E)
         Linguister()
         ReadValue()
     End Sub

@@ -20,7 +20,7 @@ Public Class Frm_Switch
     Private Sub Frm_Mains_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The items must exist before ReadValue sets SelectedIndex. The stored value is used
         ' directly as the index, so the item order must match the stored values.
-        Call Common_X400.AddComboItem(ComboBox1, ParaSet_X400.ATS_Action_C, ParaSet_X400.ATS_Action_TW, ParaSet_X400.ATS_Action_E)
+        Call AddComboItem(ComboBox1, ParaSet_X400.ATS_Action_C, ParaSet_X400.ATS_Action_TW, ParaSet_X400.ATS_Action_E)
 
         Call Linguister()
         ReadValue()

@@ -255,125 +255,43 @@ Module UserPageDefine_X400
     Public UserPageData(59) As UInt16
 End Module
 
+''' <summary>
+''' A block of this part's configuration registers; the generic body is CommonPrj.BigConfigBase,
+''' the hooks read and write through this part's ReadWriteData.
+''' </summary>
 Public Class BigConfig
-    Public Property Addr() As UInt32
-    Public Property Name() As String
-    Public Property IfRWValue() As Boolean
-    Public Property ConfigList() As List(Of Config)
+    Inherits CommonPrj.BigConfigBase
 
     ''' <summary>
     ''' InitValue must hold at least ConfigNum entries. Each register address is Addr + i and must
     ''' fit in the UInt16 Address.
     ''' </summary>
     Public Sub New(ByVal InitValue() As UInt16, ByVal BigConfigAddr As UInt32, ByVal ConfigNum As Int16, ByVal _Name As String)
-        ConfigList = New List(Of Config)
-        Addr = BigConfigAddr
-        Name = _Name
-        Dim tempConfig As Config
-        For i As Integer = 0 To ConfigNum - 1
-            tempConfig = New Config
-            tempConfig.InitValue = InitValue(i)
-            tempConfig.IndataValue = InitValue(i)
-
-            tempConfig.ModValue = InitValue(i)
-            tempConfig.Address = Addr + i
-            ConfigList.Add(tempConfig)
-        Next
+        MyBase.New(InitValue, BigConfigAddr, ConfigNum, _Name)
     End Sub
 
-    Public Function ReadConfig() As Boolean
-        If ConfigList Is Nothing Then Return False
-        If ReadWriteData(Common.ModAddr, Enum_Command.读取数据_03, Addr, ConfigList.Count, 0) Then
-
-            For i As Integer = 0 To ConfigList.Count - 1
-                ' Both values get the controller's data, so right after a read nothing counts as
-                ' changed.
-                ConfigList(i).IndataValue = InData(i)
-                ConfigList(i).ModValue = InData(i)
-            Next
-            Return True
-        Else
-            Return False
-        End If
+    Protected Overrides Function ReadRegisters(ByVal addr As UInt32, ByVal count As Integer) As UInt16()
+        If ReadWriteData(Common.ModAddr, Enum_Command.读取数据_03, addr, count, 0) Then Return InData
+        Return Nothing
     End Function
 
-    ''' <summary>
-    ''' Only ModValue is refreshed. Pending edits in IndataValue stay and are written by the next
-    ''' WriteConfig.
-    ''' </summary>
-    Public Function ReadModValue() As Boolean
-        If ConfigList Is Nothing Then Return False
-        If ReadWriteData(Common.ModAddr, Enum_Command.读取数据_03, Addr, ConfigList.Count, 0) Then
-
-            For i As Integer = 0 To ConfigList.Count - 1
-                ConfigList(i).ModValue = InData(i)
-            Next
-
-            Return True
-        Else
-            Return False
-        End If
+    Protected Overrides Function WriteRegister(ByVal addr As UInt16, ByVal value As UInt16) As Boolean
+        Return ReadWriteData(0, Enum_Command.写入单个数据_06, addr, value, 0)
     End Function
 
+    Protected Overrides ReadOnly Property WriteFailedText As String
+        Get
+            Return Info(ParaSet_X400.info_Text.写入数据失败)
+        End Get
+    End Property
 
-    ''' <summary>
-    ''' Returns False on cancel or a refused retry. Registers before that point stay written.
-    ''' </summary>
-    Public Function WriteConfig(ByVal BarValue As Byte, ByVal AvgBar As Byte) As Boolean
-
-        Dim tmpBar As Double
-        tmpBar = (AvgBar / (ConfigList.Count))
-        For i As Int16 = 0 To ConfigList.Count - 1
-
-            If ConfigList(i).IndataValue <> ConfigList(i).ModValue Then
-                ' A changed register is written with IndataValue, the edited value; ModValue holds
-                ' what was last read from the controller. Index &H49 of BigConfig_1000 is skipped
-                ' unless a controller password is to be written and is not empty.
-                If Me Is BigConfig_1000 AndAlso i = &H49 And (IFWriteContrPassword = False Or TempContrPassword = "") Then Continue For
-                ' Indices 7 and 8 of BigConfig_5000 are never written by this loop.
-                If Me Is BigConfig_5000 AndAlso (i = 7 Or i = 8) Then Continue For
-                If Not Common.CancelFlag Then
-                    If Not ReadWriteData(0, Enum_Command.写入单个数据_06, ConfigList(i).Address, ConfigList(i).IndataValue, 0) Then
-                        Dim tempMsgBoxRet = MsgBox(Info(ParaSet_X400.info_Text.写入数据失败), MsgBoxStyle.RetryCancel Or MsgBoxStyle.Exclamation)
-                        If tempMsgBoxRet = MsgBoxResult.Retry Then
-                            ' Retry: Next adds one back, so the same register is written again
-                            ' until it succeeds or the user cancels.
-                            i -= 1
-                        Else
-                            Return False
-                        End If
-
-
-                    End If
-                Else
-                    Return False
-                End If
-            End If
-            ' Progress example: AvgBar 20 over 40 registers gives 0.5 per step, so at i = 10 the
-            ' bar shows BarValue + 5.
-            Common.ProgressBar.Value = BarValue + Math.Round(i * tmpBar)
-        Next
-        Return True
-
+    Protected Overrides Function SkipWrite(ByVal index As Integer) As Boolean
+        ' Index &H49 of BigConfig_1000 is skipped unless a controller password is to be written
+        ' and is not empty.
+        If Me Is BigConfig_1000 AndAlso index = &H49 And (IFWriteContrPassword = False Or TempContrPassword = "") Then Return True
+        ' Indices 7 and 8 of BigConfig_5000 are never written.
+        If Me Is BigConfig_5000 AndAlso (index = 7 Or index = 8) Then Return True
+        Return False
     End Function
-
-    ''' <summary>
-    ''' Resets the edited values to the defaults. Only those that differ from ModValue are written
-    ''' later.
-    ''' </summary>
-    Public Sub InitValue()
-        For Each tempConfig In ConfigList
-            tempConfig.IndataValue = tempConfig.InitValue
-        Next
-    End Sub
-
 End Class
 
-
-Public Class Config
-    Public Property Name() As String
-    Public Property Address() As UInt16
-    Public Property InitValue() As UInt16
-    Public Property ModValue() As UInt16
-    Public Property IndataValue() As UInt16
-End Class

@@ -32,6 +32,67 @@ Partial Public Class Frm_UserPage_X400
     End Sub
 
     ''' <summary>
+    ''' The counterpart of WriteValue(): loads the start picture settings and the theme, builds the
+    ''' visible view; Timer1 then builds the two hidden ones.
+    ''' </summary>
+    Private Sub ReadValue()
+        EditConfig_2.CValue = BigConfig_2000.ConfigList(27).IndataValue
+        CheckBox2.Checked = BigConfig_2000.ConfigList(26).IndataValue = &H1
+        ComboBox1.SelectedIndex = BigConfig_3000.ConfigList(120).IndataValue
+        Select Case ComboBox1.SelectedIndex
+            Case 0
+                ReadValue(FlowLayoutPanel1, 0)
+            Case 1
+                ReadValue(FlowLayoutPanel2, 1)
+            Case 2
+                ReadValue(FlowLayoutPanel3, 2)
+        End Select
+        Timer1.Enabled = True
+    End Sub
+
+    ''' <summary>UserPageData from the BigConfig_3000 entries at StartIndex (0 OEM, 60 end user).</summary>
+    Private Sub GetValue(ByVal StartIndex As Integer)
+        For i As Integer = 0 To UserPageData.Length - 1
+            UserPageData(i) = BigConfig_3000.ConfigList(StartIndex + i).IndataValue
+        Next
+    End Sub
+
+    Private Sub SetValue(ByVal StartIndex As Integer)
+        For i As Integer = 0 To UserPageData.Length - 1
+            BigConfig_3000.ConfigList(StartIndex + i).IndataValue = UserPageData(i)
+        Next
+    End Sub
+
+    Private Sub Frm_UserPage_X400_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        LoadTreeview()
+        AddComboItem(ComboBox1, UserPageSelect_C, UserPageSelect_TW, UserPageSelect_E)
+        GroupBox2.Text = GetLanString("开机界面", "開機界面", "Start picture")
+        CheckBox2.Text = GetLanString("开机界面使能", "開機界面使能", "Show start picture")
+        EditConfig_2.CName = GetLanString("开机界面延时", "開機界面延時", "Start picture delay")
+        Button1.Text = GetLanString("打开", "打開", "Open")
+        Button2.Text = GetLanString("保存", "保存", "Save")
+        Button3.Text = GetLanString("默认", "默認", "Default")
+        Button4.Text = GetLanString("编辑开机画面", "編輯開機畫面", "Edit start picture")
+        ReadValue()
+    End Sub
+
+    Private Sub Frm_UserPage_X400_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If Me.Enabled Then
+            If ReadValueFlag Then ReadValue() Else WriteValue()
+        End If
+    End Sub
+
+    Private Sub Frm_UserPage_X400_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        WriteValue()
+    End Sub
+
+    Private Sub TreeView1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles TreeView1.MouseDown
+        ' A press inside the tree arms ItemDrag, which starts a drag only while this box is set.
+        Dim dragSize As Size = SystemInformation.DragSize
+        dragBoxFromMouseDown = New Rectangle(New Point(e.X - (dragSize.Width \ 2), e.Y - (dragSize.Height \ 2)), dragSize)
+    End Sub
+
+    ''' <summary>
     ''' When openFile is True, UserPageData is used as it already is. SelectId 0 loads the initial
     ''' values instead of the stored ones.
     ''' </summary>

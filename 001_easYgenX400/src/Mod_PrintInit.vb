@@ -995,35 +995,6 @@ Module Mod_PrintInit
 
     End Sub
 
-    ''' <summary>
-    ''' This overload returns one of three values by language. It is used for the bracketed section
-    ''' headers. A call with an Integer first and three String arrays resolves to the indexed
-    ''' overload below instead.
-    ''' </summary>
-    Public Function GetLanString(ByVal str_C As Object, ByVal str_TW As Object, ByVal str_E As Object) As String
-        If (Language = _Language.zh_CN) Then
-            Return str_C
-        ElseIf (Language = _Language.zh_TW) Then
-            Return str_TW
-        Else
-            Return str_E
-        End If
-    End Function
-
-    ''' <summary>
-    ''' id indexes straight into the array for the current language. All three arrays must have the
-    ''' same length and order, or one language will show a different option or throw. An id below 0
-    ''' or past the end throws IndexOutOfRangeException.
-    ''' </summary>
-    Public Function GetLanString(ByVal id As Integer, ByVal str_C() As String, ByVal str_TW() As String, ByVal str_E() As String) As String
-        If (Language = _Language.zh_CN) Then
-            Return str_C(id)
-        ElseIf (Language = _Language.zh_TW) Then
-            Return str_TW(id)
-        Else
-            Return str_E(id)
-        End If
-    End Function
 
 
 End Module

@@ -115,9 +115,9 @@ start:      If USB_Com = True Then
                 Com_Data(6) = CRCL : Com_Data(7) = CRCH
 
                 If USB_Com = True Then
-                    If WriteReport(Com_Data) = 0 Then
+                    If USB_HID.WriteReport(Com_Data) = 0 Then
                         Thread.Sleep(5) '------等待5ms再发送 ，
-                        If WriteReport(Com_Data) = 0 Then GoTo Errs    '------有时候需要发送两遍
+                        If USB_HID.WriteReport(Com_Data) = 0 Then GoTo Errs    '------有时候需要发送两遍
                     End If
                 Else
                     Com.WriteTimeout = 1000
@@ -139,7 +139,7 @@ start:      If USB_Com = True Then
                 Tmr_Rxd.Enabled = True
                 If USB_Com Then
                     While Tmr_Rxd_Flag = False
-                        If ReadReport(Com_Data) Then Exit While
+                        If USB_HID.ReadReport(Com_Data) Then Exit While
                         Application.DoEvents()
                     End While
                     '本处两个不能颠倒，否则，在低波特率下，可能出现找不到数据头的现象。
@@ -306,7 +306,7 @@ Errs:
                     Com_Data(6 + SendLeng) = CRCH
                 End If
                 If USB_Com Then
-                    If WriteReport(Com_Data) = 0 Then
+                    If USB_HID.WriteReport(Com_Data) = 0 Then
                         GoTo Errs
                     End If
                 End If
@@ -320,7 +320,7 @@ Errs:
                 Tmr_Rxd_Flag = False : Tmr_Rxd.Interval = 2000
                 Tmr_Rxd.Enabled = True
                 While Tmr_Rxd_Flag = False
-                    If ReadReport(Com_Data) Then Exit While ' 返回08 ，带写成功的应答, DataLeng>0表示收到应答了
+                    If USB_HID.ReadReport(Com_Data) Then Exit While ' 返回08 ，带写成功的应答, DataLeng>0表示收到应答了
                     If Tmr_Rxd_Flag = True Then Exit While
                     Application.DoEvents()
                 End While
@@ -377,17 +377,6 @@ Errs:
             Info = info_Text_E(inftxt)
         End If
     End Function
-    '加载下拉框
-    Sub AddComboItem(ByRef Combo As ComboBox, ByVal Str_C() As String, ByVal Str_TW() As String, ByVal Str_E() As String)
-        Combo.Items.Clear()
-        If Language = _Language.Chinese Then
-            Combo.Items.AddRange(Str_C)
-        ElseIf Language = _Language.Taiwan Then
-            Combo.Items.AddRange(Str_TW)
-        Else
-            Combo.Items.AddRange(Str_E)
-        End If
-    End Sub
 
     ''' <summary>
     ''' Sec is scaled by multiple first. Examples: 3725 gives "1h 2min 5s", 3605 gives "1h 5s" with

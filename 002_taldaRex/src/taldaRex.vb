@@ -632,14 +632,14 @@ Public Class taldaRex
             Next i
 
             ' This drops the last four characters, a dot and a three-letter extension. "cfg.txt"
-            ' becomes "cfg", and the first free name of cfg_1.hgm, cfg_2.hgm and so on is used. A
+            ' becomes "cfg", and the first free name of cfg_1.wsct, cfg_2.wsct and so on is used. A
             ' name shorter than four characters makes Mid throw, which returns False.
             Dim Name As String = Mid$(Filename, 1, Filename.Length - 4)
             i = 1
-            While (File.Exists(Name + "_" + CStr(i) + ".hgm"))
+            While (File.Exists(Name + "_" + CStr(i) + ".wsct"))
                 i = i + 1
             End While
-            If (SaveFile(Name + "_" + CStr(i) + ".hgm")) Then
+            If (SaveFile(Name + "_" + CStr(i) + ".wsct")) Then
                 Return True
             End If
             Return False

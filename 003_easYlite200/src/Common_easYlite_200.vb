@@ -1,6 +1,6 @@
 Imports CommonPrj.Common
 
-Module Common_easYlite_200
+Public Module Common_easYlite_200
 
     Public Event ReadOverEvent()
     Public Event Clear_Event()
@@ -116,12 +116,12 @@ Module Common_easYlite_200
 
             If USB_Com Then
                 Dim usbret As Integer
-                usbret = WriteReport(SendArray)
+                usbret = USB_HID.WriteReport(SendArray)
                 ' WriteReport returns 0 on failure. The write is tried once more after 10 ms
                 ' before giving up.
                 If usbret = 0 Then  '0失败 1成功
                     System.Threading.Thread.Sleep(10)
-                    usbret = WriteReport(SendArray)
+                    usbret = USB_HID.WriteReport(SendArray)
                     If usbret = 0 Then
                         GoTo errQ
                     End If
@@ -147,7 +147,7 @@ Module Common_easYlite_200
             Tmr_Rxd.Enabled = True
             If USB_Com Then
                 While Tmr_Rxd_Flag = False
-                    If ReadReport(SendArray) = True Then
+                    If USB_HID.ReadReport(SendArray) = True Then
                         Exit While
                     End If
                     Application.DoEvents()
@@ -296,10 +296,10 @@ errQ:
                 ' Only the USB link is written here. There is no serial path.
                 If USB_Com Then
                     Dim usbret As Integer
-                    usbret = WriteReport(ModBusArray)
+                    usbret = USB_HID.WriteReport(ModBusArray)
                     If usbret = 0 Then
                         System.Threading.Thread.Sleep(5)
-                        usbret = WriteReport(ModBusArray)
+                        usbret = USB_HID.WriteReport(ModBusArray)
                         If usbret = 0 Then
                             GoTo Abort
                         End If
@@ -316,7 +316,7 @@ errQ:
                 Tmr_Rxd.Interval = 2000
                 Tmr_Rxd.Enabled = True
                 While Tmr_Rxd_Flag = False
-                    If ReadReport(ModBusArray) = True Then Exit While
+                    If USB_HID.ReadReport(ModBusArray) = True Then Exit While
                     If Tmr_Rxd_Flag = True Then Exit While
                     Application.DoEvents()
                 End While
@@ -370,16 +370,6 @@ Abort:
             Return info_Text_E(inftxt)
         End If
     End Function
-    Public Sub AddComboItem(ByRef Combo As ComboBox, ByVal Str_C() As String, ByVal Str_TW() As String, ByVal Str_E() As String)
-        Combo.Items.Clear()
-        If Language = _Language.中文 Then
-            Combo.Items.AddRange(Str_C)
-        ElseIf Language = _Language.中文繁体 Then
-            Combo.Items.AddRange(Str_TW)
-        Else
-            Combo.Items.AddRange(Str_E)
-        End If
-    End Sub
     ''' <summary>
     ''' For example, 3725 s gives "1h 2min 5s" and 3605 s gives "1h 5s". From one day upward every
     ''' part is shown: 90061 s gives "1d 1h 1min 1s".
@@ -416,103 +406,16 @@ Abort:
 
 
     End Function
+    ''' <summary>
+    ''' The easYlite-200 keeps no controller password (its configuration block has no password
+    ''' entry), so the check has nothing to ask and lets the write go on.
+    ''' </summary>
     Public Function ReadModulePassword() As ReadPWResult
-        Dim REsult As ReadPWResult
+        Dim REsult As ReadPWResult = ReadPWResult.Suc
 
 
         Return REsult
 
-    End Function
-    ''' <summary>
-    ''' Each word holds two characters, low byte first. For example, 0x4241 gives "AB".
-    ''' </summary>
-    Public Function AsciiToChar(ByVal ConfigList As List(Of Config), ByVal Count As Integer, ByVal StartIndex As Integer) As String
-        '将数据存储的形式替换成易于理解和显示的方式 显示格式为字符串
-        '在Ascii下，两个字符共有16位，组成一个字。第一个字符是低8位，第二个字符是高8位。'
-        'Count:表示字符个数'
-        'StartIndex：表示字符在数组的开始位置
-        Dim X, Y As Byte
-        Dim I As Integer
-        Dim CharString As String = ""
-        For I = 0 To Count / 2 - 1
-            X = ConfigList(StartIndex + I).IndataValue And &HFF
-            Y = ConfigList(StartIndex + I).IndataValue >> 8
-            ' Zero and non-printable bytes are dropped, so zero padding disappears.
-            If X > 0 And X < &H7F Then CharString = CharString & Chr(X)
-            If Y > 0 And Y < &H7F Then CharString = CharString & Chr(Y)
-        Next
-        Return Trim(CharString)
-    End Function
-    ''' <summary>
-    ''' One word per character. Zero words become NUL characters, which Trim does not remove.
-    ''' </summary>
-    Public Function UnicodeToChar(ByVal ConfigList As List(Of Config), ByVal Count As Integer, ByVal StartIndex As Integer) As String
-        '将数据存储的形式替换成易于理解和显示的方式 显示格式为字符串
-        '在Unicode下，一个字符占16位（一个字）'
-        'Count:表示字符个数'
-        'StartIndex：表示字符在数组的开始位置'
-        Dim X, I As Integer
-        Dim CharString As String = ""
-        For I = 0 To Count - 1
-            X = ConfigList(StartIndex + I).IndataValue
-            CharString = CharString & ChrW(X)
-        Next
-        Return Trim(CharString)
-    End Function
-    ''' <summary>
-    ''' Packs two characters per word, low byte first, and writes Count / 2 words. Count should be
-    ''' even.
-    ''' </summary>
-    Public Sub CharToAscii(ByVal ConfigList As List(Of Config), ByVal Count As Integer, ByVal StartIndex As Integer, ByVal Str As String, Optional ByVal InitValue As UInt16 = 0)
-        'Count:表示字符个数'两个字符转化为1个字（16位）
-        'StartIndex:表示操作配置List的其实位置
-        'Str：表示设置的字符串信息
-        'InitValue:表示初始化的默认值
-        Str = Trim(Str)
-        If Str.Length > Count Then Str = Microsoft.VisualBasic.Left(Str, Count)
-        Dim X As Char
-        Dim ByteArray(Count - 1) As Byte
-        For I As Integer = 0 To Str.Length - 1
-            X = Mid(Str, I + 1, 1)
-            ' Anything outside 0 to 0x7F becomes a space.
-            If (Asc(X) < 0 Or Asc(X) > &H7F) Then X = " " '非法字符
-            ByteArray(I) = Asc(X)
-        Next
-        If Str.Length < Count Then
-            '字符不够则补充默认值'
-            For I As Integer = Str.Length To Count - 1
-                ' InitValue must fit in a byte, since ByteArray holds bytes.
-                ByteArray(I) = InitValue
-            Next
-        End If
-        For I As Integer = 0 To Count / 2 - 1 '赋值定义显示列表
-            ' For example, "AB" is stored as 0x4241.
-            ConfigList(StartIndex + I).IndataValue = (CUShort(ByteArray(I * 2 + 1)) << 8) + ByteArray(I * 2)
-        Next
-    End Sub
-    ''' <summary>
-    ''' Always writes exactly Count words: the characters first, then zeros.
-    ''' </summary>
-    Public Sub CharToUnicode(ByVal ConfigList As List(Of Config), ByVal Count As Integer, ByVal StartIndex As Integer, ByVal Str As String)
-        'Count:表示字符数目'字符个数
-        'StartIndex:表示操作配置List的其实位置
-        'Str：表示设置的字符串信息
-        Str = Trim(Str)
-        If Str.Length > Count Then Str = Microsoft.VisualBasic.Left(Str, Count)
-        For I As Integer = 0 To Str.Length - 1
-            Dim X As Char = Mid(Str, I + 1, 1)
-            ConfigList(StartIndex + I).IndataValue = AscW(X)
-        Next
-        '不够则补充'
-        For I As Integer = Str.Length To Count - 1
-            ConfigList(StartIndex + I).IndataValue = 0
-        Next
-    End Sub
-    ''' <summary>
-    ''' Bit index is taken modulo 16. For example, BitSet(True, 0, 3) gives 8.
-    ''' </summary>
-    Public Function BitSet(ByVal Checked As Boolean, ByVal a As UInt16, ByVal b As UInt16) As UInt16
-        BitSet = IIf(Checked, a Or (1 << (b And &HF)), a And Not (1 << (b And &HF)))
     End Function
     Public Sub SetLed(ByVal N As UInt16, ByVal N1 As UInt16, ByRef Pic As PictureBox, Optional ByVal IsShow As Boolean = False)
         '指示灯设置
@@ -534,12 +437,6 @@ Abort:
             Pic.Image = My.Resources.开关_断
         End If
     End Sub
-    ''' <summary>
-    ''' For example, BitState(&amp;H0A, 1) is True and BitState(&amp;H0A, 2) is False.
-    ''' </summary>
-    Public Function BitState(ByVal Data As UInt16, ByVal D As UInt16) As Boolean
-        BitState = IIf((Data >> (D Mod &H10) And 1) = 1, True, False)
-    End Function
 
 
 End Module

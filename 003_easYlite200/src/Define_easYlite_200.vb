@@ -1,4 +1,4 @@
-Module Define_easYlite_200
+Public Module Define_easYlite_200
     ''' <summary>
     ''' Enlarged by ReadWriteData as chunks arrive, keeping earlier values.
     ''' </summary>

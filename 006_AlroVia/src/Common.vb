@@ -12,6 +12,26 @@ Module Common
     Public WithEvents Tmr_Rxd As New System.Windows.Forms.Timer
 #End Region
     Public BaudrateIndex As Byte
+    ''' <summary>The language codes of InitValue(1).</summary>
+    Public Enum LList
+        CN = 0
+        EN = 1
+        TCN = 2
+    End Enum
+    ''' <summary>Dst becomes a copy of Src; a Src that is Nothing leaves Dst as it is.</summary>
+    Public Sub CopyArr(ByVal Src(,) As Byte, ByRef Dst(,) As Byte)
+        If Src IsNot Nothing Then Dst = CType(Src.Clone(), Byte(,))
+    End Sub
+    ''' <summary>Picks the PLC alarm texts of ConfigControl for the language in InitValue(1).</summary>
+    Public Sub InitPLCAlarmStr()
+        If InitValue(1) = 0 Then
+            PLCAlarmStr = ConfigControl.PLCAlarmStr_C
+        ElseIf InitValue(1) = 2 Then
+            PLCAlarmStr = ConfigControl.PLCAlarmStr_TW
+        Else
+            PLCAlarmStr = ConfigControl.PLCAlarmStr_E
+        End If
+    End Sub
 #Region "打开通讯口模块名"
     ''' <summary>
     ''' Opens the link named in InitValue(2): "USB", "TCP/IP", or a serial port name. Other link
@@ -1124,35 +1144,6 @@ RErr:
         Tmr_Rxd_Flag = True '利用它写，此时数据也接收到了，当时不处理
         Tmr_Rxd.Enabled = False
         '退出cPcom_OnComm子函数后再执行
-    End Sub
-    ''' <summary>
-    ''' Adds one byte to the Modbus CRC-16 held in CRCH and CRCL. Callers start both at &amp;HFF
-    ''' (&amp;HFFFF). Each bit step shifts the 16-bit pair right; when the dropped bit was 1 it also
-    ''' XORs in &amp;HA001, as &amp;HA0 high and &amp;H01 low.
-    ''' </summary>
-    Public Sub Calc_CRC(ByVal Va As Byte)
-        Dim i As Byte
-        CRCL = CRCL Xor Va '取"异或"
-        For i = 0 To 7
-            If (CRCL And 1) = 1 Then
-                ShiftR(CRCH, CRCL) '右移1位
-                CRCH = CRCH Xor &HA0US
-                CRCL = CRCL Xor &H1US
-            Else
-                ShiftR(CRCH, CRCL) '右移1位
-            End If
-        Next
-    End Sub
-    ''' <summary>
-    ''' Shifts the VH:VL pair right by one bit as one 16-bit value; bit 0 of VH moves into bit 7 of
-    ''' VL.
-    ''' </summary>
-    Public Sub ShiftR(ByRef VH As Byte, ByRef VL As Byte) '右移1位
-        VL = VL \ 2
-        If (VH And 1) = 1 Then
-            VL = VL Or &H80US
-        End If
-        VH = VH \ 2
     End Sub
 
 #Region "添加英文提示信息"

@@ -30,8 +30,6 @@ Module Define
     Public Curve_Sensor_Combobox As ComboBox
     Public Conig_Sensor_index As Byte
     Public ReadWriteFlag As Boolean
-    Public CRCL As Byte
-    Public CRCH As Byte
     Public InData() As UInt16
     Public ModAddr As Byte
     Public Tmr_Rxd_Flag As Boolean
@@ -92,34 +90,7 @@ Module Define
     Public GetActionName() As String
     Public GetValue() As String
 
-    ''' <summary>
-    ''' Command flags. RemoteControl and RData are Byte and WriteJZData is UInt32, so these carry a
-    ''' value rather than a yes/no.
-    ''' </summary>
-    Public Structure Cmd
-        Dim RConfig As Boolean
-        Dim WConfig As Boolean
-        Dim RemoteControl As Byte
-        Dim RData As Byte
-        Dim RModeConfig As Boolean
-        Dim RLCDDisPlay As Boolean
-        Dim ClrEventLog As Boolean
-        Dim ReadEventLog As Boolean
-        Dim ReadJZData As Boolean
-        Dim WriteJZData As UInt32
-        Dim WriteFlag As Boolean
-        Dim WriteChars As Boolean
-        Dim WriteLangString As Boolean
-        Dim ReadUcode As Boolean
-        Dim WritePLC As Boolean
-        Dim ReadPLC As Boolean
-        Dim ReadPLCDebugData As Boolean
-        Dim WritePicture As Boolean
-        Dim ReadSDCard_Count As Boolean
-        Dim ReadSDCard_Data As Boolean
-        Dim ReadMonitorData As Boolean
-    End Structure
-    Public ComCmd As Cmd
+    Public ComCmd As CommonPrj.Common.Cmd
 
     ''' <summary>
     ''' Each brush is a single instance shared through this module, so disposing it affects every
@@ -396,4 +367,32 @@ Module Define
     Public ModPassword As UInt16
     Public TempContrPassword As String = ""
     Public OilSensorType As UInt16 = 65535
+
+    ''' <summary>Position of the language code in InitValue and InitStr.</summary>
+    Public Enum VALUE
+        语言 = 1
+    End Enum
+    Public ReadContrName As Boolean
+    Public PLC_Count As Integer
+    ''' <summary>The PLC function names, 20 bytes each from 10, 30 apart (String_Conversion_Postion_PLC).</summary>
+    Public PLC_Function_Data(609) As Byte
+    ''' <summary>The PLC alarm texts of ConfigControl in the current language, set by InitPLCAlarmStr.</summary>
+    Public PLCAlarmStr() As String
+
+    '------------------register and flash addresses (easYgen 800/1800/700/1700)
+    ''' <summary>266 monitor registers; JianKongAddr + 170 holds the model code, + 171 the version.</summary>
+    Public Const JianKongAddr As UShort = 8000
+    ''' <summary>Control type (1 register) and the 57 calibration registers.</summary>
+    Public Const CompanyJZAddr As UShort = 9000
+    ''' <summary>Ten AIN24 module registers for sensors 15 to 19.</summary>
+    Public Const AIN24_15_19_Addr As UShort = 9100
+    ''' <summary>Four table lengths, then the character codes (at most 2705 registers) from + 4.</summary>
+    Public Const ChineseUcode_Addr As UShort = 20000
+    Public Const Chinese_Addr As Integer = &H10000
+    Public Const Other_Addr As Integer = &H20000
+    Public Const mainotherString_Addr As Integer = &H30000
+    Public Const HGM9500_Chinese_Addr As Integer = &H40000
+    Public Const HGM9500_Other_Addr As Integer = &H50000
+    Public Const HGM9500_mainotherString_Addr As Integer = &H60000
+    Public Const WritePic_Addr As Integer = &H70000
 End Module

@@ -134,4 +134,82 @@ Partial Public Class FrmMain
     End Sub
 
 
+    ''' <summary>
+    ''' Opens the page of the selected node. The models of the other parts open their own pages
+    ''' (CurrentContr.TreeViewEvents); for the 800/700 family the node's key names the page, which
+    ''' opens as the maximized MDI child held in fr. A parent key opens the page of its first
+    ''' child; a key with no page here leaves nothing open.
+    ''' </summary>
+    Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
+        Select Case InitValue(0)
+            Case "easYgen-600", "easYgen-1600", "easYgen-400", "easYgen-1400", "WWDMODEM-3G", "easYlite-200"
+                CurrentContr.TreeViewEvents(e)
+                Exit Sub
+            Case "easYgen-800", "easYgen-1800", "easYgen-700", "easYgen-1700"
+            Case Else
+                Exit Sub
+        End Select
+        ' The open page is closed first: closing saves its values, with the analog input it was
+        ' opened for.
+        fr.Close()
+        Select Case e.Node.Name
+            Case "PARAMETER", "Configure measurement", "Generator"
+                fr = FrmWW_Generator
+            Case "Load"
+                fr = FrmWW_Load
+            Case "Mains"
+                fr = FrmWW_Mains
+            Case "General measurement settings"
+                fr = FrmWW_General_measurement_settings
+            Case "Configure analog inputs", "Fuel level", "Temperature", "Pressure"
+                AnalogInputNum = IIf(e.Node.Name = "Temperature", 2, IIf(e.Node.Name = "Pressure", 3, 1))
+                fr = FrmWW_Sensor1_3
+            Case "Configure external outputs", "Configure ext.discr.outputs"
+                fr = FrmWW_EXPOutput
+            Case "Configure engine", "Engine options"
+                fr = FrmWW_Config_Engine
+            Case "Configure start/stop"
+                fr = FrmWW_Configure_start_stop
+            Case "Configure breakers"
+                fr = FrmWW_Configure_breakers
+            Case "Configure monitoring", "MainsMonitoring", "General mains settings"
+                fr = FrmWW_General_mains_settings
+            Case "Generator current alarm"
+                fr = FrmWW_Generator_current_alarm
+            Case "Generator operating range"
+                fr = FrmWW_Generator_operating_range
+            Case "Miscellaneous"
+                fr = FrmWW_Miscellaneous
+            Case "Breakers"
+                fr = FrmWW_Breakers
+            Case "Start/stop"
+                fr = FrmWW_Start_stop
+            Case "Charge alternator (D+)"
+                fr = FrmWW_Charge_alternator
+            Case "Configure system management"
+                fr = FrmWW_Configure_system_management
+            Case "Ext. discrete inputs / outputs"
+                fr = FrmWW_EXP_Monitor
+            Case "Ext. discrete LEDs"
+                fr = FrmWW_EXPLED_Monitor
+            Case "Event log and version"
+                fr = FrmWW_Event_More
+            Case "SDCard"
+                fr = FrmWW_SDCard
+            Case "Module calibrate", "Data calibrate"
+                fr = FrmWW_Calibrate_VoltCurrent
+            Case Else
+                Exit Sub
+        End Select
+        fr.Text = e.Node.Text
+        Label1.Text = e.Node.Text
+        fr.AutoScroll = True
+        fr.AutoSize = True
+        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
+        fr.MdiParent = Me
+        fr.ControlBox = False
+        fr.WindowState = FormWindowState.Maximized
+        fr.Show()
+    End Sub
+
 End Class

@@ -653,10 +653,10 @@ Partial Public Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' The modem path hides the print item and ToolStripMenuItem2, unlike the easYgen-400/1400
-    ''' paths, which show them.
+    ''' The modem and easYlite-200 paths hide the print item and ToolStripMenuItem2, unlike the
+    ''' easYgen-400/1400 paths, which show them.
     ''' </summary>
-    Private Sub TORDARELToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TORDARELNew_Menu.Click, TORDARELNew_Tool.Click
+    Private Sub TORDARELToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TORDARELNew_Menu.Click, TORDARELNew_Tool.Click, EasYlite200New_Menu.Click, EasYlite200New_Tool.Click
         If Common.MyMsgBox(Common.Info(ParaSet.info_Text.警告), Common.Info(ParaSet.info_Text.新建), MsgBoxStyle.Exclamation, -1, "") = DialogResult.OK Then
             系统工具TToolStripMenuItem.Visible = False
             Me.打印PToolStripMenuItem.Visible = False
@@ -667,9 +667,9 @@ Partial Public Class FrmMain
                 CommonPrj.Common.fr.Close()
             End If
 
-            InitValue(0) = "WWDMODEM-3G"
+            InitValue(0) = IIf(sender Is EasYlite200New_Menu Or sender Is EasYlite200New_Tool, "easYlite-200", "WWDMODEM-3G")
             Display_MenuTypeName(InitValue(0))
-            CurrentContr = New TORDAREL.TORDAREL(InitValue(0), True)
+            If InitValue(0) = "easYlite-200" Then CurrentContr = New easYlite_200.easYlite_200(InitValue(0), True) Else CurrentContr = New TORDAREL.TORDAREL(InitValue(0), True)
             CurrentContr.LoadTree(TreeView1)
             ComCheck()
             ToolStripTextBox4.Visible = False
@@ -680,9 +680,8 @@ Partial Public Class FrmMain
 
     End Sub
     ''' <summary>
-    ''' This handler serves both the easYgen-1700 and easYgen-700 menu and toolbar items. Both end
-    ''' with InitValue(0) set to "easYgen-1700", so the 700 items also start an easYgen-1700
-    ''' configuration.
+    ''' This handler serves both the easYgen-1700 and easYgen-700 menu and toolbar items; the item
+    ''' clicked picks the model.
     ''' </summary>
     Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles easYGen1700New_Menu.Click, easYgen1700New_Tool.Click, easYGen700New_Menu.Click, easYgen700New_Tool.Click
 
@@ -699,7 +698,7 @@ Partial Public Class FrmMain
             easYGen1700New_Menu.Checked = True
             easYgen1700New_Tool.Checked = True
             fr.Close()
-            InitValue(0) = "easYgen-1700"
+            InitValue(0) = IIf(sender Is easYGen700New_Menu Or sender Is easYgen700New_Tool, "easYgen-700", "easYgen-1700")
             ' The count is reset to 0 before the data arrays are set up again.
             PLC_Count = 0
             ' Prepares IndataConfig, which the CopyTo below writes into.

@@ -10,7 +10,7 @@ Partial Public Class FrmMain
 
 #Region "Declarations"
 
-    Private tempWarnfr As CommonPrj.FrmWarning
+    Private tempWarnfr As New CommonPrj.FrmWarning
 
     Friend WithEvents ToolStripLabel4 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripTextBox4 As System.Windows.Forms.ToolStripTextBox
@@ -45,9 +45,9 @@ Partial Public Class FrmMain
                 ' The controller object and tree are rebuilt only when the selected model changes.
                 ' Otherwise the existing CurrentContr and tree are reused. InitValue(0) is updated
                 ' first so that the constructors receive the new model name.
-                If InitValue.Item(0) <> Define.CurrentMonitorModuleName Then
-                    InitValue.Item(0) = Define.CurrentMonitorModuleName
-                    Call Display_MenuTypeName(InitValue.Item(0))
+                If InitValue(0) <> Define.CurrentMonitorModuleName Then
+                    InitValue(0) = Define.CurrentMonitorModuleName
+                    Call Display_MenuTypeName(InitValue(0))
                     Select Case Define.CurrentMonitorModuleName
                         Case "easYgen-600", "easYgen-1600"
                             ' These shared form, label and progress bar references are set before
@@ -55,25 +55,25 @@ Partial Public Class FrmMain
                             CommonPrj.Common.Frm_MDI = Me
                             CommonPrj.Common.TopLable = Me.Label1
                             CommonPrj.Common.ProgressBar = ToolStripProgressBar1
-                            Define.CurrentContr = New taldaRex.taldaRex(InitValue.Item(0), True)
+                            Define.CurrentContr = New taldaRex.taldaRex(InitValue(0), True)
                             Define.CurrentContr.LoadTree(Me.TreeView1)
                         Case "easYgen-400", "easYgen-1400"
                             CommonPrj.Common.Frm_MDI = Me
                             CommonPrj.Common.TopLable = Me.Label1
                             CommonPrj.Common.ProgressBar = ToolStripProgressBar1
-                            Define.CurrentContr = New easYgenX400.easYgenX400(InitValue.Item(0), True)
+                            Define.CurrentContr = New easYgenX400.easYgenX400(InitValue(0), True)
                             Define.CurrentContr.LoadTree(Me.TreeView1)
                         Case "WWDMODEM-3G"
                             CommonPrj.Common.Frm_MDI = Me
                             CommonPrj.Common.TopLable = Me.Label1
                             CommonPrj.Common.ProgressBar = ToolStripProgressBar1
-                            Define.CurrentContr = New TORDAREL.TORDAREL(InitValue.Item(0), True)
+                            Define.CurrentContr = New TORDAREL.TORDAREL(InitValue(0), True)
                             Define.CurrentContr.LoadTree(Me.TreeView1)
                         Case "easYlite-200"
                             CommonPrj.Common.Frm_MDI = Me
                             CommonPrj.Common.TopLable = Me.Label1
                             CommonPrj.Common.ProgressBar = ToolStripProgressBar1
-                            Define.CurrentContr = New easYlite_200.easYlite_200(InitValue.Item(0), True)
+                            Define.CurrentContr = New easYlite_200.easYlite_200(InitValue(0), True)
                             Define.CurrentContr.LoadTree(Me.TreeView1)
                         Case Else
                             MsgBox(Info(ParaSet.info_Text.请选择正确的控制器型号), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
@@ -104,28 +104,28 @@ Partial Public Class FrmMain
                 ' on to the warning dialog.
                 Select Case RealTimeData(170)
                     Case 800
-                        If Define.InitValue.Item(0) <> "easYgen-800" Then
+                        If Define.InitValue(0) <> "easYgen-800" Then
                             MsgBox(Info(ParaSet.info_Text.请选择正确的控制器型号), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
                             Exit Sub
                         End If
                     Case 1800
-                        If Define.InitValue.Item(0) <> "easYgen-1800" Then
+                        If Define.InitValue(0) <> "easYgen-1800" Then
                             MsgBox(Info(ParaSet.info_Text.请选择正确的控制器型号), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
                             Exit Sub
                         End If
                     Case 700
-                        If Define.InitValue.Item(0) <> "easYgen-700" Then
+                        If Define.InitValue(0) <> "easYgen-700" Then
                             MsgBox(Info(ParaSet.info_Text.请选择正确的控制器型号), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
                             Exit Sub
                         End If
                     Case 1700
-                        If Define.InitValue.Item(0) <> "easYgen-1700" Then
+                        If Define.InitValue(0) <> "easYgen-1700" Then
                             MsgBox(Info(ParaSet.info_Text.请选择正确的控制器型号), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
                             Exit Sub
                         End If
                 End Select
-                fw = New FrmWarning
-                fw.ShowDialog()
+                fw = New CommonPrj.FrmWarning
+                IfWriteConfig = fw.ShowDialog() = Windows.Forms.DialogResult.OK
                 ' The write continues only if IfWriteConfig is true after the warning dialog
                 ' closes. Only then are the write flags and WorkNum 6 set.
                 If Not IfWriteConfig Then Exit Sub
@@ -135,7 +135,7 @@ Partial Public Class FrmMain
             Case Else
                 ' For the other models, the only check is that the selected model equals the
                 ' monitored module name. RealTimeData is not consulted.
-                If InitValue.Item(0) <> Define.CurrentMonitorModuleName Then
+                If InitValue(0) <> Define.CurrentMonitorModuleName Then
                     MsgBox(Info(ParaSet.info_Text.请选择正确的控制器型号), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
                     Exit Sub
                 End If
@@ -179,10 +179,10 @@ Partial Public Class FrmMain
 
         ' The language code is stored as a string: "0" for simplified Chinese and "1" for English.
         ' The save and layout code compare it as a number.
-        InitValue.Item(1) = CStr(0)
+        InitValue(1) = CStr(0)
 
         CommonPrj.Common.Language = CommonPrj.Common._Language.zh_CN
-        Select Case InitValue.Item(0)
+        Select Case InitValue(0)
             Case "easYgen-800", "easYgen-1800", "easYgen-700", "easYgen-1700"
                 ' When LFlag is set, fr is closed before retranslating. Afterwards only the
                 ' calibration form is reopened under the current MDI parent.
@@ -195,7 +195,7 @@ Partial Public Class FrmMain
                     Call changeLanguage("zh-CN", Me)
                     If fr.Name = "Frm_Calibrate_VoltCurrent" Or fr.Name = "Frm_About" Then
                         If fr.Name = "Frm_Calibrate_VoltCurrent" Then
-                            If InitValue.Item(0) = "HGM9120" Then
+                            If InitValue(0) = "HGM9120" Then
                                 fr = Frm_Calibrate_VoltCurrent_9120
                             Else
                                 fr = FrmWW_Calibrate_VoltCurrent
@@ -228,7 +228,7 @@ Partial Public Class FrmMain
         End Select
 
         ' InitValue(1) was just set to 0, so IpAddr1 is placed at 360.
-        If (CDbl(InitValue.Item(1)) = 0) Or (CDbl(InitValue.Item(1)) = 2) Then
+        If (CDbl(InitValue(1)) = 0) Or (CDbl(InitValue(1)) = 2) Then
             IpAddr1.Left = 360
         Else
             IpAddr1.Left = 560
@@ -260,12 +260,12 @@ Partial Public Class FrmMain
 
             ' This code is set before any retranslation, so the Finally block below sees "1" even
             ' if retranslation throws.
-            InitValue.Item(1) = CStr(1)
+            InitValue(1) = CStr(1)
 
             CommonPrj.Common.Language = CommonPrj.Common._Language.en_US
 
 
-            Select Case InitValue.Item(0)
+            Select Case InitValue(0)
                 Case "easYgen-800", "easYgen-1800", "easYgen-700", "easYgen-1700"
                     If Not LFlag Then
                         Call TreeLanguage()
@@ -276,7 +276,7 @@ Partial Public Class FrmMain
                         Call changeLanguage("en-US", Me)
                         If fr.Name = "Frm_Calibrate_VoltCurrent" Or fr.Name = "Frm_About" Then
                             If fr.Name = "Frm_Calibrate_VoltCurrent" Then
-                                If InitValue.Item(0) = "HGM9120" Then
+                                If InitValue(0) = "HGM9120" Then
                                     fr = Frm_Calibrate_VoltCurrent_9120
                                 Else
                                     fr = FrmWW_Calibrate_VoltCurrent
@@ -310,7 +310,7 @@ Partial Public Class FrmMain
         Finally
             ' The Finally block runs even after an error, so IpAddr1 is always repositioned, to
             ' 400 for English. SetIpAddrLan is always called.
-            If (CDbl(InitValue.Item(1)) = 0) Or (CDbl(InitValue.Item(1)) = 2) Then
+            If (CDbl(InitValue(1)) = 0) Or (CDbl(InitValue(1)) = 2) Then
                 IpAddr1.Left = 360
             Else
                 IpAddr1.Left = 400
@@ -398,130 +398,130 @@ Partial Public Class FrmMain
                 ' so 311 to 319 never appear. Changing the +9 or a block start would duplicate or
                 ' drop lines.
                 If lLoop >= 310 And lLoop < 320 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.传感器1字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.传感器1字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 361 And lLoop < 371 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.传感器2字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.传感器2字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 404 And lLoop < 414 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.传感器3字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.传感器3字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 451 And lLoop < 461 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.传感器4字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.传感器4字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 494 And lLoop < 504 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.传感器5字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.传感器5字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 509 And lLoop < 519 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.开关量输入口1显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.开关量输入口1显示字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 524 And lLoop < 534 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.开关量输入口2显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.开关量输入口2显示字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 539 And lLoop < 549 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.开关量输入口3显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.开关量输入口3显示字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 554 And lLoop < 564 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.开关量输入口4显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.开关量输入口4显示字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 569 And lLoop < 579 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.开关量输入口5显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.开关量输入口5显示字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 584 And lLoop < 594 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.开关量输入口6显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.开关量输入口6显示字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 599 And lLoop < 609 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.开关量输入口7显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.开关量输入口7显示字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 614 And lLoop < 624 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.开关量输入口8显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.开关量输入口8显示字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 629 And lLoop < 639 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.开关量输入口9显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.开关量输入口9显示字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 644 And lLoop < 654 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.开关量输入口10显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.开关量输入口10显示字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 659 And lLoop < 669 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.开关量输入口11显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.开关量输入口11显示字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop >= 674 And lLoop < 684 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.开关量输入口12显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.开关量输入口12显示字符串 & vbCrLf)
                     lLoop = lLoop + 9
                 ElseIf lLoop = 1322 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口1显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口1显示字符串 & vbCrLf)
                 ElseIf lLoop = 1337 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口2显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口2显示字符串 & vbCrLf)
                 ElseIf lLoop = 1352 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口3显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口3显示字符串 & vbCrLf)
                 ElseIf lLoop = 1367 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口4显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口4显示字符串 & vbCrLf)
                 ElseIf lLoop = 1382 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口5显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口5显示字符串 & vbCrLf)
                 ElseIf lLoop = 1397 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口6显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口6显示字符串 & vbCrLf)
                 ElseIf lLoop = 1412 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口7显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口7显示字符串 & vbCrLf)
                 ElseIf lLoop = 1427 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口8显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口8显示字符串 & vbCrLf)
                 ElseIf lLoop = 1442 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口9显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口9显示字符串 & vbCrLf)
                 ElseIf lLoop = 1457 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口10显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口10显示字符串 & vbCrLf)
                 ElseIf lLoop = 1472 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口11显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口11显示字符串 & vbCrLf)
                 ElseIf lLoop = 1487 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口12显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口12显示字符串 & vbCrLf)
                 ElseIf lLoop = 1502 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口13显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口13显示字符串 & vbCrLf)
                 ElseIf lLoop = 1517 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口14显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口14显示字符串 & vbCrLf)
                 ElseIf lLoop = 1532 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口15显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口15显示字符串 & vbCrLf)
                 ElseIf lLoop = 1547 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展输入口16显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展输入口16显示字符串 & vbCrLf)
                 ElseIf lLoop = 1632 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器15显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器15显示字符串 & vbCrLf)
                 ElseIf lLoop = 1675 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器16显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器16显示字符串 & vbCrLf)
                 ElseIf lLoop = 1718 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器17显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器17显示字符串 & vbCrLf)
                 ElseIf lLoop = 1761 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器18显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器18显示字符串 & vbCrLf)
                 ElseIf lLoop = 1804 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器19显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器19显示字符串 & vbCrLf)
                 ElseIf lLoop = 1847 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器20显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器20显示字符串 & vbCrLf)
                 ElseIf lLoop = 1890 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器21显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器21显示字符串 & vbCrLf)
                 ElseIf lLoop = 1933 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器22显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器22显示字符串 & vbCrLf)
                 ElseIf lLoop = 1976 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器23显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器23显示字符串 & vbCrLf)
                 ElseIf lLoop = 2019 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器24显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块1可编程传感器24显示字符串 & vbCrLf)
                 ElseIf lLoop = 2070 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器15显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器15显示字符串 & vbCrLf)
                 ElseIf lLoop = 2113 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器16显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器16显示字符串 & vbCrLf)
                 ElseIf lLoop = 2156 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器17显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器17显示字符串 & vbCrLf)
                 ElseIf lLoop = 2199 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器18显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器18显示字符串 & vbCrLf)
                 ElseIf lLoop = 2242 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器19显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器19显示字符串 & vbCrLf)
                 ElseIf lLoop = 2285 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器20显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器20显示字符串 & vbCrLf)
                 ElseIf lLoop = 2328 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器21显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器21显示字符串 & vbCrLf)
                 ElseIf lLoop = 2371 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器22显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器22显示字符串 & vbCrLf)
                 ElseIf lLoop = 2414 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器23显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器23显示字符串 & vbCrLf)
                 ElseIf lLoop = 2457 Then
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器24显示字符串 & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & Define.Config_string.扩展AIN24模块2可编程传感器24显示字符串 & vbCrLf)
                 Else
-                    Print1(FileNum, GetName.Item(lLoop) & "=" & IndataConfig(lLoop) & vbCrLf)
+                    Print1(FileNum, GetName(lLoop) & "=" & IndataConfig(lLoop) & vbCrLf)
                 End If
             Next
             ' The whole file is written in one call from the buffer, after every line has been

@@ -117,4 +117,110 @@ Partial Public Class FrmMain
         End Select
     End Sub
 
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        ' Closing runs FrmMain_FormClosing, which saves the settings and asks before ending.
+        Me.Close()
+    End Sub
+
+    Private Sub ToolStripMenuItem2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+        Select Case InitValue(0)
+            ' Only these two models export, as only they show this menu item.
+            Case "easYgen-1400", "easYgen-400"
+                CurrentContr.ExportConfig()
+        End Select
+    End Sub
+
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click, OpenToolStripButton.Click
+        Dim OpenFileDialog1 As New OpenFileDialog
+        Dim Opened As Boolean
+        With OpenFileDialog1
+            .FileName = ""
+            .Filter = "config.wsct|*.wsct"
+            If .ShowDialog = DialogResult.OK Then
+                ' The same split as saving: the models SaveFile writes are read back by OpenFile.
+                Select Case InitValue(0)
+                    Case "HGM9120", "HGM9210", "HGM9220", "HGM9310", "HGM9320", "easYgen-800", "easYgen-1800", "easYgen-700", "easYgen-1700", "HGM9410", "HGM9420", "HGM9510", "HGM9520", "HGM9560", "HGM9580", "HGM9610", "HGM9620", "HGM9530", "HGM9540"
+                        Opened = OpenFile(.FileName)
+                    Case Else
+                        Opened = CurrentContr.LoadFile(.FileName)
+                End Select
+                If Opened Then
+                    ' As after Save As, a later Save writes to this file.
+                    ToolStripLabel4.Text = IIf(InitValue(1) = 1, "Config File:", "配置文件：")
+                    ToolStripLabel4.Visible = True
+                    ToolStripTextBox4.Text = .FileName
+                    ToolStripTextBox4.Visible = True
+                Else
+                    MsgBox(Info(ParaSet.info_Text.错误), MsgBoxStyle.OkOnly)
+                End If
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Reads back a .wsct that SaveFile wrote: the version, model and password-flag lines, then one
+    ''' "name=value" line per index in SaveFile's order. A label line goes back into Config_string;
+    ''' below index 1000 it stands for its index and the nine after it, which SaveFile skips. Every
+    ''' other value goes into IndataConfig. Only the 800/700 family is accepted; a file of another
+    ''' model switches the program to it as Options → Module does.
+    ''' </summary>
+    Private Function OpenFile(ByVal FileName As String) As Boolean
+        Dim Lines() As String
+        Dim Labels As Object = Config_string
+        Dim Model As String
+        Dim Value As String
+        Dim lLoop As Integer = 0
+        Try
+            Lines = IO.File.ReadAllLines(FileName, System.Text.Encoding.Default)
+            Model = Mid(Lines(1), InStr(Lines(1), "=") + 1)
+            Select Case Model
+                Case "easYgen-800", "easYgen-1800", "easYgen-700", "easYgen-1700"
+                Case Else
+                    Return False
+            End Select
+            IFWriteContrPassword = CBool(Mid(Lines(2), InStr(Lines(2), "=") + 1))
+            For n As Integer = 3 To Lines.Length - 1
+                Value = Mid(Lines(n), InStr(Lines(n), "=") + 1)
+                If LabelName(lLoop) = "" Then
+                    IndataConfig(lLoop) = CUShort(Value)
+                    lLoop += 1
+                Else
+                    GetType(_Config_string).GetField(LabelName(lLoop)).SetValue(Labels, Value)
+                    lLoop += IIf(lLoop < 1000, 10, 1)
+                End If
+            Next
+            Config_string = CType(Labels, _Config_string)
+            Config_string.GSM站点信息 = GSM.ReadValueDes(40)
+            ' The open page shows the values read, so closing it later keeps them.
+            ReadWriteFlag = True
+            fr.Enabled = False
+            fr.Enabled = True
+            If Model <> InitValue(0) Then
+                模块MToolStripMenuItem.DropDownItems.Find(Replace(Model, "-", "") & "MenuItem", True)(0).PerformClick()
+            End If
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The Config_string field SaveFile writes at this index, or "" where it writes IndataConfig.
+    ''' </summary>
+    Private Function LabelName(ByVal Index As Integer) As String
+        Select Case Index
+            Case 310, 361, 404, 451, 494
+                Return "传感器" & (Array.IndexOf(New Integer() {310, 361, 404, 451, 494}, Index) + 1) & "字符串"
+            Case 509 To 674
+                If (Index - 509) Mod 15 = 0 Then Return "开关量输入口" & ((Index - 509) \ 15 + 1) & "显示字符串"
+            Case 1322 To 1547
+                If (Index - 1322) Mod 15 = 0 Then Return "扩展输入口" & ((Index - 1322) \ 15 + 1) & "显示字符串"
+            Case 1632 To 2019
+                If (Index - 1632) Mod 43 = 0 Then Return "扩展AIN24模块1可编程传感器" & ((Index - 1632) \ 43 + 15) & "显示字符串"
+            Case 2070 To 2457
+                If (Index - 2070) Mod 43 = 0 Then Return "扩展AIN24模块2可编程传感器" & ((Index - 2070) \ 43 + 15) & "显示字符串"
+        End Select
+        Return ""
+    End Function
+
 End Class

@@ -233,9 +233,9 @@ Partial Public Class FrmMain
     End Sub
     Private Sub Splitter1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Splitter1.Paint
     End Sub
-    Private Sub FrmMain_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmMain_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MouseEnter
     End Sub
-    Private Sub FrmMain_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmMain_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
     End Sub
     Private TreeFix As Boolean
     Private Sub Splitter1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Splitter1.MouseEnter

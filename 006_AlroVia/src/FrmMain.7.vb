@@ -2,7 +2,6 @@ Imports TeeChart
 Imports TeeChart.Styles
 Imports System.IO.Ports
 Imports CommonFun
-Imports Interop.TORDAREL
 Imports System.Threading
 
 Partial Public Class FrmMain

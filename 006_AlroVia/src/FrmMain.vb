@@ -24,7 +24,7 @@ Partial Public Class FrmMain
     Friend WithEvents ToolStripTextBox3 As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents ToolStripSplitButton1 As System.Windows.Forms.ToolStripComboBox
 
-    Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Settings are saved before the prompt, so they are kept even when the user cancels
         ' closing.
         Common.SaveConfig()
@@ -38,7 +38,7 @@ Partial Public Class FrmMain
             e.Cancel = True
         End If
     End Sub
-    Private Sub FrmMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub FrmMain_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Delete and Backspace act only while the PLC form is the active one. They remove
         ' whichever condition node and output node are currently selected.
         If fr IsNot Frm_PLC Then
@@ -55,7 +55,7 @@ Partial Public Class FrmMain
             End If
         End If
     End Sub
-    Private Sub FrmMain_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FrmMain_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If InitValue(0) = "WWDMODEM-3G" Or InitValue(0) = "easYlite-200" Then Exit Sub
         ' Character 10 followed by character 26 (Ctrl+J, then Ctrl+Z) toggles the calibration
         ' menu. Any other key clears the sequence.
@@ -111,7 +111,7 @@ Partial Public Class FrmMain
             KeyName = ""
         End If
     End Sub
-    Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         BuildID = "1"
         Dim _SoftVersion As System.Version = New System.Version(System.Windows.Forms.Application.ProductVersion)
         Soft_Version = _SoftVersion.Major & "." & _SoftVersion.Minor & "." & _SoftVersion.Build
@@ -527,6 +527,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ContentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContentsToolStripMenuItem.Click
+        OpenHelp()
     End Sub
     ''' <summary>
     ''' Traditional Chinese shares the Simplified Chinese help file. Every other language gets the

@@ -33,7 +33,7 @@ Partial Public Class FrmWW_Sensor1_3
     Friend WithEvents Label82 As System.Windows.Forms.Label
     Friend WithEvents Label83 As System.Windows.Forms.Label
 
-    Private Sub Frm_Sensor1_3_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Sensor1_3_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' This one handler runs in both directions. When Define.ReadWriteFlag is True the controls
         ' are reloaded from the config buffer; otherwise the current control values are written
         ' back.
@@ -55,11 +55,11 @@ Partial Public Class FrmWW_Sensor1_3
         End If
     End Sub
 
-    Private Sub Frm_Sensor1_3_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Frm_Sensor1_3_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         WriteValue()
     End Sub
 
-    Private Sub Frm_Sensor1_3_FormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_Sensor1_3_FormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' InitForm must run before ReadValue, because ReadValue sets SelectedIndex on combo boxes
         ' that InitForm fills.
         InitForm()
@@ -329,5 +329,57 @@ Partial Public Class FrmWW_Sensor1_3
         Panel10.Enabled = CheckBox7.Checked
     End Sub
 
+
+    ''' <summary>
+    ''' The heating and cooling controls belong to a temperature sensor and the fuel-pump control to
+    ''' a level sensor; type 4 takes the kind of its input (1 temperature, 2 pressure, 3 level).
+    ''' </summary>
+    Private Sub SetView()
+        Dim kind As Integer = ComboBox1.SelectedIndex
+        If kind = 4 Then kind = Define.AnalogInputNum
+        CheckBox6.Visible = (kind = 1)
+        Panel7.Visible = (kind = 1)
+        CheckBox5.Visible = (kind = 1)
+        Panel8.Visible = (kind = 1)
+        GroupBox2.Visible = (kind = 3)
+    End Sub
+
+    Private Sub CheckBox6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox6.CheckedChanged
+        Panel7.Enabled = CheckBox6.Checked
+    End Sub
+
+    Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.CheckedChanged
+        Panel10.Enabled = CheckBox7.Checked
+    End Sub
+
+    Private Sub TrackBar10_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar10.Scroll, TrackBar10.ValueChanged
+        Label64.Text = CStr(TrackBar10.Value) + " °C (" + Format(32 + TrackBar10.Value * 1.8, "###") + " °F)"
+    End Sub
+
+    Private Sub TrackBar9_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar9.Scroll, TrackBar9.ValueChanged
+        Label60.Text = CStr(TrackBar9.Value) + " °C (" + Format(32 + TrackBar9.Value * 1.8, "###") + " °F)"
+    End Sub
+
+    ''' <summary>Each track bar and its number box set each other; an unchanged Value raises no event.</summary>
+    Private Sub TrackBar19_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar19.Scroll, TrackBar19.ValueChanged
+        NumericUpDown19.Value = TrackBar19.Value
+        Label75.Text = CStr(TrackBar19.Value) + " %"
+    End Sub
+
+    Private Sub TrackBar18_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar18.Scroll, TrackBar18.ValueChanged
+        NumericUpDown18.Value = TrackBar18.Value
+        Label71.Text = CStr(TrackBar18.Value) + " %"
+    End Sub
+
+    Private Sub TrackBar17_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar17.Scroll, TrackBar17.ValueChanged
+        NumericUpDown17.Value = TrackBar17.Value
+        Label73.Text = DisTime(TrackBar17.Value, 1)
+    End Sub
+
+    Private Sub NumericUpDown_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown17.ValueChanged, NumericUpDown18.ValueChanged, NumericUpDown19.ValueChanged
+        TrackBar17.Value = NumericUpDown17.Value
+        TrackBar18.Value = NumericUpDown18.Value
+        TrackBar19.Value = NumericUpDown19.Value
+    End Sub
 
 End Class

@@ -281,7 +281,7 @@ Partial Public Class easYgenX700
                 Str(count) = "------------Generator ------------"
             End If
             count = count + 1
-            Str(count) = GetName(77) + " = " + CH_EN_TW(IndataConfig(77), ParaSet.MainsType_C, ParaSet.MainsType_TW, ParaSet.MainsType_E)
+            Str(count) = GetName(77) + " = " + CH_EN_TW(IndataConfig(77), ParaSet.MainsType_C, ParaSet.MainsType_E, ParaSet.MainsType_TW)
             count = count + 1
             Str(count) = GetName(78) + " = " + CStr(IndataConfig(78))
             count = count + 1
@@ -936,7 +936,7 @@ Partial Public Class easYgenX700
             count = count + 1
             Str(count) = GetName(871) + " = " + CH_EN_TW(IndataConfig(871), ParaSet.MainsType_C, ParaSet.MainsType_E, ParaSet.MainsType_TW)
             count = count + 1
-            Str(count) = GetName(872) + " = " + CH_EN_TW(IndataConfig(872), ParaSet.MainsType_C, ParaSet.MainState_E, ParaSet.MainsType_TW)
+            Str(count) = GetName(872) + " = " + CH_EN_TW(IndataConfig(872), ParaSet.MainsType_C, ParaSet.MainsType_E, ParaSet.MainsType_TW)
             count = count + 1
             Str(count) = GetName(873) + " = " + CStr(IndataConfig(873))
             count = count + 1
@@ -960,7 +960,7 @@ Partial Public Class easYgenX700
             count = count + 1
             Str(count) = GetName(881) + " = " + CH_EN_TW(IndataConfig(881), ParaSet.MainsType_C, ParaSet.MainsType_E, ParaSet.MainsType_TW)
             count = count + 1
-            Str(count) = GetName(882) + " = " + CH_EN_TW(IndataConfig(882), ParaSet.MainsType_C, ParaSet.MainState_E, ParaSet.MainsType_TW)
+            Str(count) = GetName(882) + " = " + CH_EN_TW(IndataConfig(882), ParaSet.MainsType_C, ParaSet.MainsType_E, ParaSet.MainsType_TW)
             count = count + 1
             Str(count) = GetName(883) + " = " + CStr(IndataConfig(883))
             count = count + 1
@@ -983,7 +983,7 @@ Partial Public Class easYgenX700
             count = count + 1
             Str(count) = GetName(891) + " = " + CH_EN_TW(IndataConfig(891), ParaSet.MainsType_C, ParaSet.MainsType_E, ParaSet.MainsType_TW)
             count = count + 1
-            Str(count) = GetName(892) + " = " + CH_EN_TW(IndataConfig(892), ParaSet.MainsType_C, ParaSet.MainState_E, ParaSet.MainsType_TW)
+            Str(count) = GetName(892) + " = " + CH_EN_TW(IndataConfig(892), ParaSet.MainsType_C, ParaSet.MainsType_E, ParaSet.MainsType_TW)
             count = count + 1
             Str(count) = GetName(893) + " = " + CStr(IndataConfig(893))
             count = count + 1
@@ -1017,47 +1017,47 @@ Partial Public Class easYgenX700
             count = count + 1
             Str(count) = GetName(1258) + " = " + CStr(IndataConfig(1258))
             count = count + 1
-            Str(count) = GetName(1259) + " = " + CH_EN_TW(IndataConfig(1259), ParaSet.Action_WH_C, ParaSet.Action_WH_TW, ParaSet.Action_WH_E)
+            Str(count) = GetName(1259) + " = " + CH_EN_TW(IndataConfig(1259), ParaSet.Action_WH_C, ParaSet.Action_WH_E, ParaSet.Action_WH_TW)
             count = count + 1
             Str(count) = GetName(1260) + " = " + CStr(IndataConfig(1260))
             count = count + 1
-            Str(count) = GetName(1261) + " = " + CH_EN_TW(IndataConfig(1261), ParaSet.Action_WH_C, ParaSet.Action_WH_TW, ParaSet.Action_WH_E)
+            Str(count) = GetName(1261) + " = " + CH_EN_TW(IndataConfig(1261), ParaSet.Action_WH_C, ParaSet.Action_WH_E, ParaSet.Action_WH_TW)
             count = count + 1
             Str(count) = GetName(1263) + " = " + EnableLanguage(IndataConfig(1263))
             count = count + 1
             Str(count) = ""
             count = count + 1
             '============================================
-            Str(count) = GetName(1275) + " = " + EnableLanguage(IndataConfig(1255))
+            Str(count) = GetName(1275) + " = " + EnableLanguage(IndataConfig(1275))
             count = count + 1
-            Str(count) = GetName(1276) + " = " + CStr(IndataConfig(1256))
+            Str(count) = GetName(1276) + " = " + CStr(IndataConfig(1276))
             count = count + 1
-            Str(count) = GetName(1278) + " = " + CStr(IndataConfig(1258))
+            Str(count) = GetName(1278) + " = " + CStr(IndataConfig(1278))
             count = count + 1
-            Str(count) = GetName(1279) + " = " + CH_EN_TW(IndataConfig(1259), ParaSet.Action_WH_C, ParaSet.Action_WH_TW, ParaSet.Action_WH_E)
+            Str(count) = GetName(1279) + " = " + CH_EN_TW(IndataConfig(1279), ParaSet.Action_WH_C, ParaSet.Action_WH_E, ParaSet.Action_WH_TW)
             count = count + 1
-            Str(count) = GetName(1280) + " = " + CStr(IndataConfig(1260))
+            Str(count) = GetName(1280) + " = " + CStr(IndataConfig(1280))
             count = count + 1
-            Str(count) = GetName(1281) + " = " + CH_EN_TW(IndataConfig(1261), ParaSet.Action_WH_C, ParaSet.Action_WH_TW, ParaSet.Action_WH_E)
+            Str(count) = GetName(1281) + " = " + CH_EN_TW(IndataConfig(1281), ParaSet.Action_WH_C, ParaSet.Action_WH_E, ParaSet.Action_WH_TW)
             count = count + 1
-            Str(count) = GetName(1283) + " = " + EnableLanguage(IndataConfig(1263))
+            Str(count) = GetName(1283) + " = " + EnableLanguage(IndataConfig(1283))
             count = count + 1
             Str(count) = ""
             count = count + 1
             '============================================
-            Str(count) = GetName(1295) + " = " + EnableLanguage(IndataConfig(1255))
+            Str(count) = GetName(1295) + " = " + EnableLanguage(IndataConfig(1295))
             count = count + 1
-            Str(count) = GetName(1296) + " = " + CStr(IndataConfig(1256))
+            Str(count) = GetName(1296) + " = " + CStr(IndataConfig(1296))
             count = count + 1
-            Str(count) = GetName(1298) + " = " + CStr(IndataConfig(1258))
+            Str(count) = GetName(1298) + " = " + CStr(IndataConfig(1298))
             count = count + 1
-            Str(count) = GetName(1299) + " = " + CH_EN_TW(IndataConfig(1259), ParaSet.Action_WH_C, ParaSet.Action_WH_E, ParaSet.Action_WH_TW)
+            Str(count) = GetName(1299) + " = " + CH_EN_TW(IndataConfig(1299), ParaSet.Action_WH_C, ParaSet.Action_WH_E, ParaSet.Action_WH_TW)
             count = count + 1
-            Str(count) = GetName(1300) + " = " + CStr(IndataConfig(1260))
+            Str(count) = GetName(1300) + " = " + CStr(IndataConfig(1300))
             count = count + 1
-            Str(count) = GetName(1301) + " = " + CH_EN_TW(IndataConfig(1261), ParaSet.Action_WH_C, ParaSet.Action_WH_E, ParaSet.Action_WH_TW)
+            Str(count) = GetName(1301) + " = " + CH_EN_TW(IndataConfig(1301), ParaSet.Action_WH_C, ParaSet.Action_WH_E, ParaSet.Action_WH_TW)
             count = count + 1
-            Str(count) = GetName(1303) + " = " + EnableLanguage(IndataConfig(1263))
+            Str(count) = GetName(1303) + " = " + EnableLanguage(IndataConfig(1303))
 
             ' Slots that were never assigned stay Nothing and are dropped here. Slots set to ""
             ' are kept and print as blank separator lines. So an unmatched Select Case value or a

@@ -281,7 +281,7 @@ Partial Public Class easYgenX800
                 PrintGj(i) = "------------Generator ------------"
             End If
             i = i + 1
-            PrintGj(i) = GetName(77) & " = " & CH_EN_TW(IndataConfig(77), MainsType_C, MainsType_TW, MainsType_E)
+            PrintGj(i) = GetName(77) & " = " & CH_EN_TW(IndataConfig(77), MainsType_C, MainsType_E, MainsType_TW)
             i = i + 1
             PrintGj(i) = GetName(78) & " = " & CStr(IndataConfig(78))
             i = i + 1
@@ -993,7 +993,7 @@ Partial Public Class easYgenX800
             i = i + 1
             PrintGj(i) = GetName(871) & " = " & CH_EN_TW(IndataConfig(871), MainsType_C, MainsType_E, MainsType_TW)
             i = i + 1
-            PrintGj(i) = GetName(872) & " = " & CH_EN_TW(IndataConfig(872), MainsType_C, MainState_E, MainsType_TW)
+            PrintGj(i) = GetName(872) & " = " & CH_EN_TW(IndataConfig(872), MainsType_C, MainsType_E, MainsType_TW)
 
             i = i + 1
             PrintGj(i) = GetName(873) & " = " & CStr(IndataConfig(873))
@@ -1021,7 +1021,7 @@ Partial Public Class easYgenX800
             i = i + 1
             PrintGj(i) = GetName(881) & " = " & CH_EN_TW(IndataConfig(881), MainsType_C, MainsType_E, MainsType_TW)
             i = i + 1
-            PrintGj(i) = GetName(882) & " = " & CH_EN_TW(IndataConfig(882), MainsType_C, MainState_E, MainsType_TW)
+            PrintGj(i) = GetName(882) & " = " & CH_EN_TW(IndataConfig(882), MainsType_C, MainsType_E, MainsType_TW)
             i = i + 1
             PrintGj(i) = GetName(883) & " = " & CStr(IndataConfig(883))
             i = i + 1
@@ -1046,7 +1046,7 @@ Partial Public Class easYgenX800
             i = i + 1
             PrintGj(i) = GetName(891) & " = " & CH_EN_TW(IndataConfig(891), MainsType_C, MainsType_E, MainsType_TW)
             i = i + 1
-            PrintGj(i) = GetName(892) & " = " & CH_EN_TW(IndataConfig(892), MainsType_C, MainState_E, MainsType_TW)
+            PrintGj(i) = GetName(892) & " = " & CH_EN_TW(IndataConfig(892), MainsType_C, MainsType_E, MainsType_TW)
             i = i + 1
             PrintGj(i) = GetName(893) & " = " & CStr(IndataConfig(893))
             i = i + 1
@@ -1085,54 +1085,54 @@ Partial Public Class easYgenX800
             i = i + 1
             PrintGj(i) = GetName(1258) & " = " & CStr(IndataConfig(1258))
             i = i + 1
-            PrintGj(i) = GetName(1259) & " = " & CH_EN_TW(IndataConfig(1259), Action_WH_C, Action_WH_TW, Action_WH_E)
+            PrintGj(i) = GetName(1259) & " = " & CH_EN_TW(IndataConfig(1259), Action_WH_C, Action_WH_E, Action_WH_TW)
 
             i = i + 1
             PrintGj(i) = GetName(1260) & " = " & CStr(IndataConfig(1260))
             i = i + 1
-            PrintGj(i) = GetName(1261) & " = " & CH_EN_TW(IndataConfig(1261), Action_WH_C, Action_WH_TW, Action_WH_E)
+            PrintGj(i) = GetName(1261) & " = " & CH_EN_TW(IndataConfig(1261), Action_WH_C, Action_WH_E, Action_WH_TW)
 
             i = i + 1
             PrintGj(i) = GetName(1263) & " = " & EnableLanguage(IndataConfig(1263))
             i = i + 1
             PrintGj(i) = ""
             i = i + 1
-            PrintGj(i) = GetName(1275) & " = " & EnableLanguage(IndataConfig(1255))
+            PrintGj(i) = GetName(1275) & " = " & EnableLanguage(IndataConfig(1275))
 
             i = i + 1
-            PrintGj(i) = GetName(1276) & " = " & CStr(IndataConfig(1256))
+            PrintGj(i) = GetName(1276) & " = " & CStr(IndataConfig(1276))
             i = i + 1
-            PrintGj(i) = GetName(1278) & " = " & CStr(IndataConfig(1258))
+            PrintGj(i) = GetName(1278) & " = " & CStr(IndataConfig(1278))
             i = i + 1
-            PrintGj(i) = GetName(1279) & " = " & CH_EN_TW(IndataConfig(1259), Action_WH_C, Action_WH_TW, Action_WH_E)
+            PrintGj(i) = GetName(1279) & " = " & CH_EN_TW(IndataConfig(1279), Action_WH_C, Action_WH_E, Action_WH_TW)
 
             i = i + 1
-            PrintGj(i) = GetName(1280) & " = " & CStr(IndataConfig(1260))
+            PrintGj(i) = GetName(1280) & " = " & CStr(IndataConfig(1280))
             i = i + 1
-            PrintGj(i) = GetName(1281) & " = " & CH_EN_TW(IndataConfig(1261), Action_WH_C, Action_WH_TW, Action_WH_E)
+            PrintGj(i) = GetName(1281) & " = " & CH_EN_TW(IndataConfig(1281), Action_WH_C, Action_WH_E, Action_WH_TW)
 
             i = i + 1
-            PrintGj(i) = GetName(1283) & " = " & EnableLanguage(IndataConfig(1263))
+            PrintGj(i) = GetName(1283) & " = " & EnableLanguage(IndataConfig(1283))
 
             i = i + 1
             PrintGj(i) = ""
             i = i + 1
-            PrintGj(i) = GetName(1295) & " = " & EnableLanguage(IndataConfig(1255))
+            PrintGj(i) = GetName(1295) & " = " & EnableLanguage(IndataConfig(1295))
 
             i = i + 1
-            PrintGj(i) = GetName(1296) & " = " & CStr(IndataConfig(1256))
+            PrintGj(i) = GetName(1296) & " = " & CStr(IndataConfig(1296))
             i = i + 1
-            PrintGj(i) = GetName(1298) & " = " & CStr(IndataConfig(1258))
+            PrintGj(i) = GetName(1298) & " = " & CStr(IndataConfig(1298))
             i = i + 1
-            PrintGj(i) = GetName(1299) & " = " & CH_EN_TW(IndataConfig(1259), Action_WH_C, Action_WH_E, Action_WH_TW)
+            PrintGj(i) = GetName(1299) & " = " & CH_EN_TW(IndataConfig(1299), Action_WH_C, Action_WH_E, Action_WH_TW)
 
             i = i + 1
-            PrintGj(i) = GetName(1300) & " = " & CStr(IndataConfig(1260))
+            PrintGj(i) = GetName(1300) & " = " & CStr(IndataConfig(1300))
             i = i + 1
-            PrintGj(i) = GetName(1301) & " = " & CH_EN_TW(IndataConfig(1261), Action_WH_C, Action_WH_E, Action_WH_TW)
+            PrintGj(i) = GetName(1301) & " = " & CH_EN_TW(IndataConfig(1301), Action_WH_C, Action_WH_E, Action_WH_TW)
 
             i = i + 1
-            PrintGj(i) = GetName(1303) & " = " & EnableLanguage(IndataConfig(1263))
+            PrintGj(i) = GetName(1303) & " = " & EnableLanguage(IndataConfig(1303))
 
             'print
             For n = 0 To PrintGj.GetUpperBound(0)

@@ -153,7 +153,7 @@ Partial Public Class easYgenX800
         ' The message appears only for real printer output that was not cancelled, never after a
         ' preview.
         If (ev.PrintAction = System.Drawing.Printing.PrintAction.PrintToPrinter AndAlso Not ev.Cancel) Then
-            MsgBox(CommonPrj.Common.Info(info_Text.打印完毕), vbInformation, CommonPrj.Common.Info(info_Text.提示))
+            MsgBox(Info(info_Text.打印完毕), vbInformation, Info(info_Text.提示))
         End If
     End Sub
 

@@ -1,0 +1,54 @@
+Imports CommonPrj.Common
+
+Public Class FrmWW_Battery_voltage
+    Private Sub Frm_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        ' On re-enable ReadValueFlag picks the direction: reload from the tables or store into them.
+        If Me.Enabled Then
+            If ReadValueFlag Then ReadValue() Else WriteValue()
+        End If
+    End Sub
+
+    Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        WriteValue()
+    End Sub
+
+    Private Sub Frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        AddComboItem(ComboBox1, Sensor_Action_C, Sensor_Action_TW, Sensor_Action_E)
+        AddComboItem(ComboBox2, Sensor_Action_C, Sensor_Action_TW, Sensor_Action_E)
+        Linguister()
+        ReadValue()
+    End Sub
+
+    Private Sub ReadValue()
+        Try
+            EditConfig_1.CValue = BigConfig_1000.ConfigList(40).IndataValue
+            ComboBox1.SelectedIndex = BigConfig_5000.ConfigList(17).IndataValue
+            EditConfig_2.CValue = BigConfig_1000.ConfigList(41).IndataValue
+            ComboBox2.SelectedIndex = BigConfig_5000.ConfigList(18).IndataValue
+        Catch ex As Exception
+            MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
+        End Try
+    End Sub
+
+    Private Sub WriteValue()
+        Try
+            BigConfig_1000.ConfigList(40).IndataValue = CUShort(EditConfig_1.CValue)
+            BigConfig_5000.ConfigList(17).IndataValue = CUShort(ComboBox1.SelectedIndex)
+            BigConfig_1000.ConfigList(41).IndataValue = CUShort(EditConfig_2.CValue)
+            BigConfig_5000.ConfigList(18).IndataValue = CUShort(ComboBox2.SelectedIndex)
+        Catch ex As Exception
+            MsgBox(Me.Text & " - WriteValue() Error!", MsgBoxStyle.Information, "提示")
+        End Try
+    End Sub
+
+    ''' <summary>The value names are those InitPrintStr gives the entries in the current language.</summary>
+    Public Sub Linguister()
+        InitPrintStr()
+        GroupBox1.Text = GetLanString("电池过压", "電池過壓", "Battery overvoltage")
+        EditConfig_1.CName = BigConfig_1000.ConfigList(40).Name
+        Label1.Text = BigConfig_5000.ConfigList(17).Name
+        GroupBox2.Text = GetLanString("电池欠压", "電池欠壓", "Battery undervoltage")
+        EditConfig_2.CName = BigConfig_1000.ConfigList(41).Name
+        Label2.Text = BigConfig_5000.ConfigList(18).Name
+    End Sub
+End Class

@@ -1,0 +1,58 @@
+Imports CommonPrj.Common
+
+Public Class FrmWW_Engine_Speed
+    Private Sub Frm_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        ' On re-enable ReadValueFlag picks the direction: reload from the tables or store into them.
+        If Me.Enabled Then
+            If ReadValueFlag Then ReadValue() Else WriteValue()
+        End If
+    End Sub
+
+    Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        WriteValue()
+    End Sub
+
+    Private Sub Frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        AddComboItem(ComboBox1, Sensor_Action_C, Sensor_Action_TW, Sensor_Action_E)
+        AddComboItem(ComboBox2, Sensor_Action_C, Sensor_Action_TW, Sensor_Action_E)
+        Linguister()
+        ReadValue()
+    End Sub
+
+    Private Sub ReadValue()
+        Try
+            EditConfig_1.CValue = BigConfig_1000.ConfigList(26).IndataValue
+            ComboBox1.SelectedIndex = BigConfig_5000.ConfigList(11).IndataValue
+            EditConfig_2.CValue = BigConfig_1000.ConfigList(25).IndataValue
+            ComboBox2.SelectedIndex = BigConfig_5000.ConfigList(12).IndataValue
+            EditConfig_3.CValue = BigConfig_1000.ConfigList(32).IndataValue
+        Catch ex As Exception
+            MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
+        End Try
+    End Sub
+
+    Private Sub WriteValue()
+        Try
+            BigConfig_1000.ConfigList(26).IndataValue = CUShort(EditConfig_1.CValue)
+            BigConfig_5000.ConfigList(11).IndataValue = CUShort(ComboBox1.SelectedIndex)
+            BigConfig_1000.ConfigList(25).IndataValue = CUShort(EditConfig_2.CValue)
+            BigConfig_5000.ConfigList(12).IndataValue = CUShort(ComboBox2.SelectedIndex)
+            BigConfig_1000.ConfigList(32).IndataValue = CUShort(EditConfig_3.CValue)
+        Catch ex As Exception
+            MsgBox(Me.Text & " - WriteValue() Error!", MsgBoxStyle.Information, "提示")
+        End Try
+    End Sub
+
+    ''' <summary>The value names are those InitPrintStr gives the entries in the current language.</summary>
+    Public Sub Linguister()
+        InitPrintStr()
+        GroupBox1.Text = GetLanString("超速", "超速", "Overspeed")
+        EditConfig_1.CName = BigConfig_1000.ConfigList(26).Name
+        Label1.Text = BigConfig_5000.ConfigList(11).Name
+        GroupBox2.Text = GetLanString("欠速", "欠速", "Underspeed")
+        EditConfig_2.CName = BigConfig_1000.ConfigList(25).Name
+        Label2.Text = BigConfig_5000.ConfigList(12).Name
+        GroupBox3.Text = GetLanString("速度信号丢失", "速度信號丟失", "Loss of speed signal")
+        EditConfig_3.CName = BigConfig_1000.ConfigList(32).Name
+    End Sub
+End Class

@@ -1,0 +1,38 @@
+Public Class FrmWW_General_measurement_settings
+    Private Sub Frm_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        ' On re-enable ReadValueFlag picks the direction: reload from the tables or store into them.
+        If Me.Enabled Then
+            If ReadValueFlag Then ReadValue() Else WriteValue()
+        End If
+    End Sub
+
+    Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        WriteValue()
+    End Sub
+
+    Private Sub Frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        AddComboItem(ComboBox1, MainsType_C, MainsType_TW, MainsType_E)
+        Linguister()
+        ReadValue()
+    End Sub
+
+    Private Sub ReadValue()
+        Try
+            ComboBox1.SelectedIndex = BigConfig_1000.ConfigList(80).IndataValue
+        Catch ex As Exception
+            MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
+        End Try
+    End Sub
+
+    Private Sub WriteValue()
+        Try
+            BigConfig_1000.ConfigList(80).IndataValue = CUShort(ComboBox1.SelectedIndex)
+        Catch ex As Exception
+            MsgBox(Me.Text & " - WriteValue() Error!", MsgBoxStyle.Information, "提示")
+        End Try
+    End Sub
+    Public Sub Linguister()
+        GroupBox1.Text = GetLanString("选项", "選項", "General measurement settings")
+        Label1.Text = GetLanString("交流制式", "交流制式", "Voltage measuring")
+    End Sub
+End Class

@@ -1,0 +1,40 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmWW_PressureSensor
+    Inherits System.Windows.Forms.Form
+
+    'The controls are laid out by PageLayout_X600; their texts are set at Load.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.SuspendLayout()
+        Me.GroupBox1 = NewGroup(Me)
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.ComboBox1 = NewCombo(Me.GroupBox1, Me.Label1)
+        Me.Button1 = New System.Windows.Forms.Button
+        Me.Button1.Image = My.Resources.Resources.曲线
+        Me.Button1.SetBounds(425, Me.ComboBox1.Top, 26, 22)
+        Me.GroupBox1.Controls.Add(Me.Button1)
+        Me.Button2 = New System.Windows.Forms.Button
+        Me.Button2.BackgroundImage = My.Resources.Resources.openfolderHS
+        Me.Button2.SetBounds(455, Me.ComboBox1.Top, 26, 22)
+        Me.GroupBox1.Controls.Add(Me.Button2)
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.ComboBox2 = NewCombo(Me.GroupBox1, Me.Label2)
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.ComboBox3 = NewCombo(Me.GroupBox1, Me.Label3)
+        Me.EditConfig_1 = NewEdit(Me.GroupBox1, "kPa", 0, 1000)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.ClientSize = New System.Drawing.Size(640, 480)
+        Me.Name = "FrmWW_PressureSensor"
+        Me.ResumeLayout(False)
+    End Sub
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+    Friend WithEvents EditConfig_1 As UserControl.EditConfig_
+End Class

@@ -1,0 +1,85 @@
+''' <summary>
+''' The start-up picture editor: shows Common.PicData, the picture the configuration writes to the
+''' controller, in black and white (one row per first index, each byte eight pixels across with the
+''' leftmost in the high bit, a set bit dark). Open loads a picture file into it, scaled to the
+''' size of the display; OK keeps it, Cancel keeps the previous picture.
+''' </summary>
+Public Class Frm_DownLoadPic
+    Inherits System.Windows.Forms.Form
+
+    Private PictureBox1 As New PictureBox
+    Private WithEvents Button1 As New Button
+    Private WithEvents Button2 As New Button
+    Private Work(,) As Byte
+
+    Public Sub New()
+        Dim Button3 As New Button
+        Text = "Start-up picture / 开机画面"
+        FormBorderStyle = FormBorderStyle.FixedDialog
+        StartPosition = FormStartPosition.CenterParent
+        MaximizeBox = False
+        MinimizeBox = False
+        ClientSize = New Size(500, 330)
+        PictureBox1.SetBounds(10, 10, 480, 272)
+        PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+        PictureBox1.BorderStyle = BorderStyle.FixedSingle
+        Button1.Text = "Open..."
+        Button1.SetBounds(10, 294, 90, 26)
+        Button2.Text = "OK"
+        Button2.DialogResult = DialogResult.OK
+        Button2.SetBounds(334, 294, 75, 26)
+        Button3.Text = "Cancel"
+        Button3.DialogResult = DialogResult.Cancel
+        Button3.SetBounds(415, 294, 75, 26)
+        Controls.AddRange(New Control() {PictureBox1, Button1, Button2, Button3})
+        AcceptButton = Button2
+        CancelButton = Button3
+    End Sub
+
+    Private Sub Frm_DownLoadPic_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        Work = CType(Common.PicData.Clone(), Byte(,))
+        ShowPicture()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
+        Using dlg As New OpenFileDialog
+            dlg.Filter = "Pictures|*.bmp;*.jpg;*.jpeg;*.png;*.gif|All files|*.*"
+            If dlg.ShowDialog(Me) <> DialogResult.OK Then Return
+            LoadPicture(dlg.FileName)
+        End Using
+        ShowPicture()
+    End Sub
+
+    ''' <summary>Scales the file to the display and keeps each pixel darker than middle grey as a set bit.</summary>
+    Private Sub LoadPicture(ByVal fileName As String)
+        Dim h As Integer = Work.GetLength(0), w As Integer = Work.GetLength(1) * 8
+        Using src As New Bitmap(fileName), bmp As New Bitmap(src, w, h)
+            For y As Integer = 0 To h - 1
+                For x As Integer = 0 To w - 1
+                    Dim bit As Byte = CByte(&H80 >> (x Mod 8))
+                    If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then
+                        Work(y, x \ 8) = Work(y, x \ 8) Or bit
+                    Else
+                        Work(y, x \ 8) = Work(y, x \ 8) And Not bit
+                    End If
+                Next
+            Next
+        End Using
+    End Sub
+
+    Private Sub ShowPicture()
+        Dim h As Integer = Work.GetLength(0), w As Integer = Work.GetLength(1) * 8
+        Dim bmp As New Bitmap(w, h)
+        For y As Integer = 0 To h - 1
+            For x As Integer = 0 To w - 1
+                bmp.SetPixel(x, y, If((Work(y, x \ 8) And (&H80 >> (x Mod 8))) <> 0, Color.Black, Color.White))
+            Next
+        Next
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
+        PictureBox1.Image = bmp
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
+        Array.Copy(Work, Common.PicData, Work.Length)
+    End Sub
+End Class

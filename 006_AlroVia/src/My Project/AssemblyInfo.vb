@@ -1,0 +1,2 @@
+' The part's modules are Friend; the test project reaches them through this.
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("AlroVia.Tests")>
