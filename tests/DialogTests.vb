@@ -1,22 +1,33 @@
 Imports System.Windows.Forms
 
 Public Class DialogTests
-    ''' <summary>Shows InPW for the controller password pw, types the entry and presses OK, then Cancel if it is still open.</summary>
-    Private Function EnterPassword(ByVal pw As UShort, ByVal typed As String) As DialogResult
-        Using f As New CommonPrj.InPW
-            f.ModPassword = pw
-            AddHandler f.Shown, Sub()
-                                    f.Controls("TextBox1").Text = typed
-                                    CType(f.AcceptButton, Button).PerformClick()
-                                    If f.DialogResult = DialogResult.None Then CType(f.CancelButton, Button).PerformClick()
-                                End Sub
-            Return f.ShowDialog()
-        End Using
-    End Function
-
+    ''' <summary>
+    ''' The easYgen-400 configuration write asks InPW for the controller password (register 1073):
+    ''' a wrong entry writes nothing, the right one lets the write restore a register that changed
+    ''' on the controller since the read.
+    ''' </summary>
     <Fact>
-    Public Sub InPW_accepts_the_controller_password_only()
-        Assert.Equal(DialogResult.OK, EnterPassword(1234, "1234"))
-        Assert.Equal(DialogResult.Cancel, EnterPassword(1234, "1235"))
+    Public Sub InPW_guards_the_configuration_write()
+        Using link As New StandInLink
+            Dim c As New easYgenX400.easYgenX400("easYgen-1400")
+            CommonPrj.Common.fr = New Form
+            Dim ctrl As ControllerStandIn.Controller = link.Server.Controller
+            ctrl.Holding(1073) = 2468
+            CommonPrj.Common.ComCmd.RConfig = True
+            link.RunUntilDone(c, Function() CommonPrj.Common.ComCmd.RConfig)
+            Dim before As UShort = ctrl.Holding(1002)
+            ctrl.Holding(1002) = 99
+
+            link.Password = "1234"
+            CommonPrj.Common.ComCmd.WConfig = True
+            link.RunUntilDone(c, Function() CommonPrj.Common.ComCmd.WConfig)
+            Assert.Equal(99US, ctrl.Holding(1002))
+
+            link.Password = "2468"
+            CommonPrj.Common.ComCmd.WConfig = True
+            link.RunUntilDone(c, Function() CommonPrj.Common.ComCmd.WConfig)
+            Assert.Equal(before, ctrl.Holding(1002))
+            CommonPrj.Common.fr = Nothing
+        End Using
     End Sub
 End Class

@@ -98,7 +98,8 @@ Partial Public Class Frm_UserPage_X400
 
         ' The flag stays set only while the picture editor is shown modally.
         Common.warnFrmShow = True
-        Common.frm_EditPic.ShowDialog()
+        ' An edited picture is written with the next configuration write (Main_BigCycle case 6).
+        If Common.frm_EditPic.ShowDialog() = DialogResult.OK Then Common.ComCmd.WritePicture = True
         Common.warnFrmShow = False
 
     End Sub

@@ -93,7 +93,7 @@ Partial Class Frm_UserPage_X400
         '
         Me.Button4.Enabled = False
         Me.Button4.ForeColor = System.Drawing.Color.Black
-        Me.Button4.Location = New System.Drawing.Point(500, 44)
+        Me.Button4.Location = New System.Drawing.Point(640, 44)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(160, 26)
         '

@@ -33,7 +33,7 @@ Partial Public Class Frm_UserPage_X400
 
     ''' <summary>
     ''' The counterpart of WriteValue(): loads the start picture settings and the theme, builds the
-    ''' visible view; Timer1 then builds the two hidden ones.
+    ''' visible view, then the two hidden ones as Timer1 does.
     ''' </summary>
     Private Sub ReadValue()
         EditConfig_2.CValue = BigConfig_2000.ConfigList(27).IndataValue
@@ -47,7 +47,9 @@ Partial Public Class Frm_UserPage_X400
             Case 2
                 ReadValue(FlowLayoutPanel3, 2)
         End Select
-        Timer1.Enabled = True
+        ' The hidden views are built at once too, so a WriteValue() right after never stores
+        ' empty views.
+        Timer1_Tick(Timer1, EventArgs.Empty)
     End Sub
 
     ''' <summary>UserPageData from the BigConfig_3000 entries at StartIndex (0 OEM, 60 end user).</summary>
@@ -82,7 +84,9 @@ Partial Public Class Frm_UserPage_X400
         End If
     End Sub
 
-    Private Sub Frm_UserPage_X400_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_UserPage_X400_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        ' On closing, not closed: under Mono an MDI child is disposed before FormClosed, and the
+        ' views would be empty by then.
         WriteValue()
     End Sub
 

@@ -402,8 +402,8 @@ Public Class easYgenX400
         fr.Text = e.Node.Text + str.ToLower
         TopLable.Text = e.Node.Text + str.ToLower
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
+        ' No AutoSize: under Mono a maximized MDI child that sizes itself to its content fights the
+        ' maximized bounds without end; AutoScroll reaches what does not fit.
         ' Each page opens as a maximized MDI child without a control box, so its title bar offers
         ' no close or resize buttons.
         fr.MdiParent = Frm_MDI

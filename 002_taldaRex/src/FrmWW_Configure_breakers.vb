@@ -30,7 +30,7 @@ Public Class FrmWW_Configure_breakers
         End If
         ' Items must exist before ReadValue, since the stored value is used directly as
         ' SelectedIndex.
-        Common_X600.AddComboItem(ComboBox1, ParaSet_X600.ATS_Action_C, ParaSet_X600.ATS_Action_TW, ParaSet_X600.ATS_Action_E)
+        AddComboItem(ComboBox1, ParaSet_X600.ATS_Action_C, ParaSet_X600.ATS_Action_TW, ParaSet_X600.ATS_Action_E)
 
         Linguister()
         ReadValue()

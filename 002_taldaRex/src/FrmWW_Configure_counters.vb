@@ -1,7 +1,8 @@
 ''' <summary>
 ''' The controller's counters (running hours, starts, energy), monitor registers 42 to 49 read
 ''' while this page is open. Button1 sends the edited values, a 32-bit counter as its high and low
-''' word, to those registers the way Main_BigCycle writes the calibration (ComCmd.WriteJZData).
+''' word, to those registers the way Main_BigCycle writes the calibration (ComCmd.WriteJZData);
+''' the minutes and seconds (&amp;HFFFF, skipped) stay as they are.
 ''' </summary>
 Public Class FrmWW_Configure_counters
     Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -30,7 +31,7 @@ Public Class FrmWW_Configure_counters
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim h As Long = EditConfig_1.CValue, n As Long = EditConfig_2.CValue, kwh As Long = EditConfig_3.CValue
-        JZDataBuf = New Long() {h >> 16, h And &HFFFF, 0, 0, n >> 16, n And &HFFFF, kwh >> 16, kwh And &HFFFF}
+        JZDataBuf = New Long() {h >> 16, h And &HFFFF, &HFFFF, &HFFFF, n >> 16, n And &HFFFF, kwh >> 16, kwh And &HFFFF}
         ComCmd.WriteJZData = Monitor.油机运行累计小时高位
     End Sub
 End Class

@@ -25,7 +25,7 @@ Public Class FrmWW_General_mains_settings
     ''' stored value and an index past the item count throws.
     ''' </summary>
     Private Sub Frm_Mains_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Common_X600.AddComboItem(ComboBox1, _
+        AddComboItem(ComboBox1, _
                         ParaSet_X600.MainsOption_C, _
                         ParaSet_X600.MainsOption_TW, _
                         ParaSet_X600.MainsOption_E)

@@ -589,7 +589,7 @@ Public Class taldaRex
                 ' leave the remaining entries at their current values. A missing Value attribute
                 ' also throws. Text that Val cannot parse becomes 0, and anything above 65535
                 ' fails CUShort.
-                BigCon.ConfigList(index).IndataValue = CUShort(Val(xmlC.Attributes.Item("Value").Value))
+                BigCon.ConfigList(index).IndataValue = CUShort(Val(xmlC.Attributes.ItemOf("Value").Value))
                 index = index + 1
             Next
         End If

@@ -37,6 +37,9 @@ Public Class Frm_DownLoadPic
     End Sub
 
     Private Sub Frm_DownLoadPic_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        ' Without a picture of the model (PicData not set) there is nothing to edit.
+        Button1.Enabled = Common.PicData IsNot Nothing
+        If Common.PicData Is Nothing Then Return
         Work = CType(Common.PicData.Clone(), Byte(,))
         ShowPicture()
     End Sub
@@ -80,6 +83,6 @@ Public Class Frm_DownLoadPic
     End Sub
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
-        Array.Copy(Work, Common.PicData, Work.Length)
+        If Work IsNot Nothing Then Array.Copy(Work, Common.PicData, Work.Length)
     End Sub
 End Class

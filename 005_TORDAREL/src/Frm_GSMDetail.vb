@@ -18,7 +18,7 @@ Public Class Frm_GSMDetail
         First = firstEntry
         ReDim Editors(count - 1)
         Dim Panel1 As New Panel, Button1 As New Button, Button2 As New Button
-        Panel1.SetBounds(0, 0, 480, 400)
+        Panel1.SetBounds(0, 0, 600, 400)
         Panel1.AutoScroll = True
         For i As Integer = 0 To count - 1
             Editors(i) = New UserControl.EditConfig_
@@ -30,17 +30,17 @@ Public Class Frm_GSMDetail
         Next
         Button1.Text = "OK"
         Button1.DialogResult = DialogResult.OK
-        Button1.SetBounds(310, 410, 75, 26)
+        Button1.SetBounds(430, 410, 75, 26)
         Button2.Text = "Cancel"
         Button2.DialogResult = DialogResult.Cancel
-        Button2.SetBounds(395, 410, 75, 26)
+        Button2.SetBounds(515, 410, 75, 26)
         AddHandler Button1.Click, AddressOf Button1_Click
         Controls.AddRange(New Control() {Panel1, Button1, Button2})
         AcceptButton = Button1
         CancelButton = Button2
         FormBorderStyle = FormBorderStyle.FixedDialog
         StartPosition = FormStartPosition.CenterParent
-        ClientSize = New Size(480, 446)
+        ClientSize = New Size(600, 446)
     End Sub
 
     Private Sub Frm_GSMDetail_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load

@@ -49,7 +49,7 @@ Partial Public Class FrmMain
             ' This needs TreeLanguage to have built a first root node with at least one child,
             ' otherwise the index throws.
             TreeView1.SelectedNode = Me.TreeView1.Nodes(0).Nodes(0)
-            CommonPrj.Common.fr.Close()
+            If CommonPrj.Common.fr IsNot Nothing Then CommonPrj.Common.fr.Close()
 
         End If
 
@@ -85,7 +85,7 @@ Partial Public Class FrmMain
             TreeLanguage()
             TreeView1.Nodes(0).Expand()
             TreeView1.SelectedNode = Me.TreeView1.Nodes(0).Nodes(0)
-            CommonPrj.Common.fr.Close()
+            If CommonPrj.Common.fr IsNot Nothing Then CommonPrj.Common.fr.Close()
 
         End If
     End Sub
@@ -204,8 +204,9 @@ Partial Public Class FrmMain
         fr.Text = e.Node.Text
         Label1.Text = e.Node.Text
         fr.AutoScroll = True
+        ' AutoSize stays GrowOnly: under Mono a maximized MDI child that also shrinks to its
+        ' contents is resized back and forth without end, and the page is hardly painted.
         fr.AutoSize = True
-        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
         fr.MdiParent = Me
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized

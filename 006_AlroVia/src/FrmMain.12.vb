@@ -726,7 +726,7 @@ Partial Public Class FrmMain
             ' events, so any selection handler runs here as well, before the Close below.
             TreeView1.SelectedNode = TreeView1.Nodes.Item(0).Nodes.Item(0)
 
-            CommonPrj.Common.fr.Close()
+            If CommonPrj.Common.fr IsNot Nothing Then CommonPrj.Common.fr.Close()
 
         End If
 

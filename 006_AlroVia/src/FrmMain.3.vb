@@ -166,7 +166,8 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Function OpenFile(ByVal FileName As String) As Boolean
         Dim Lines() As String
-        Dim Labels As Object = Config_string
+        ' A ValueType, unlike an Object, is passed to SetValue without being copied first.
+        Dim Labels As ValueType = Config_string
         Dim Model As String
         Dim Value As String
         Dim lLoop As Integer = 0
@@ -195,9 +196,9 @@ Partial Public Class FrmMain
             ReadWriteFlag = True
             fr.Enabled = False
             fr.Enabled = True
-            If Model <> InitValue(0) Then
-                模块MToolStripMenuItem.DropDownItems.Find(Replace(Model, "-", "") & "MenuItem", True)(0).PerformClick()
-            End If
+            For Each mi As ToolStripMenuItem In New ToolStripMenuItem() {easYgen800MenuItem, easYgen1800MenuItem, easYgen700MenuItem, easYgen1700MenuItem}
+                If Model <> InitValue(0) And mi.Name = Replace(Model, "-", "") & "MenuItem" Then mi.PerformClick()
+            Next
             Return True
         Catch ex As Exception
             Return False

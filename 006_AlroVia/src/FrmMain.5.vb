@@ -350,7 +350,7 @@ Partial Public Class FrmMain
                     ToolStripTextBox4.Text = ""
                     ToolStripTextBox4.Visible = False
                     ToolStripLabel4.Visible = False
-                    CommonPrj.Common.fr.Close()
+                    If CommonPrj.Common.fr IsNot Nothing Then CommonPrj.Common.fr.Close()
                     ' The True argument is passed the same way to every controller type built for
                     ' a new configuration.
                     CurrentContr = New taldaRex.taldaRex(InitValue(0), True)
@@ -359,21 +359,21 @@ Partial Public Class FrmMain
                     ToolStripTextBox4.Text = ""
                     ToolStripTextBox4.Visible = False
                     ToolStripLabel4.Visible = False
-                    CommonPrj.Common.fr.Close()
+                    If CommonPrj.Common.fr IsNot Nothing Then CommonPrj.Common.fr.Close()
                     CurrentContr = New easYgenX400.easYgenX400(InitValue(0), True)
                     CurrentContr.LoadTree(TreeView1)
                 Case "WWDMODEM-3G"
                     ToolStripTextBox4.Text = ""
                     ToolStripTextBox4.Visible = False
                     ToolStripLabel4.Visible = False
-                    CommonPrj.Common.fr.Close()
+                    If CommonPrj.Common.fr IsNot Nothing Then CommonPrj.Common.fr.Close()
                     CurrentContr = New TORDAREL.TORDAREL(InitValue(0), True)
                     CurrentContr.LoadTree(TreeView1)
                 Case "easYlite-200"
                     ToolStripTextBox4.Text = ""
                     ToolStripTextBox4.Visible = False
                     ToolStripLabel4.Visible = False
-                    CommonPrj.Common.fr.Close()
+                    If CommonPrj.Common.fr IsNot Nothing Then CommonPrj.Common.fr.Close()
                     CurrentContr = New easYlite_200.easYlite_200(InitValue(0), True)
                     CurrentContr.LoadTree(TreeView1)
             End Select

@@ -492,7 +492,7 @@ Partial Public Class FrmMain
             打开dat文件ToolStripMenuItem.Visible = False
 
 
-            CommonPrj.Common.fr.Close()
+            If CommonPrj.Common.fr IsNot Nothing Then CommonPrj.Common.fr.Close()
             ' InitValue(0) must be set before Display_MenuTypeName and the constructor below,
             ' because both are given this value.
             Define.InitValue(0) = "easYgen-600"
@@ -525,7 +525,7 @@ Partial Public Class FrmMain
             ToolStripMenuItem2.Visible = False
             打开dat文件ToolStripMenuItem.Visible = False
 
-            CommonPrj.Common.fr.Close()
+            If CommonPrj.Common.fr IsNot Nothing Then CommonPrj.Common.fr.Close()
             Define.InitValue(0) = "easYgen-1600"
             Display_MenuTypeName(InitValue(0))
             CurrentContr = New taldaRex.taldaRex(InitValue(0), True)

@@ -322,6 +322,9 @@ Module WorkMain
                     fr.Visible = True
                     fr.Enabled = True
                     ReadWriteOneOnly = False
+                    ' The reload is done; under Mono every modal dialog toggles the page's Enabled,
+                    ' and a set flag would reload it again over the user's edits.
+                    ReadWriteFlag = False
                     FrmMain.ToolStripLabel4.Text = IIf(InitValue(1) = 1, "Current Module:", "当前模块：")
                     FrmMain.ToolStripLabel4.Visible = True
                     SetControlUI()

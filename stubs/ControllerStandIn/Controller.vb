@@ -36,16 +36,20 @@ Public Class Controller
         End Select
     End Function
 
-    Public Sub New(ByVal model As String, ByVal code As Integer)
+    Public Sub New(ByVal model As String, ByVal code As Integer, Optional ByVal monitorAddr As Integer = JianKongAddr)
         Me.Model = model
         Dim fw As Integer = 10
         Select Case model
             Case "easYgenX800", "easYgenX700"
                 ' Firmware 3.0 / 2.0 is the lowest that reads every config block.
                 fw = If(model = "easYgenX800", 30, 20)
-                Holding(JianKongAddr + 170) = code
-                Holding(JianKongAddr + 171) = fw
+                Holding(monitorAddr + 170) = code
+                Holding(monitorAddr + 171) = fw
                 Holding(1603) = Password
+                ' The font's character tables (006 ChineseUcode_Addr): four counts, then the
+                ' codes. A controller's font is never empty; this one holds one character.
+                Holding(20000) = 1
+                Holding(20004) = AscW("中"c)
             Case "easYgenX400", "taldaRex"
                 ' Monitor word 50 is the firmware (gates 4000/4100/5000 and the second coil block), 71 the model.
                 fw = If(model = "taldaRex", 30, 21)
@@ -67,7 +71,7 @@ Public Class Controller
         Next
     End Sub
 
-    ''' <summary>Answers one RTU frame (serial or USB); Nothing when the CRC is wrong or no reply is due.</summary>
+    ''' <summary>Answers one RTU frame as the USB link carries it; Nothing when the CRC is wrong or no reply is due.</summary>
     Public Function Rtu(ByVal f() As Byte) As Byte()
         SyncLock Me
             Dim last As Integer = f.Length - 2

@@ -67,7 +67,11 @@ Public Class StandInServer
                     SyncLock Clients
                         Clients.Add(c)
                     End SyncLock
-                    Run(Sub() serve(c.GetStream()))
+                    Run(Sub()
+                            Using c
+                                serve(c.GetStream())
+                            End Using
+                        End Sub)
                 Loop
             End Sub)
     End Sub

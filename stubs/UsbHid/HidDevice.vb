@@ -13,7 +13,7 @@ Public Class HidDevice
     Private Client As System.Net.Sockets.TcpClient
     Private Pending As New List(Of Byte)
 
-    Public Shared Function Port() As Integer
+    Private Shared Function Port() As Integer
         Dim s As String = Environment.GetEnvironmentVariable("ALROVIA_USB_PORT")
         If String.IsNullOrEmpty(s) Then Return 5020
         Return CInt(s)
@@ -22,8 +22,9 @@ Public Class HidDevice
     ''' <summary>Sends one report; returns the number of bytes sent, 0 when it failed.</summary>
     Public Function WriteReport(ByVal buf() As Byte) As Integer
         Try
-            If Client Is Nothing OrElse Not Client.Connected Then
-                Close()
+            ' A link the stand-in has closed (it stopped or restarted) reads as at its end.
+            If Client IsNot Nothing AndAlso Client.Client.Poll(0, System.Net.Sockets.SelectMode.SelectRead) AndAlso Client.Client.Available = 0 Then Close()
+            If Client Is Nothing Then
                 Client = New System.Net.Sockets.TcpClient()
                 Client.NoDelay = True
                 Client.Connect("127.0.0.1", Port())
@@ -46,11 +47,15 @@ Public Class HidDevice
     ''' </summary>
     Public Function ReadReport(ByRef buf() As Byte) As Boolean
         Try
-            If Client Is Nothing OrElse Not Client.Connected Then Return False
+            If Client Is Nothing Then Return False
             Dim sock As System.Net.Sockets.Socket = Client.Client
-            If sock.Poll(1000, System.Net.Sockets.SelectMode.SelectRead) AndAlso sock.Available > 0 Then
-                Dim chunk(sock.Available - 1) As Byte
+            If sock.Poll(1000, System.Net.Sockets.SelectMode.SelectRead) Then
+                Dim chunk(Math.Max(sock.Available, 1) - 1) As Byte
                 Dim n As Integer = sock.Receive(chunk)
+                If n = 0 Then
+                    Close()
+                    Return False
+                End If
                 For k As Integer = 0 To n - 1
                     Pending.Add(chunk(k))
                 Next

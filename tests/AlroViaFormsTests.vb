@@ -1,0 +1,172 @@
+Imports AlroVia
+
+''' <summary>
+''' 006's pages and dialogs through their own jobs: each page sets its command, the work cycle
+''' (WorkMain) runs the step against the controller stand-in over Modbus TCP, and the page shows
+''' what the stand-in holds.
+''' </summary>
+Public Class AlroViaFormsTests
+    Implements IDisposable
+
+    Private ReadOnly Ctrl As New ControllerStandIn.Controller("easYgenX800", 1800, JianKongAddr)
+    Private ReadOnly Server As New ControllerStandIn.StandInServer(Ctrl, 0, 0)
+    Private ReadOnly Main As Form
+
+    Public Sub New()
+        ' The work cycle shows its progress on the main window, which is made before the link, as
+        ' in the program.
+        Main = Global.AlroVia.My.MyProject.Forms.FrmMain
+        Server.Start()
+        TCPClient = New ModbusTCP("127.0.0.1", CUShort(Server.TcpPort))
+        TCPClient.Connect()
+        Dim t0 As Date = Now
+        While Not TCPClient.Connected AndAlso (Now - t0).TotalSeconds < 5
+            Application.DoEvents()
+        End While
+        ComStyle = CommonPrj.Common.eComType.TCPIP
+        Com_Err = False
+        InitValue(0) = "easYgen-1800"
+        InitValue(1) = "1"
+        InitValue(2) = "TCP/IP"
+        CommonPrj.Common.Language = CommonPrj.Common._Language.en_US
+        ComCmd = Nothing
+        InputPassword = 65535
+        CommonPrj.Common.ProgressBar = New ToolStripProgressBar
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        TCPClient.DisConnect()
+        TCPClient = Nothing
+        Server.Stop()
+        Main.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Runs one step of the work cycle. The password dialog gets password; it and the message boxes
+    ''' are closed.
+    ''' </summary>
+    Private Shared Sub RunStep(ByVal stepNum As Byte, Optional ByVal password As String = Nothing)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If TypeOf f Is CommonPrj.InPW Then
+                                       f.Controls("TextBox1").Text = password
+                                       CType(f.AcceptButton, Button).PerformClick()
+                                   End If
+                                   If f.Modal AndAlso f.DialogResult = DialogResult.None Then f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        WorkNum = stepNum - 1
+        HGM7200_Main()
+        t.Dispose()
+    End Sub
+
+    ''' <summary>Event record k: event code (0 manual start, 1 manual stop) at 2024-05-(k+1) 12:34:56.</summary>
+    Private Sub PutEvent(ByVal k As Integer, ByVal code As UShort)
+        Ctrl.Holding(10002 + 30 * k) = code
+        Ctrl.Holding(10003 + 30 * k) = CUShort(24 << 8 Or 5)
+        Ctrl.Holding(10004 + 30 * k) = CUShort((k + 1) << 8 Or 12)
+        Ctrl.Holding(10005 + 30 * k) = CUShort(34 << 8 Or 56)
+    End Sub
+
+    <Fact>
+    Public Sub Event_log_shows_the_controller_records_and_clears_them()
+        Ctrl.Holding(10000) = 2
+        PutEvent(0, 0)
+        PutEvent(1, 1)
+        Dim page As FrmWW_Event_More = Global.AlroVia.My.MyProject.Forms.FrmWW_Event_More
+        page.Show()
+        page.Button1.PerformClick()
+        RunStep(8)
+        Assert.Equal(2, page.DataGridView1.Rows.Count)
+        Assert.Equal("Manual stop", page.DataGridView1(1, 0).Value)
+        Assert.Equal("2024-05-02", page.DataGridView1(2, 0).Value)
+        page.Button2.PerformClick()
+        RunStep(9)
+        Assert.Equal(0, Ctrl.Holding(10000))
+        Assert.Equal(0, page.DataGridView1.Rows.Count)
+        page.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SD_card_read_gives_the_controller_records()
+        Ctrl.Holding(9996) = 2
+        For k As Integer = 0 To 1
+            Dim rec(29) As UShort
+            rec(0) = CUShort(k)
+            rec(1) = CUShort(24 << 8 Or 6)
+            rec(4) = CUShort(400 + k)
+            Ctrl.SdRecords.Add(rec)
+        Next
+        Dim page As FrmWW_SDCard = Global.AlroVia.My.MyProject.Forms.FrmWW_SDCard
+        page.Show()
+        RunStep(2)
+        Assert.Equal("2", page.Label1.Text)
+        page.NumericUpDown2.Value = 2
+        page.Button1.PerformClick()
+        RunStep(2)
+        Assert.Equal(2, page.DataGridView1.Rows.Count)
+        Assert.Equal("Manual stop", page.DataGridView1(1, 0).Value)
+        Assert.Equal("401", page.DataGridView1(4, 0).Value)
+        Assert.Equal("400", page.DataGridView1(4, 1).Value)
+        page.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SD_card_not_ready_shows_its_state_and_offers_no_read()
+        Dim page As FrmWW_SDCard = Global.AlroVia.My.MyProject.Forms.FrmWW_SDCard
+        page.Show()
+        RunStep(2)
+        Assert.True(page.Button1.Enabled)
+        Ctrl.Holding(JianKongAddr + 98) = 1
+        RunStep(2)
+        Assert.Equal(SDState_E(1), page.Label1.Text)
+        Assert.False(page.Button1.Enabled)
+        page.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Calibration_reaches_the_controller_only_after_its_password()
+        Dim page As FrmWW_Calibrate_VoltCurrent = Global.AlroVia.My.MyProject.Forms.FrmWW_Calibrate_VoltCurrent
+        page.Show()
+        RunStep(10)
+        Dim t0 As Date = Now
+        While page.DataGridView1.Rows.Count = 0 AndAlso (Now - t0).TotalSeconds < 5
+            Application.DoEvents()
+        End While
+        page.DataGridView1(2, 0).Value = "123"
+        page.Button1.PerformClick()
+        RunStep(11, "4321")
+        Assert.Equal(0, Ctrl.Holding(CompanyJZAddr + 1))
+        page.DataGridView1(2, 0).Value = "123"
+        page.Button1.PerformClick()
+        RunStep(11, CStr(ControllerStandIn.Controller.Password))
+        Assert.Equal(123, Ctrl.Holding(CompanyJZAddr + 1))
+        page.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Curve_point_edited_in_the_curve_dialog_reaches_the_configuration()
+        ReDim IndataConfig(2704)
+        IndataConfig(328) = 2
+        IndataConfig(329) = 1
+        AnalogInputNum = 2
+        SetCurrentControl()
+        Dim page As FrmWW_Sensor1_3 = Global.AlroVia.My.MyProject.Forms.FrmWW_Sensor1_3
+        page.Show()
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim dlg As Frm_curve = Global.AlroVia.My.MyProject.Forms.Frm_curve
+                               If Not dlg.Visible Then Exit Sub
+                               t.Stop()
+                               dlg.DataGridView1(1, 2).Value = "-40"
+                               dlg.Button1.PerformClick()
+                           End Sub
+        t.Start()
+        page.Button1.PerformClick()
+        t.Dispose()
+        Assert.Equal(CUShort(65536 - 40), IndataConfig(328 + 17 + 8 + 2))
+        page.Close()
+    End Sub
+End Class
