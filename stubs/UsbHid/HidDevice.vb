@@ -11,6 +11,7 @@
 ''' </summary>
 Public Class HidDevice
     Private Client As System.Net.Sockets.TcpClient
+    Private ClientPort As Integer
     Private Pending As New List(Of Byte)
 
     Private Shared Function Port() As Integer
@@ -23,11 +24,14 @@ Public Class HidDevice
     Public Function WriteReport(ByVal buf() As Byte) As Integer
         Try
             ' A link the stand-in has closed (it stopped or restarted) reads as at its end.
+            ' So does a link to another port than the setting names now (another device plugged in).
             If Client IsNot Nothing AndAlso Client.Client.Poll(0, System.Net.Sockets.SelectMode.SelectRead) AndAlso Client.Client.Available = 0 Then Close()
+            If Client IsNot Nothing AndAlso ClientPort <> Port() Then Close()
             If Client Is Nothing Then
                 Client = New System.Net.Sockets.TcpClient()
                 Client.NoDelay = True
-                Client.Connect("127.0.0.1", Port())
+                ClientPort = Port()
+                Client.Connect("127.0.0.1", ClientPort)
             End If
             Dim frame(buf.Length + 1) As Byte
             frame(0) = CByte(buf.Length >> 8)

@@ -1,0 +1,45 @@
+Imports AlroVia
+
+''' <summary>
+''' The program's own link code against the controller stand-in: 006 ModbusTCP, and the RTU path of
+''' ReadWriteData over the USB link.
+''' </summary>
+Public Class LinkTests
+    <Fact>
+    Public Sub Tcp_written_register_reads_back()
+        Dim srv As New ControllerStandIn.StandInServer(New ControllerStandIn.Controller("easYgenX800", 1800, JianKongAddr), 0, 0)
+        srv.Start()
+        TCPClient = New ModbusTCP("127.0.0.1", CUShort(srv.TcpPort))
+        Try
+            TCPClient.Connect()
+            Dim t0 As Date = Now
+            While Not TCPClient.Connected AndAlso (Now - t0).TotalSeconds < 5
+                Threading.Thread.Sleep(10)
+            End While
+            ComStyle = CommonPrj.Common.eComType.TCPIP
+            Com_Err = False
+            Assert.True(ReadWriteData(0, 6, 1000, 4321))
+            Assert.True(ReadWriteData(0, 3, 1000, 1))
+            Assert.Equal(4321, CInt(InData(0)))
+        Finally
+            TCPClient.DisConnect()
+            TCPClient = Nothing
+            srv.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Usb_identification_gives_model_name()
+        Dim srv As New ControllerStandIn.StandInServer(New ControllerStandIn.Controller("easYgenX800", 800, JianKongAddr), 0, 0)
+        srv.Start()
+        Try
+            Environment.SetEnvironmentVariable("ALROVIA_USB_PORT", srv.UsbPort.ToString())
+            ComStyle = CommonPrj.Common.eComType.USB
+            Com_Err = False
+            Assert.True(ReadMoudleInfo())
+            Assert.Equal("easYgen-800", CurrentMonitorModuleName)
+        Finally
+            srv.Stop()
+        End Try
+    End Sub
+End Class
