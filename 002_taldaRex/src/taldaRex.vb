@@ -408,8 +408,6 @@ Public Class taldaRex
 
 
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
 
         ' MdiParent must be set before Show so the page opens inside Frm_MDI. With no ControlBox
         ' and maximized, it fills the MDI area as a fixed page.

@@ -204,9 +204,8 @@ Partial Public Class FrmMain
         fr.Text = e.Node.Text
         Label1.Text = e.Node.Text
         fr.AutoScroll = True
-        ' AutoSize stays GrowOnly: under Mono a maximized MDI child that also shrinks to its
-        ' contents is resized back and forth without end, and the page is hardly painted.
-        fr.AutoSize = True
+        ' No AutoSize: under Mono a maximized MDI child that sizes itself to its content fights the
+        ' maximized bounds without end; AutoScroll reaches what does not fit.
         fr.MdiParent = Me
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized

@@ -203,8 +203,6 @@ Partial Public Class FrmMain
                             fr.Text = "数据校准"
                             Label1.Text = "数据校准"
                             fr.AutoScroll = True
-                            fr.AutoSize = True
-                            fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
                             fr.MdiParent = Me
                             fr.ControlBox = False
                             fr.WindowState = System.Windows.Forms.FormWindowState.Maximized
@@ -285,8 +283,6 @@ Partial Public Class FrmMain
                                 fr.Text = "Data Calibrate"
                                 Label1.Text = "Data Calibrate"
                                 fr.AutoScroll = True
-                                fr.AutoSize = True
-                                fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
                                 fr.MdiParent = Me
                                 fr.ControlBox = False
                                 fr.WindowState = System.Windows.Forms.FormWindowState.Maximized

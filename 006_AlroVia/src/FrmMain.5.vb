@@ -106,8 +106,6 @@ Partial Public Class FrmMain
         fr = Frm_Translate
         Label1.Text = 系统工具TToolStripMenuItem.Text
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
         fr.MdiParent = Me
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized
@@ -171,8 +169,6 @@ Partial Public Class FrmMain
                             fr.Text = "Data Calibrate"
                             Label1.Text = "Data Calibrate"
                             fr.AutoScroll = True
-                            fr.AutoSize = True
-                            fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
                             fr.MdiParent = Me
                             fr.ControlBox = False
                             fr.WindowState = FormWindowState.Maximized
