@@ -1111,8 +1111,9 @@ RErr:
             If NowWriteZK Then
                 ' Progress runs from 30 toward 100 by frames already sent. With 1040 hex
                 ' characters there are 10 frames; on the third frame DataLeng is 832, giving 30 +
-                ' (10 - 8) * 70 \ 10 = 44.
-                FrmMain.ToolStripProgressBar1.Value = CInt((30) + (((SaveLeng \ DataBytLeng) - (DataLeng \ DataBytLeng)) * 70 \ (SaveLeng \ DataBytLeng)))
+                ' (10 - 8) * 70 \ 10 = 44. A last, shorter frame counts as one, so data shorter
+                ' than a frame (one glyph, one text) does not divide by zero.
+                FrmMain.ToolStripProgressBar1.Value = CInt((30) + ((((SaveLeng + DataBytLeng - 1) \ DataBytLeng) - (DataLeng \ DataBytLeng)) * 70 \ ((SaveLeng + DataBytLeng - 1) \ DataBytLeng)))
             End If
             If DataLeng > DataBytLeng Then
                 i = i + DataBytLeng

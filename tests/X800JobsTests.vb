@@ -1,0 +1,131 @@
+Imports AlroVia
+
+''' <summary>
+''' The easYgen-800/1800/700/1700 jobs through the program's work cycle (WorkMain.HGM7200_Main, as
+''' TmrMain runs it) and the controller stand-in: reading the configuration into a page, writing a
+''' page's edit with the controller password, and writing display texts (Frm_Translate).
+''' </summary>
+Public Class X800JobsTests
+    Implements IDisposable
+
+    Private ReadOnly Ctrl As New ControllerStandIn.Controller("easYgenX800", 1800, JianKongAddr)
+    Private ReadOnly Server As New ControllerStandIn.StandInServer(Ctrl, 0, 0)
+    Private ReadOnly Passwords As New Queue(Of String)
+
+    Public Sub New()
+        ' The main window exists before the link, as in the program (its IP box reopens a link).
+        Dim main As Form = Global.AlroVia.My.MyProject.Forms.FrmMain
+        Server.Start()
+        TCPClient = New ModbusTCP("127.0.0.1", CUShort(Server.TcpPort))
+        TCPClient.Connect()
+        Dim t0 As Date = Now
+        While Not TCPClient.Connected AndAlso (Now - t0).TotalSeconds < 5
+            Application.DoEvents()
+        End While
+        InitValue(0) = "easYgen-1800"
+        InitValue(1) = "1"
+        InitValue(2) = "TCP/IP"
+        ComStyle = CommonPrj.Common.eComType.TCPIP
+        USB_Com = False
+        Com_Err = False
+        ComCmd = Nothing
+        InputPassword = 65535
+        ReadWriteFlag = False
+        ReDim IndataConfig(2704)
+        ReDim ModConfig(2704)
+        ReDim RealTimeData(265)
+        CommonPrj.Common.ProgressBar = New ToolStripProgressBar
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        fr.Close()
+        TCPClient.DisConnect()
+        TCPClient = Nothing
+        Server.Stop()
+    End Sub
+
+    ''' <summary>
+    ''' Runs the work cycle until done() holds. The password dialog gets the next of Passwords (then
+    ''' Cancel when it stays open); message boxes are closed.
+    ''' </summary>
+    Private Sub RunUntil(ByVal done As Func(Of Boolean))
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If Not f.Visible Then Continue For
+                                   If TypeOf f Is CommonPrj.InPW Then
+                                       f.Controls("TextBox1").Text = If(Passwords.Count > 0, Passwords.Dequeue(), "")
+                                       CType(f.AcceptButton, Button).PerformClick()
+                                       If f.DialogResult = DialogResult.None Then CType(f.CancelButton, Button).PerformClick()
+                                   ElseIf f.Modal AndAlso f.DialogResult = DialogResult.None Then
+                                       f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        For i As Integer = 1 To 40
+            If done() Then Exit For
+            HGM7200_Main()
+        Next
+        t.Dispose()
+        Assert.True(done())
+    End Sub
+
+    ''' <summary>From a fresh link to the read-configuration prompt, and its OK (FrmMain TmrMain_Tick).</summary>
+    Private Sub ConnectAndRead(ByVal page As Form)
+        fr = page
+        page.Show()
+        WorkNum = 0
+        RunUntil(Function() RealTimeData(170) > 0 AndAlso Not ComCmd.ReadUcode)
+        ComCmd.RConfig = True
+        WorkNum = 5
+        RunUntil(Function() Not ComCmd.RConfig)
+    End Sub
+
+    <Fact>
+    Public Sub Read_configuration_shows_the_controller_values_on_the_open_page()
+        Ctrl.Holding(1301) = 6
+        Ctrl.Holding(1302) = 415
+        Dim page As FrmWW_Generator = Global.AlroVia.My.MyProject.Forms.FrmWW_Generator
+        ConnectAndRead(page)
+        Assert.Equal(415US, IndataConfig(79))
+        Assert.Equal(6L, page.EditConfig_1.CValue)
+        Assert.Equal(415L, page.EditConfig_2.CValue)
+    End Sub
+
+    <Fact>
+    Public Sub Write_configuration_sends_a_page_edit_only_after_the_controller_password()
+        Dim page As FrmWW_Generator = Global.AlroVia.My.MyProject.Forms.FrmWW_Generator
+        ConnectAndRead(page)
+        page.EditConfig_1.CValue = 8
+        Passwords.Enqueue("1111")
+        ComCmd.WConfig = True
+        WorkNum = 6
+        RunUntil(Function() Not ComCmd.WConfig)
+        Assert.Equal(0US, Ctrl.Holding(1301))
+
+        Passwords.Enqueue(CStr(ControllerStandIn.Controller.Password))
+        ComCmd.WConfig = True
+        WorkNum = 6
+        RunUntil(Function() Not ComCmd.WConfig)
+        Assert.Equal(8US, Ctrl.Holding(1301))
+    End Sub
+
+    <Fact>
+    Public Sub A_display_text_shorter_than_one_frame_is_written_over_USB()
+        Dim usb As ControllerStandIn.StandInServer = UsbStandIn.Server
+        ComStyle = CommonPrj.Common.eComType.USB
+        USB_Com = True
+        RealTimeData(170) = 1800
+        ComCmd.ReadUcode = False
+        Dim page As Frm_Translate = Global.AlroVia.My.MyProject.Forms.Frm_Translate
+        fr = page
+        page.Show()
+        page.DataGridView1.Rows.Add("Stop")
+        page.Button2.PerformClick()
+        WorkNum = 13
+        RunUntil(Function() Not ComCmd.WriteLangString)
+        ' Only the written-completely path clears the flag that Button2 set.
+        Assert.False(ReturnFlag)
+    End Sub
+End Class
