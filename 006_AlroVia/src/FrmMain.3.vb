@@ -196,6 +196,7 @@ Partial Public Class FrmMain
             ReadWriteFlag = True
             fr.Enabled = False
             fr.Enabled = True
+            ReadWriteFlag = False
             For Each mi As ToolStripMenuItem In New ToolStripMenuItem() {easYgen800MenuItem, easYgen1800MenuItem, easYgen700MenuItem, easYgen1700MenuItem}
                 If Model <> InitValue(0) And mi.Name = Replace(Model, "-", "") & "MenuItem" Then mi.PerformClick()
             Next

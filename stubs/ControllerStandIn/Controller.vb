@@ -12,6 +12,8 @@ Public Class Controller
     ''' <summary>The live monitor block, as 006's Define.JianKongAddr: +170 model code, +171 firmware x10.</summary>
     Public Const JianKongAddr As Integer = 8000
     Public Const Password As UShort = 1234
+    ''' <summary>The font's character tables of the 800/700 family, as 006's ChineseUcode_Addr.</summary>
+    Private Const UcodeAddr As Integer = 20000
     Public ReadOnly Holding(65535) As UShort
     Public ReadOnly Input(65535) As UShort
     Public ReadOnly Coils(65535) As Boolean
@@ -48,8 +50,8 @@ Public Class Controller
                 Holding(1603) = Password
                 ' The font's character tables (006 ChineseUcode_Addr): four counts, then the
                 ' codes. A controller's font is never empty; this one holds one character.
-                Holding(20000) = 1
-                Holding(20004) = AscW("中"c)
+                Holding(UcodeAddr) = 1
+                Holding(UcodeAddr + 4) = AscW("中"c)
             Case "easYgenX400", "taldaRex"
                 ' Monitor word 50 is the firmware (gates 4000/4100/5000 and the second coil block), 71 the model.
                 fw = If(model = "taldaRex", 30, 21)
@@ -189,6 +191,13 @@ Public Class Controller
         Dim first As Integer = If(wide, 7, 5)
         For k As Integer = 0 To f(first - 1) - 1
             Flash(at + k) = f(first + k)
+            ' The character tables are written here and read back with FC03: byte b from
+            ' UcodeAddr is the high (b even) or low byte of register UcodeAddr + b \ 2.
+            Dim b As Long = at + k - UcodeAddr
+            If wide AndAlso b >= 0 AndAlso at + k < &H10000 Then
+                Dim r As Integer = CInt(UcodeAddr + b \ 2)
+                Holding(r) = CUShort(If(b Mod 2 = 0, (Holding(r) And &HFF) Or (CInt(f(first + k)) << 8), (Holding(r) And &HFF00) Or f(first + k)))
+            End If
         Next
     End Sub
 
