@@ -2,7 +2,7 @@
 Partial Class FrmWW_Configure_counters
     Inherits System.Windows.Forms.Form
 
-    'The controls are laid out by PageLayout_X400; their texts are set in Load.
+    'The controls are laid out by CommonPrj.PageLayout; their texts are set in Load.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.SuspendLayout()

@@ -2,7 +2,7 @@
 Partial Class FrmWW_EXPLED_Monitor
     Inherits System.Windows.Forms.Form
 
-    'Two boards of 16 LEDs, each a lamp picture and a label; laid out by PageLayout_X400.
+    'Two boards of 16 LEDs, each a lamp picture and a label; laid out by CommonPrj.PageLayout.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()

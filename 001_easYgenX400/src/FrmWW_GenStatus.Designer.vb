@@ -2,7 +2,7 @@
 Partial Class FrmWW_GenStatus
     Inherits System.Windows.Forms.Form
 
-    'Laid out by PageLayout_X400: the states, the counters and the list of active alarms.
+    'Laid out by CommonPrj.PageLayout: the states, the counters and the list of active alarms.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()

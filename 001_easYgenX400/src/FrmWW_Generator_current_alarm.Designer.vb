@@ -2,7 +2,7 @@
 Partial Class FrmWW_Generator_current_alarm
     Inherits System.Windows.Forms.Form
 
-    'The controls are laid out by PageLayout_X400; their texts are set by Linguister.
+    'The controls are laid out by CommonPrj.PageLayout; their texts are set by Linguister.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.SuspendLayout()

@@ -2,7 +2,7 @@
 Partial Class FrmWW_Configure_counters
     Inherits System.Windows.Forms.Form
 
-    'The controls are laid out by PageLayout_X600: the counters now, the new values and the button.
+    'The controls are laid out by CommonPrj.PageLayout: the counters now, the new values and the button.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()

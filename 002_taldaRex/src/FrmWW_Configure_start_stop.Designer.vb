@@ -2,7 +2,7 @@
 Partial Class FrmWW_Configure_start_stop
     Inherits System.Windows.Forms.Form
 
-    'The controls are laid out by PageLayout_X600; their texts are set by Linguister.
+    'The controls are laid out by CommonPrj.PageLayout; their texts are set by Linguister.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.SuspendLayout()

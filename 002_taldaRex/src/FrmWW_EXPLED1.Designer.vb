@@ -2,7 +2,7 @@
 Partial Class FrmWW_EXPLED1
     Inherits System.Windows.Forms.Form
 
-    'The controls are laid out by PageLayout_X600; their texts are set by Linguister. Each of the
+    'The controls are laid out by CommonPrj.PageLayout; their texts are set by Linguister. Each of the
     '16 LEDs has a row: its caption, then output type, function, colour and flashing.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()

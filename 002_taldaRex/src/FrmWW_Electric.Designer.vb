@@ -2,7 +2,7 @@
 Partial Class FrmWW_Electric
     Inherits System.Windows.Forms.Form
 
-    'One label per reading of FrmWW_Electric.Items; laid out by PageLayout_X600.
+    'One label per reading of FrmWW_Electric.Items; laid out by CommonPrj.PageLayout.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()

@@ -3,7 +3,7 @@ Partial Class Frm_UserPage_HGM6100N
     Inherits System.Windows.Forms.Form
 
     'The item tree on the left; the theme and start picture settings, then the pages of the theme
-    'shown as a grid of one row per word (laid out by PageLayout_X600).
+    'shown as a grid of one row per word (laid out by CommonPrj.PageLayout).
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.SuspendLayout()

@@ -2,7 +2,7 @@
 ''' Builds the controls of the parameter pages whose designers carry no .resx: each control goes
 ''' under the last one in its container, so a designer only says what a page holds.
 ''' </summary>
-Module PageLayout_X600
+Public Module PageLayout
     Private Function NextTop(ByVal host As Control) As Integer
         Dim y As Integer = If(TypeOf host Is GroupBox, 20, 8)
         For Each c As Control In host.Controls
