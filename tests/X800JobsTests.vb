@@ -128,4 +128,60 @@ Public Class X800JobsTests
         ' Only the written-completely path clears the flag that Button2 set.
         Assert.False(ReturnFlag)
     End Sub
+    ''' <summary>Connects the page as the tree opens it and runs the cycle past the first monitor read.</summary>
+    Private Sub Connect(ByVal page As Form)
+        fr = page
+        page.Show()
+        WorkNum = 0
+        RunUntil(Function() RealTimeData(170) > 0 AndAlso Not ComCmd.ReadUcode)
+    End Sub
+
+    <Fact>
+    Public Sub Remote_control_key_sets_its_coil_and_the_LCD_mirror_shows_the_display_in_the_font_code()
+        ' One font character, 中, at position 0; the display holds "A", then a lead byte 250 and
+        ' position 0, then a space.
+        Ctrl.Holding(ChineseUcode_Addr) = 1
+        Ctrl.Holding(ChineseUcode_Addr + 4) = AscW("中"c)
+        Ctrl.Holding(500) = &H41FA
+        Ctrl.Holding(501) = &H20
+        Dim page As FrmWW_RemoteControl = Global.AlroVia.My.MyProject.Forms.FrmWW_RemoteControl
+        Connect(page)
+        RunUntil(Function() LCD_Buffer(1) = 250)
+        Assert.StartsWith("A中 ", page.LcdLine(0))
+
+        page.Keys(1).PerformClick()
+        RunUntil(Function() ComCmd.RemoteControl = 0)
+        Assert.True(Ctrl.Coils(1))
+        Assert.False(Ctrl.Coils(0))
+    End Sub
+
+    <Fact>
+    Public Sub Generator_status_names_the_status_bits_the_controller_sets()
+        AlarmName(False)
+        Ctrl.Holding(0) = &H202  ' common shutdown alarm (bit 1), system in auto mode (bit 9)
+        Dim page As FrmWW_GenStatus = Global.AlroVia.My.MyProject.Forms.FrmWW_GenStatus
+        Connect(page)
+        page.ShowValues()
+        Assert.Equal({GetActionName(1), GetActionName(9)}, page.ListBox1.Items.Cast(Of String).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Miscellaneous_monitor_reads_the_input_labels_and_shows_each_input_state()
+        ' Input 2 has no function (0) and the label "Door", stored as the controller stores labels.
+        Ctrl.Holding(2520) = &H6F44
+        Ctrl.Holding(2521) = &H726F
+        For k As Integer = 2522 To 2529
+            Ctrl.Holding(k) = &H2020
+        Next
+        Ctrl.Holding(35) = &H4  ' input 2 active (JianKong36: input n at bit n)
+        Dim page As FrmWW_Miscellaneous_Monitor = Global.AlroVia.My.MyProject.Forms.FrmWW_Miscellaneous_Monitor
+        Connect(page)
+        RunUntil(Function() Not ComCmd.ReadMonitorData)
+        page.Timer1.Stop()
+        Dim show As Reflection.MethodInfo = GetType(FrmWW_Miscellaneous_Monitor).GetMethod("ShowValues", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        show.Invoke(page, Nothing)
+        Assert.Equal("Door", page.DataGridView1(1, 1).Value)
+        Assert.Equal("ON", page.DataGridView1(2, 1).Value)
+        Assert.Equal("OFF", page.DataGridView1(2, 0).Value)
+    End Sub
 End Class

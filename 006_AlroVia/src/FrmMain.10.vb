@@ -188,6 +188,12 @@ Partial Public Class FrmMain
                 fr = FrmWW_Charge_alternator
             Case "Configure system management"
                 fr = FrmWW_Configure_system_management
+            Case "STATUS MENU", "Generator status"
+                fr = FrmWW_GenStatus
+            Case "Measured values"
+                fr = FrmWW_Electric
+            Case "MiscellaneousMonitor"
+                fr = FrmWW_Miscellaneous_Monitor
             Case "Ext. discrete inputs / outputs"
                 fr = FrmWW_EXP_Monitor
             Case "Ext. discrete LEDs"
@@ -198,6 +204,8 @@ Partial Public Class FrmMain
                 fr = FrmWW_SDCard
             Case "Module calibrate", "Data calibrate"
                 fr = FrmWW_Calibrate_VoltCurrent
+            Case "Remote control"
+                fr = FrmWW_RemoteControl
             Case Else
                 Exit Sub
         End Select

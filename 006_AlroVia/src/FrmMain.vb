@@ -169,6 +169,9 @@ Partial Public Class FrmMain
         End If
         LFlag = True
         TreeView1.Nodes.Item(0).Expand()
+        ' Windows selects the first node when the tree takes the focus and so opens its page; Mono
+        ' does not, and a read would then show the empty placeholder page as a window of its own.
+        TreeView1.SelectedNode = TreeView1.Nodes.Item(0)
         Me.WindowState = FormWindowState.Maximized
         If InitValue(1) = Common.LList.CN Or InitValue(1) = Common.LList.TCN Then
             IpAddr1.Left = 360

@@ -32,7 +32,7 @@ Public Class FrmWW_EXP_Monitor
         Next
     End Sub
 
-    Private Sub SetRow(ByVal row As Integer, ByVal no As String, ByVal name As String, ByVal word As Integer, ByVal bits As Type, ByVal member As String)
+    Protected Sub SetRow(ByVal row As Integer, ByVal no As String, ByVal name As String, ByVal word As Integer, ByVal bits As Type, ByVal member As String)
         If DataGridView1.Rows.Count <= row Then DataGridView1.Rows.Add()
         DataGridView1(0, row).Value = no
         DataGridView1(1, row).Value = name

@@ -550,8 +550,8 @@ Exit2:
                 ZK_Num_OASC = InData(2)
                 ZK_Num_Label = InData(3)
                 ' The four counts are the lengths of four consecutive sections, read as one block
-                ' starting at ChineseUcode_Addr + 4.
-                If ReadWriteData(ModAddr, 3, ChineseUcode_Addr + 4, ZK_Num_HZ + ZK_Num_OHZ + ZK_Num_OASC + ZK_Num_Label, 0) = False Then
+                ' starting at ChineseUcode_Addr + 4. Empty tables need no read.
+                If ZK_Num_HZ + ZK_Num_OHZ + ZK_Num_OASC + ZK_Num_Label > 0 AndAlso ReadWriteData(ModAddr, 3, ChineseUcode_Addr + 4, ZK_Num_HZ + ZK_Num_OHZ + ZK_Num_OASC + ZK_Num_Label, 0) = False Then
                     WorkNum = 0
                     Exit Sub
                 End If

@@ -48,10 +48,12 @@ Public Class Controller
                 Holding(monitorAddr + 170) = code
                 Holding(monitorAddr + 171) = fw
                 Holding(1603) = Password
-                ' The font's character tables (006 ChineseUcode_Addr): four counts, then the
-                ' codes. A controller's font is never empty; this one holds one character.
-                Holding(UcodeAddr) = 1
-                Holding(UcodeAddr + 4) = AscW("中"c)
+                ' The display, 88 characters from register 500, the first of each pair in the high
+                ' byte, shows the name.
+                Dim lcd As String = model.PadRight(88)
+                For k As Integer = 0 To 43
+                    Holding(500 + k) = CUShort((AscW(lcd(2 * k)) << 8) Or AscW(lcd(2 * k + 1)))
+                Next
             Case "easYgenX400", "taldaRex"
                 ' Monitor word 50 is the firmware (gates 4000/4100/5000 and the second coil block), 71 the model.
                 fw = If(model = "taldaRex", 30, 21)
