@@ -162,7 +162,7 @@ Public Class X800JobsTests
         Dim page As FrmWW_GenStatus = Global.AlroVia.My.MyProject.Forms.FrmWW_GenStatus
         Connect(page)
         page.ShowValues()
-        Assert.Equal({GetActionName(1), GetActionName(9)}, page.ListBox1.Items.Cast(Of String).ToArray())
+        Assert.Equal({GetActionName(1), GetActionName(9)}, page.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
     End Sub
 
     <Fact>
@@ -177,9 +177,7 @@ Public Class X800JobsTests
         Dim page As FrmWW_Miscellaneous_Monitor = Global.AlroVia.My.MyProject.Forms.FrmWW_Miscellaneous_Monitor
         Connect(page)
         RunUntil(Function() Not ComCmd.ReadMonitorData)
-        page.Timer1.Stop()
-        Dim show As Reflection.MethodInfo = GetType(FrmWW_Miscellaneous_Monitor).GetMethod("ShowValues", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        show.Invoke(page, Nothing)
+        page.ShowValues()
         Assert.Equal("Door", page.DataGridView1(1, 1).Value)
         Assert.Equal("ON", page.DataGridView1(2, 1).Value)
         Assert.Equal("OFF", page.DataGridView1(2, 0).Value)

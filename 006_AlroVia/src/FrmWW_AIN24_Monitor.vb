@@ -31,7 +31,7 @@ Public Class FrmWW_AIN24_Monitor
         ShowValues()
     End Sub
 
-    Protected Overridable Sub ShowValues()
+    Protected Friend Overridable Sub ShowValues()
         Dim row As Integer = 0
         For b As Integer = 0 To Blocks.GetUpperBound(0)
             ShowRegisters(DataGridView1, row, Blocks(b, 0), ModConfig, Blocks(b, 1), Blocks(b, 2))

@@ -15,7 +15,7 @@ Public Class FrmWW_EXP_Monitor
         DataGridView1.Columns(2).HeaderText = "State"
     End Sub
 
-    Protected Overrides Sub ShowValues()
+    Protected Friend Overrides Sub ShowValues()
         If BitData Is Nothing Then Exit Sub
         Dim names() As String
         With Monitor_string

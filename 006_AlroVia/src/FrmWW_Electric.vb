@@ -5,7 +5,7 @@
 Public Class FrmWW_Electric
     Inherits FrmWW_AIN24_Monitor
 
-    Protected Overrides Sub ShowValues()
+    Protected Friend Overrides Sub ShowValues()
         If RealTimeData IsNot Nothing Then ShowRegisters(DataGridView1, 0, JianKongAddr, RealTimeData, 0, RealTimeData.Length)
     End Sub
 End Class

@@ -11,7 +11,7 @@ Public Class FrmWW_Miscellaneous_Monitor
         ComCmd.ReadMonitorData = True
     End Sub
 
-    Protected Overrides Sub ShowValues()
+    Protected Friend Overrides Sub ShowValues()
         If BitData Is Nothing Then Exit Sub
         Check_MonitoringControl()
         Dim names() As String

@@ -16,6 +16,7 @@ Public Class FrmWW_SDCard
 
     Public Sub New()
         ClientSize = New Size(640, 400)
+        Frm_Event.SetHeaders(DataGridView1)
         Panel1.Controls.AddRange(New Control() {Label1, NumericUpDown1, NumericUpDown2, Button1})
         Controls.AddRange(New Control() {DataGridView1, Panel1})
     End Sub

@@ -15,12 +15,17 @@ Public Class Frm_Event
     Public Sub New()
         ClientSize = New Size(640, 400)
         DataGridView1.ColumnCount = 4
-        DataGridView1.Columns(0).HeaderText = "Type"
-        DataGridView1.Columns(1).HeaderText = "Event"
-        DataGridView1.Columns(2).HeaderText = "Date"
-        DataGridView1.Columns(3).HeaderText = "Time"
+        SetHeaders(DataGridView1)
         Panel1.Controls.AddRange(New Control() {Button1, Button2, Label1})
         Controls.AddRange(New Control() {DataGridView1, Panel1})
+    End Sub
+
+    ''' <summary>Names the columns a record's type, event name, date and time fill (EventLog 0 to 3).</summary>
+    Friend Shared Sub SetHeaders(ByVal grid As DataGridView)
+        Dim names() As String = {"Type", "Event", "Date", "Time"}
+        For k As Integer = 0 To 3
+            grid.Columns(k).HeaderText = names(k)
+        Next
     End Sub
 
     ''' <summary>Shows the records the last read left in EventLog.</summary>

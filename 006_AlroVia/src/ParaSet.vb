@@ -351,9 +351,9 @@ Module ParaSet
         "Error reading configuration data!", _
         "Printing finished!", _
         "An error occurred while printing!", _
-        "Read event log", _
-        "Event log read successfully!", _
-        "Failed to read the event log!", _
+        "Read history records", _
+        "History records read successfully!", _
+        "Failed to read the history records!", _
         "Delete event log", _
         "Event log cleared!", _
         "Failed to clear the event log!", _
