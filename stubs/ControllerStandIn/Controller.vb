@@ -172,8 +172,12 @@ Public Class Controller
         Return b
     End Function
 
+    ''' <summary>Where each coil and register write is told (the console program tells them on its console).</summary>
+    Public Shared Log As IO.TextWriter = IO.TextWriter.Null
+
     Private Sub Store(ByVal fc As Byte, ByVal addr As Integer, ByVal value As Integer)
         If fc = 5 Then Coils(addr) = (value = &HFF00) Else Holding(addr) = CUShort(value)
+        Log.WriteLine(If(fc = 5, "coil {0} = {1}", "register {0} = {2}"), addr, If(Coils(addr), "on", "off"), value)
     End Sub
 
     ''' <summary>

@@ -11,6 +11,7 @@ Module Program
         Dim code As Integer = If(args.Length > 1, CInt(args(1)), Controller.DefaultCode(args(0)))
         Dim usb As String = Environment.GetEnvironmentVariable("ALROVIA_USB_PORT")
         Dim server As New StandInServer(New Controller(args(0), code), 502, If(String.IsNullOrEmpty(usb), 5020, CInt(usb)))
+        Controller.Log = Console.Out
         server.Start()
         Console.WriteLine("{0} (model code {1}) on Modbus TCP 127.0.0.1:{2}, USB loopback 127.0.0.1:{3}; controller password {4}",
                           args(0), code, server.TcpPort, server.UsbPort, Controller.Password)
