@@ -74,52 +74,19 @@ Public Class easYlite_200
             fr.Enabled = False
             fr.Enabled = True
         End If
-        Dim xmlset As New Xml.XmlWriterSettings()
-        xmlset.Indent = True
-        Using xmlwrite As Xml.XmlWriter = Xml.XmlWriter.Create(FileName, xmlset)
-            xmlwrite.WriteStartElement("Controller")
-            xmlwrite.WriteStartElement("Info")
-            xmlwrite.WriteElementString("Version", Soft_Version)
-            xmlwrite.WriteElementString("ConName", ContrConfigName)
-            xmlwrite.WriteElementString("IFWriteContrPassword", IIf(IFWriteContrPassword, 1, 0))
-            xmlwrite.WriteEndElement()
-            xmlwrite.WriteStartElement("Config")
-            xmlwrite.WriteStartElement(BigConfig_Module.Name)
-            For i As Integer = 0 To BigConfig_Module.ConfigList.Count - 1
-                xmlwrite.WriteStartElement("N" + Format(i + 1, "0000"))
-                xmlwrite.WriteAttributeString("Value", BigConfig_Module.ConfigList(i).IndataValue)
-                xmlwrite.WriteEndElement()
-            Next
-            xmlwrite.WriteEndElement()
-            xmlwrite.WriteEndElement()
-            xmlwrite.WriteEndElement()
-        End Using
+        WriteConfigFile(FileName, IFWriteContrPassword, BigConfig_Module)
         Return True
     End Function
 
     ''' <summary>Reads the block back by position; the open page then shows the loaded values.</summary>
     Public Overrides Function LoadFile(ByVal FileName As String) As Boolean
-        Dim xmlDoc As New Xml.XmlDocument()
-        Try
-            xmlDoc.XmlResolver = Nothing
-            xmlDoc.Load(FileName)
-            IFWriteContrPassword = Val(xmlDoc.SelectSingleNode("//IFWriteContrPassword").InnerText) = 1
-            Dim xmlnode As Xml.XmlNode = xmlDoc.SelectSingleNode("//" + BigConfig_Module.Name)
-            If xmlnode Is Nothing Then Return False
-            Dim i As Integer = 0
-            For Each node As Xml.XmlNode In xmlnode.ChildNodes
-                BigConfig_Module.ConfigList(i).IndataValue = Val(node.Attributes("Value").Value)
-                i += 1
-            Next
-            ReadValueFlag = True
-            If fr IsNot Nothing Then
-                fr.Enabled = False
-                fr.Enabled = True
-            End If
-            Return True
-        Catch ex As Exception
-            Return False
-        End Try
+        If Not ReadConfigFile(FileName, IFWriteContrPassword, BigConfig_Module) Then Return False
+        ReadValueFlag = True
+        If fr IsNot Nothing Then
+            fr.Enabled = False
+            fr.Enabled = True
+        End If
+        Return True
     End Function
 
     Public Overrides Sub Main_Cycle()

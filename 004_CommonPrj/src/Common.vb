@@ -194,6 +194,60 @@ Public Class Common
     Public Overridable Function ConvertConfigFile(ByVal Filename As String, ByVal tempStr As String) As Boolean
         Return False
     End Function
+
+    ''' <summary>
+    ''' Writes a .wsct file in the layout every part uses: Controller, then Info (Version, ConName,
+    ''' IFWriteContrPassword as 1 or 0), then Config with one element per block, each holding an
+    ''' N0001… child per entry.
+    ''' </summary>
+    Protected Shared Sub WriteConfigFile(ByVal FileName As String, ByVal writePassword As Boolean, ByVal ParamArray blocks() As BigConfigBase)
+        Dim xmlset As New Xml.XmlWriterSettings()
+        xmlset.Indent = True
+        Using xmlwrite As Xml.XmlWriter = Xml.XmlWriter.Create(FileName, xmlset)
+            xmlwrite.WriteStartElement("Controller")
+            xmlwrite.WriteStartElement("Info")
+            xmlwrite.WriteElementString("Version", Soft_Version)
+            xmlwrite.WriteElementString("ConName", ContrConfigName)
+            xmlwrite.WriteElementString("IFWriteContrPassword", IIf(writePassword, 1, 0))
+            xmlwrite.WriteEndElement()
+            xmlwrite.WriteStartElement("Config")
+            For Each block As BigConfigBase In blocks
+                xmlwrite.WriteStartElement(block.Name)
+                For i As Integer = 0 To block.ConfigList.Count - 1
+                    xmlwrite.WriteStartElement("N" + Format(i + 1, "0000"))
+                    xmlwrite.WriteAttributeString("Value", block.ConfigList(i).IndataValue)
+                    xmlwrite.WriteEndElement()
+                Next
+                xmlwrite.WriteEndElement()
+            Next
+            xmlwrite.WriteEndElement()
+            xmlwrite.WriteEndElement()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Reads block back by position from a file in the layout of WriteConfigFile, and the file's
+    ''' IFWriteContrPassword into writePassword. False when the file cannot be read or has no
+    ''' element for the block.
+    ''' </summary>
+    Protected Shared Function ReadConfigFile(ByVal FileName As String, ByRef writePassword As Boolean, ByVal block As BigConfigBase) As Boolean
+        Dim xmlDoc As New Xml.XmlDocument()
+        Try
+            xmlDoc.XmlResolver = Nothing
+            xmlDoc.Load(FileName)
+            writePassword = Val(xmlDoc.SelectSingleNode("//IFWriteContrPassword").InnerText) = 1
+            Dim xmlnode As Xml.XmlNode = xmlDoc.SelectSingleNode("//" + block.Name)
+            If xmlnode Is Nothing Then Return False
+            Dim i As Integer = 0
+            For Each node As Xml.XmlNode In xmlnode.ChildNodes
+                block.ConfigList(i).IndataValue = Val(node.Attributes("Value").Value)
+                i += 1
+            Next
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
 #End Region
 
     ''' <summary>
