@@ -73,10 +73,7 @@ Public Class X800JobsTests
 
     ''' <summary>From a fresh link to the read-configuration prompt, and its OK (FrmMain TmrMain_Tick).</summary>
     Private Sub ConnectAndRead(ByVal page As Form)
-        fr = page
-        page.Show()
-        WorkNum = 0
-        RunUntil(Function() RealTimeData(170) > 0 AndAlso Not ComCmd.ReadUcode)
+        Connect(page)
         ComCmd.RConfig = True
         WorkNum = 5
         RunUntil(Function() Not ComCmd.RConfig)
