@@ -1,6 +1,7 @@
 ''' <summary>
-''' Online update (Help → online update sets Click_OnLineUpdate and shows this dialog). No update
-''' server can be reached from here, so where the check would ask the server the dialog says so.
+''' Online update (Help → online update sets Click_OnLineUpdate and shows this dialog): asks the
+''' update server (setting UpdateServer in AlroVia.exe.config) for the newest version with an HTTP
+''' GET and compares it with the program's own version.
 ''' </summary>
 Public Class Frm_UpDate
     Inherits System.Windows.Forms.Form
@@ -23,6 +24,18 @@ Public Class Frm_UpDate
     Private Sub Frm_UpDate_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         If Not Click_OnLineUpdate Then Exit Sub
         Click_OnLineUpdate = False
-        Label1.Text = CommonPrj.SharedFun.GetLanString("无法连接更新服务器。", "無法連接更新伺服器。", "No update server is reachable.")
+        Dim server As String = If(Configuration.ConfigurationManager.AppSettings("UpdateServer"), "http://127.0.0.1:8080/")
+        Dim newest As Version
+        Try
+            newest = New Version(New Net.WebClient().DownloadString(server).Trim())
+        Catch ex As Net.WebException
+            Label1.Text = CommonPrj.SharedFun.GetLanString("无法连接更新服务器。", "無法連接更新伺服器。", "No update server is reachable.")
+            Exit Sub
+        End Try
+        If newest > New Version(Application.ProductVersion) Then
+            Label1.Text = CommonPrj.SharedFun.GetLanString("有新版本可用：", "有新版本可用：", "A newer version is available: ") & newest.ToString()
+        Else
+            Label1.Text = CommonPrj.SharedFun.GetLanString("当前版本已是最新版本。", "當前版本已是最新版本。", "This version is the newest.")
+        End If
     End Sub
 End Class
