@@ -32,6 +32,7 @@ Public Class FrmWW_Calibrate_VoltCurrent
     Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.ReadJZData = False
         ComCmd.ReadMonitorData = False
+        Timer1.Enabled = False
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick

@@ -291,8 +291,9 @@ Public Class easYgenX400
     ''' </summary>
     Public Overrides Sub TreeViewEvents(ByVal e As System.Windows.Forms.TreeViewEventArgs)
         ' The previous page is closed before a new one replaces it, so pages opened here do not
-        ' pile up.
+        ' pile up; a key with no page leaves none open.
         If fr IsNot Nothing Then fr.Close()
+        fr = Nothing
         Dim str As String = ""
         Select Case e.Node.Name
             Case "PARAMETER", "Configure measurement"

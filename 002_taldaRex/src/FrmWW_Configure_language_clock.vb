@@ -9,6 +9,7 @@ Public Class FrmWW_Configure_language_clock
     Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         WriteValue()
         ComCmd.ReadMonitorData = False
+        Timer1.Enabled = False
     End Sub
 
     Private Sub Frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

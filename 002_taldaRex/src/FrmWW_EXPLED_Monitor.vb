@@ -13,6 +13,7 @@ Public Class FrmWW_EXPLED_Monitor
     Private Sub FrmWW_EXPLED_Monitor_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Clears the flag this form sets on load.
         ComCmd.ReadMonitorData = False
+        Timer1.Enabled = False
     End Sub
 
     Private Sub FrmWW_EXPLED_Monitor_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load

@@ -25,6 +25,7 @@ Public Class FrmWW_GenStatus
 
     Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.ReadMonitorData = False
+        Timer1.Enabled = False
     End Sub
 
     Private Sub Frm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load

@@ -291,9 +291,10 @@ Public Class taldaRex
 
     Public Overrides Sub TreeViewEvents(ByVal e As TreeViewEventArgs)
         ' The previous page is closed before the next one is built, so at most one page held in fr
-        ' is open at a time.
+        ' is open at a time; a key with no page leaves none open.
         If Not (fr Is Nothing) Then
             fr.Close()
+            fr = Nothing
         End If
 
         Dim tempstring As String = ""

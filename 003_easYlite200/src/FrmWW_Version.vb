@@ -31,6 +31,10 @@ Public Class FrmWW_Version
         Timer1.Enabled = True
     End Sub
 
+    Private Sub FrmWW_Version_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        Timer1.Enabled = False
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
         ShowValues()
     End Sub
