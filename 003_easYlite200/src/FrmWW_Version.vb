@@ -1,6 +1,9 @@
 Imports CommonPrj.Common
 
-''' <summary>The version page: the monitor words RealTimeData(0..5), refreshed once a second.</summary>
+''' <summary>
+''' The version page: the monitor words RealTimeData(0..5), read by the work cycle while the page is
+''' open (ComCmd.ReadMonitorData) and shown once a second.
+''' </summary>
 Public Class FrmWW_Version
     Inherits System.Windows.Forms.Form
 
@@ -29,6 +32,11 @@ Public Class FrmWW_Version
     Private Sub FrmWW_Version_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         ShowValues()
         Timer1.Enabled = True
+        ComCmd.ReadMonitorData = True
+    End Sub
+
+    Private Sub FrmWW_Version_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        ComCmd.ReadMonitorData = False
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick

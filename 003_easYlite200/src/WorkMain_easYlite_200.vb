@@ -39,12 +39,14 @@ Module WorkMain_easYlite_200
                     Exit Sub
                 End If
                 ProgressBar.Value = 100
-                ' The open page reloads from the block when it is enabled again with the flag set.
+                ' The open page reloads from the block when it is enabled again with the flag set;
+                ' cleared again, so a dialog later stores the page's edits instead.
                 ReadValueFlag = True
                 If fr IsNot Nothing Then
                     fr.Enabled = False
                     fr.Enabled = True
                 End If
+                ReadValueFlag = False
                 ComCmd.RConfig = False
                 ProgressBar.Visible = False
                 MsgBox(Info(info_Text.读取配置完成), MsgBoxStyle.Information)
@@ -66,6 +68,7 @@ Module WorkMain_easYlite_200
                     fr.Enabled = False
                     fr.Enabled = True
                 End If
+                ProgressBar.Visible = True
                 ProgressBar.Value = 10
                 If BigConfig_Module.ReadModValue() AndAlso BigConfig_Module.WriteConfig(10, 90) Then
                     ComCmd.WConfig = False

@@ -86,6 +86,7 @@ Public Class easYlite_200
             fr.Enabled = False
             fr.Enabled = True
         End If
+        ReadValueFlag = False
         Return True
     End Function
 

@@ -78,6 +78,7 @@ Public Class TORDAREL
             fr.Enabled = False
             fr.Enabled = True
         End If
+        ReadValueFlag = False
         Return True
     End Function
 

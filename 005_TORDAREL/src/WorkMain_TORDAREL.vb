@@ -45,6 +45,7 @@ Module WorkMain_TORDAREL
                     fr.Enabled = False
                     fr.Enabled = True
                 End If
+                ReadValueFlag = False
                 ComCmd.RConfig = False
                 ProgressBar.Visible = False
                 MsgBox(Info(info_Text.读取配置完成), MsgBoxStyle.Information)
@@ -65,6 +66,7 @@ Module WorkMain_TORDAREL
                     fr.Enabled = False
                     fr.Enabled = True
                 End If
+                ProgressBar.Visible = True
                 ProgressBar.Value = 10
                 If BigConfig_GSM1.ReadModValue() AndAlso BigConfig_GSM1.WriteConfig(10, 90) Then
                     ComCmd.WConfig = False

@@ -700,6 +700,8 @@ Partial Public Class FrmMain
                     End Select
                 End With
             Case "WWDMODEM-3G"
+                ' The modem's work cycle reads GSMSignal and RS485Signal only while monitoring.
+                CommonPrj.Common.ComCmd.ReadMonitorData = True
                 ToolStripStatusLabel6.Visible = False
                 TslGSM.Visible = True
                 TLSRS485.Visible = True
