@@ -1,7 +1,8 @@
 ''' <summary>
 ''' easYlite-200 and WWDMODEM-3G pages through their controller classes and the stand-in: an edit
 ''' made after a read outlives a dialog (under Mono a modal dialog disables the open page and
-''' enables it again) and is written; the easYlite-200 Version page shows the monitor registers.
+''' enables it again) and is written; the easYlite-200 Version page and the modem's status bar
+''' follow the monitor registers.
 ''' </summary>
 Public Class SmallPartsPagesTests
     ''' <summary>A modal dialog while the page is open, as the write's warning; the link closes it.</summary>
@@ -73,6 +74,30 @@ Public Class SmallPartsPagesTests
             Assert.Equal({"21", "3", "2024", "6", "15", "42"}, shown())
             page.Close()
             CommonPrj.Common.fr = Nothing
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Modem_status_bar_follows_the_GSM_signal_and_RS485_registers()
+        Using link As New StandInLink
+            Dim c As New TORDAREL.TORDAREL("WWDMODEM-3G")
+            link.Server.Controller.Holding(2000) = 20
+            link.Server.Controller.Holding(2001) = 1
+            CommonPrj.Common.GSMSignal = 0
+            ' The main window's alarm timer shows the modem's signals while the modem is monitored.
+            Dim main As AlroVia.FrmMain = Global.AlroVia.My.MyProject.Forms.FrmMain
+            Dim monitored As String = AlroVia.Define.CurrentMonitorModuleName
+            AlroVia.Define.CurrentMonitorModuleName = "WWDMODEM-3G"
+            CommonPrj.Common.ComData_Err = False
+            Dim t0 As Date = Now
+            While CommonPrj.Common.GSMSignal <> 20 AndAlso (Now - t0).TotalSeconds < 5
+                c.Main_Cycle()
+                Application.DoEvents()
+            End While
+            AlroVia.Define.CurrentMonitorModuleName = monitored
+            CommonPrj.Common.ComCmd.ReadMonitorData = False
+            Assert.Equal(20, CommonPrj.Common.GSMSignal)
+            Assert.True(CommonPrj.Common.RS485Signal)
         End Using
     End Sub
 End Class
