@@ -47,7 +47,7 @@ Namespace Global.UserControl
         ''' <summary>Raised whenever CValue changes, by the user or by code.</summary>
         Public Event CValueChange(ByVal sender As Object, ByVal e As EventArgs)
 
-        Public WithEvents NumericUpDown1 As New System.Windows.Forms.NumericUpDown
+        Public WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown = New NumberBox
         Private WithEvents TrackBar1 As New System.Windows.Forms.TrackBar
         Private WithEvents ComboBox1 As New System.Windows.Forms.ComboBox
         Private WithEvents TextBox1 As New System.Windows.Forms.TextBox
@@ -345,6 +345,21 @@ Namespace Global.UserControl
         Private Sub Text_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles ComboBox1.KeyDown, TextBox1.KeyDown
             If e.KeyCode = Keys.Enter Then TakeText(CType(sender, Control).Text)
         End Sub
+
+        ''' <summary>
+        ''' The number box, ready for the next key after each write of its text. Mono's box marks its
+        ''' own writes with ChangingText and clears the mark only in the TextChanged a write raises;
+        ''' rewriting the text it already shows (a set CNumPoint, or a typed 5 shown again as 5) raises
+        ''' none, so the user's next key was taken for the box's own write and never parsed.
+        ''' </summary>
+        Private Class NumberBox
+            Inherits System.Windows.Forms.NumericUpDown
+
+            Protected Overrides Sub UpdateEditText()
+                MyBase.UpdateEditText()
+                ChangingText = False
+            End Sub
+        End Class
     End Class
 
 End Namespace
