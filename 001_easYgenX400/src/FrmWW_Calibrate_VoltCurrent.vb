@@ -12,6 +12,11 @@ Public Class FrmWW_Calibrate_VoltCurrent
         {Monitor.市电UA, 1}, {Monitor.市电UB, 1}, {Monitor.市电UC, 1}, {Monitor.发电UA, 1}, {Monitor.发电UB, 1}, {Monitor.发电UC, 1},
         {Monitor.A相电流, 1}, {Monitor.B相电流, 1}, {Monitor.C相电流, 1}, {Monitor.水温电阻值, 1}, {Monitor.油压电阻值, 1}, {Monitor.液位电阻值, 1},
         {Monitor.电池电压, 10}, {Monitor.D正电压, 10}, {Monitor.可编程传感器1电阻值, 1}}
+    ''' <summary>The row names in Traditional Chinese and English, in Adjust order (the Chinese are the Adjust names).</summary>
+    Private Shared ReadOnly Names_TW() As String = {"UA1係數", "UB1係數", "UC1係數", "UA2係數", "UB2係數", "UC2係數", "IA係數", "IB係數", "IC係數",
+        "水溫電阻型係數", "油壓電阻型係數", "液位電阻型係數", "電池電壓係數", "D+電壓係數", "可編程電阻型係數"}
+    Private Shared ReadOnly Names_E() As String = {"Mains UA", "Mains UB", "Mains UC", "Generator UA", "Generator UB", "Generator UC", "Current IA", "Current IB", "Current IC",
+        "Temperature", "Oil pressure", "Level", "Battery voltage", "D+ voltage", "Analog input 2"}
 
     Private Sub Frm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Button1.Text = GetLanString("标定", "標定", "Calibrate")
@@ -22,7 +27,7 @@ Public Class FrmWW_Calibrate_VoltCurrent
             DataGridView1.Columns(i).ReadOnly = i < 3
         Next
         For i As Integer = 0 To Readings.GetLength(0) - 1
-            DataGridView1.Rows.Add([Enum].GetName(GetType(Adjust), i), "", "", "")
+            DataGridView1.Rows.Add(GetLanString([Enum].GetName(GetType(Adjust), i), Names_TW(i), Names_E(i)), "", "", "")
         Next
         ComCmd.ReadMonitorData = True
         ComCmd.ReadJZData = True

@@ -23,6 +23,40 @@ Public Class FrmWW_GenStatus
         Nothing,
         New String() {"电池过压停机报警", "电池欠压停机报警", "充电失败停机报警", "保留1", "保留2", "保留3", "保留4", "保留5"}}
 
+    ''' <summary>The same flags in Traditional Chinese and English, shown by GetLanString like the ParaSet tables.</summary>
+    Private Shared ReadOnly AlarmGroups_TW()() As String = {
+        New String() {"公共報警", "公共警告報警", "公共停機報警", "遠程模式", "保留", "保留1", "市電帶負載", "發電帶負載"},
+        New String() {"緊急停機", "超速報警停機", "欠速報警停機", "速度信號丟失停機", "過頻報警停機", "欠頻報警停機", "過壓報警停機", "欠壓報警停機"},
+        New String() {"發電過流停機", "起動失敗", "水溫高報警停機", "油壓低報警停機", "頻率丟失報警", "輸入口停機報警", "燃油位低停機報警", "冷卻液低停機報警"},
+        New String() {"水溫高警告報警", "油壓低警告報警", "發電過流警告報警", "停機失敗警告報警", "油位低警告", "充電失敗警告", "電池電壓過低警告報警", "電池電壓過高警告報警"},
+        New String() {"輸入口警告報警", "速度信號丟失警告", "冷卻液低警告", "溫度傳感器開路警告", "油壓傳感器開路警告", "維護時間到警告", "充電器充電失敗警告", "過功率警告"},
+        New String() {"系統在半自動模式", "系統在自動模式", "系統在手動模式", "系統在停機模式", "溫度傳感器開路停機", "油壓傳感器開路停機", "維護時間到停機報警", "過功率停機報警"},
+        New String() {"緊急停機輸入", "可編程輸入口1", "可編程輸入口2", "可編程輸入口3", "可編程輸入口4", "可編程輸入口5", "發電開關失敗警告", "市電開關失敗警告"},
+        New String() {"起動繼電器輸出", "燃油繼電器輸出", "可編程輸出口1", "可編程輸出口2", "可編程輸出口3", "可編程輸出口4", "保留3", "保留4"},
+        New String() {"市電故障", "市電正常", "市電過壓", "市電欠壓", "市電缺相", "保留1", "可編程傳感器1開路警告", "可編程傳感器1警告報警"},
+        New String() {"發電正常", "發電過壓", "發電欠壓", "發電過頻", "發電欠頻", "發電過流警告", "定時不開機時間內", "ECU警告"},
+        New String() {"ECU停機報警", "ECU通信失敗報警", "可編程傳感器1開路停機", "可編程傳感器1停機報警", "擴展燈板1通信失敗停機", "擴展燈板2通信失敗停機", "保留5", "保留6"}}
+    Private Shared ReadOnly AlarmGroups_E()() As String = {
+        New String() {"Common alarm", "Common warning", "Common shutdown", "Remote mode", "Reserved", "Reserved", "Mains on load", "Generator on load"},
+        New String() {"Emergency stop", "Overspeed shutdown", "Underspeed shutdown", "Loss of speed signal shutdown", "Overfrequency shutdown", "Underfrequency shutdown", "Generator overvoltage shutdown", "Generator undervoltage shutdown"},
+        New String() {"Generator overcurrent shutdown", "Start failure", "High temperature shutdown", "Low oil pressure shutdown", "Loss of frequency", "Input shutdown", "Low fuel level shutdown", "Low coolant level shutdown"},
+        New String() {"High temperature warning", "Low oil pressure warning", "Generator overcurrent warning", "Stop failure warning", "Low fuel level warning", "Charge alternator failure warning", "Battery undervoltage warning", "Battery overvoltage warning"},
+        New String() {"Input warning", "Loss of speed signal warning", "Low coolant level warning", "Temperature sensor open warning", "Oil pressure sensor open warning", "Maintenance due warning", "Battery charger failure warning", "Overload warning"},
+        New String() {"System in semi-auto mode", "System in auto mode", "System in manual mode", "System in stop mode", "Temperature sensor open shutdown", "Oil pressure sensor open shutdown", "Maintenance due shutdown", "Overload shutdown"},
+        New String() {"Emergency stop input", "Discrete input 1", "Discrete input 2", "Discrete input 3", "Discrete input 4", "Discrete input 5", "GCB failure warning", "MCB failure warning"},
+        New String() {"Crank relay output", "Fuel relay output", "Discrete output 1", "Discrete output 2", "Discrete output 3", "Discrete output 4", "Reserved", "Reserved"},
+        New String() {"Mains failure", "Mains normal", "Mains overvoltage", "Mains undervoltage", "Mains phase loss", "Reserved", "Analog input 2 open warning", "Analog input 2 warning"},
+        New String() {"Generator normal", "Generator overvoltage", "Generator undervoltage", "Generator overfrequency", "Generator underfrequency", "Generator overcurrent warning", "Auto start inhibit active", "ECU warning"},
+        New String() {"ECU shutdown", "ECU communication failure", "Analog input 2 open shutdown", "Analog input 2 shutdown", "Ext. LED 1 communication failure shutdown", "Ext. LED 2 communication failure shutdown", "Reserved", "Reserved"}}
+    Private Shared ReadOnly AlarmGroups1_TW()() As String = {
+        New String() {"擴展燈板1通信失敗警告", "擴展燈板2通信失敗警告", "超速警告", "欠速警告", "過頻警告", "欠頻警告", "發電過壓警告", "發電欠壓警告"},
+        Nothing,
+        New String() {"電池過壓停機報警", "電池欠壓停機報警", "充電失敗停機報警", "保留1", "保留2", "保留3", "保留4", "保留5"}}
+    Private Shared ReadOnly AlarmGroups1_E()() As String = {
+        New String() {"Ext. LED 1 communication failure warning", "Ext. LED 2 communication failure warning", "Overspeed warning", "Underspeed warning", "Overfrequency warning", "Underfrequency warning", "Generator overvoltage warning", "Generator undervoltage warning"},
+        Nothing,
+        New String() {"Battery overvoltage shutdown", "Battery undervoltage shutdown", "Charge alternator failure shutdown", "Reserved", "Reserved", "Reserved", "Reserved", "Reserved"}}
+
     Private Sub Frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.ReadMonitorData = False
     End Sub
@@ -55,10 +89,10 @@ Public Class FrmWW_GenStatus
         ' The flags set now, by name.
         Dim active As New List(Of String)
         For k As Integer = 0 To AlarmGroups.Length - 1
-            AddFlags(active, AlarmGroups(k), RealTimeByteData(k))
+            AddFlags(active, AlarmGroups(k), AlarmGroups_TW(k), AlarmGroups_E(k), RealTimeByteData(k))
         Next
         For k As Integer = 0 To AlarmGroups1.Length - 1
-            If AlarmGroups1(k) IsNot Nothing Then AddFlags(active, AlarmGroups1(k), RealTimeByte1(k))
+            If AlarmGroups1(k) IsNot Nothing Then AddFlags(active, AlarmGroups1(k), AlarmGroups1_TW(k), AlarmGroups1_E(k), RealTimeByte1(k))
         Next
         If Not active.SequenceEqual(ListBox1.Items.Cast(Of String)) Then
             ListBox1.Items.Clear()
@@ -66,10 +100,10 @@ Public Class FrmWW_GenStatus
         End If
     End Sub
 
-    Private Sub AddFlags(ByVal active As List(Of String), ByVal group() As String, ByVal flags As Byte)
+    Private Sub AddFlags(ByVal active As List(Of String), ByVal group() As String, ByVal group_TW() As String, ByVal group_E() As String, ByVal flags As Byte)
         For bit As Integer = 0 To 7
             Dim name As String = group(bit)
-            If BitByteN(flags, bit) AndAlso Not name.StartsWith("保留") Then active.Add(name)
+            If BitByteN(flags, bit) AndAlso Not name.StartsWith("保留") Then active.Add(GetLanString(name, group_TW(bit), group_E(bit)))
         Next
     End Sub
 End Class
