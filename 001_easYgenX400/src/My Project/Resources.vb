@@ -1,9 +1,9 @@
 ' The part's images are not in the first commit: each is a blank placeholder of the size of the
-' control that shows it.
+' control that shows it, but for the LED states, each a plain fill (as in AlroVia's Resources).
 Namespace My.Resources
     Friend Module Resources
-        Friend ReadOnly Property Green_Ulight As New System.Drawing.Bitmap(16, 16)
-        Friend ReadOnly Property LED亮 As New System.Drawing.Bitmap(16, 16)
+        Friend ReadOnly Property Green_Ulight As System.Drawing.Bitmap = CommonPrj.PlainImage(System.Drawing.Color.FromArgb(0, 100, 0))
+        Friend ReadOnly Property LED亮 As System.Drawing.Bitmap = CommonPrj.PlainImage(System.Drawing.Color.FromArgb(255, 40, 40))
         Friend ReadOnly Property LeftNew As New System.Drawing.Bitmap(16, 16)
         Friend ReadOnly Property LeftNewRed As New System.Drawing.Bitmap(16, 16)
         Friend ReadOnly Property RightNew As New System.Drawing.Bitmap(16, 16)
