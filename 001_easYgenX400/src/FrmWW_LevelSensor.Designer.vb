@@ -13,11 +13,11 @@ Partial Class FrmWW_LevelSensor
         Me.ComboBox2 = NewCombo(Me.GroupBox1, Me.Label2)
         Me.Button1 = New System.Windows.Forms.Button
         Me.Button1.Image = My.Resources.Resources.曲线
-        Me.Button1.SetBounds(425, Me.ComboBox2.Top, 26, 22)
+        Me.Button1.SetBounds(425, Me.ComboBox2.Top, 80, 22)
         Me.GroupBox1.Controls.Add(Me.Button1)
         Me.Button2 = New System.Windows.Forms.Button
         Me.Button2.BackgroundImage = My.Resources.Resources.openfolderHS
-        Me.Button2.SetBounds(455, Me.ComboBox2.Top, 26, 22)
+        Me.Button2.SetBounds(509, Me.ComboBox2.Top, 80, 22)
         Me.GroupBox1.Controls.Add(Me.Button2)
         Me.EditConfig_1 = NewEdit(Me.GroupBox1, "%", 0, 100)
         Me.EditConfig_2 = NewEdit(Me.GroupBox1, "%", 0, 100)

@@ -64,6 +64,8 @@ Public Class FrmWW_LevelSensor
         GroupBox1.Text = GetLanString("模拟输入口1", "模擬輸入口1", "Analog input 1")
         Label1.Text = BigConfig_2000.ConfigList(54).Name
         Label2.Text = BigConfig_1000.ConfigList(83).Name
+        Button1.Text = GetLanString("曲线", "曲線", "Curve")
+        Button2.Text = GetLanString("导入", "導入", "Import")
         EditConfig_1.CName = BigConfig_1000.ConfigList(31).Name
         EditConfig_2.CName = BigConfig_2000.ConfigList(40).Name
         GroupBox2.Text = GetLanString("燃油泵", "燃油泵", "Fuel pump")

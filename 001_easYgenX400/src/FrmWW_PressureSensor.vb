@@ -76,6 +76,8 @@ Public Class FrmWW_PressureSensor
                 Me.Label1.Text = "曲线类型"
                 Me.Label2.Text = "开路动作"
                 Me.Label3.Text = "油压低报警动作"
+                Me.Button1.Text = "曲线"
+                Me.Button2.Text = "导入"
                 EditConfig_1.CName = "油压低停机阈值" 'Low limit shutdown
                 EditConfig_2.CName = "油压低报警阈值" 'Low limit warning
             Case Common._Language.TaiWan
@@ -84,6 +86,8 @@ Public Class FrmWW_PressureSensor
                 Me.Label1.Text = "曲綫類型"
                 Me.Label2.Text = "開路動作"
                 Me.Label3.Text = "油壓低報警動作"
+                Me.Button1.Text = "曲線"
+                Me.Button2.Text = "導入"
                 EditConfig_1.CName = "油壓低閾值"
                 EditConfig_1.CName = "油壓低停機閾值"
                 EditConfig_2.CName = "油壓低報警閾值"
@@ -92,6 +96,8 @@ Public Class FrmWW_PressureSensor
                 Me.Label1.Text = "Type"
                 Me.Label2.Text = "Wire break alarm"
                 Me.Label3.Text = "Low limit action"
+                Me.Button1.Text = "Curve"
+                Me.Button2.Text = "Import"
                 EditConfig_1.CName = "Low limit shutdown" 'Low limit shutdown
                 EditConfig_2.CName = "Low limit warning" 'Low limit warning
         End Select

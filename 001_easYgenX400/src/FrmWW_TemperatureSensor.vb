@@ -103,6 +103,8 @@ Public Class FrmWW_TemperatureSensor
             EditConfig_3.CName = "关闭"
             EditConfig_4.CName = "最长输出时间"
             Label3.Text = "温度高报警动作"
+            Button1.Text = "曲线"
+            Button2.Text = "导入"
 
         ElseIf Language = _Language.ChineseT_TW Then '中文繁体
             GroupBox1.Text = "溫度傳感器"
@@ -116,6 +118,8 @@ Public Class FrmWW_TemperatureSensor
             EditConfig_3.CName = "關閉"
             EditConfig_4.CName = "最長輸出時間"
             Label3.Text = "溫度高報警動作"
+            Button1.Text = "曲線"
+            Button2.Text = "導入"
         Else
             GroupBox1.Text = "Temperature"
             Label1.Text = "Type"
@@ -128,6 +132,8 @@ Public Class FrmWW_TemperatureSensor
             EditConfig_3.CName = "Off"
             EditConfig_4.CName = "Delay"
             Label3.Text = "High limit action"
+            Button1.Text = "Curve"
+            Button2.Text = "Import"
         End If
     End Sub
 

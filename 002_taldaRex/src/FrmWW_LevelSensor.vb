@@ -59,6 +59,8 @@ Public Class FrmWW_LevelSensor
         GroupBox1.Text = GetLanString("模拟输入口1", "模擬輸入口1", "Analog input 1")
         Label1.Text = GetLanString("液位传感器输入类型", "液位傳感器輸入類型", "Input type")
         Label2.Text = GetLanString("液位类型", "液位類型", "Type")
+        Button1.Text = GetLanString("曲线", "曲線", "Curve")
+        Button2.Text = GetLanString("导入", "導入", "Import")
         EditConfig_1.CName = GetLanString("液位过低警告值", "液位過低警告值", "Low limit warning")
         EditConfig_2.CName = GetLanString("液位低停机报警百分比", "液位低停機報警百分比", "Low limit shutdown")
         GroupBox2.Text = GetLanString("燃油泵", "燃油泵", "Fuel pump")

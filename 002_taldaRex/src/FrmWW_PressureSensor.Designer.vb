@@ -11,11 +11,11 @@ Partial Class FrmWW_PressureSensor
         Me.ComboBox1 = NewCombo(Me.GroupBox1, Me.Label1)
         Me.Button1 = New System.Windows.Forms.Button
         Me.Button1.Image = My.Resources.Resources.曲线
-        Me.Button1.SetBounds(425, Me.ComboBox1.Top, 26, 22)
+        Me.Button1.SetBounds(425, Me.ComboBox1.Top, 80, 22)
         Me.GroupBox1.Controls.Add(Me.Button1)
         Me.Button2 = New System.Windows.Forms.Button
         Me.Button2.BackgroundImage = My.Resources.Resources.openfolderHS
-        Me.Button2.SetBounds(455, Me.ComboBox1.Top, 26, 22)
+        Me.Button2.SetBounds(509, Me.ComboBox1.Top, 80, 22)
         Me.GroupBox1.Controls.Add(Me.Button2)
         Me.Label2 = New System.Windows.Forms.Label
         Me.ComboBox2 = NewCombo(Me.GroupBox1, Me.Label2)

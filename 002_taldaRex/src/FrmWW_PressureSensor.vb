@@ -19,6 +19,8 @@ Public Class FrmWW_PressureSensor
         Label1.Text = GetLanString("曲线类型", "曲綫類型", "Type")
         Label2.Text = GetLanString("开路动作", "開路動作", "Wire break alarm")
         Label3.Text = GetLanString("油压低报警动作", "油壓低報警動作", "Low limit action")
+        Button1.Text = GetLanString("曲线", "曲線", "Curve")
+        Button2.Text = GetLanString("导入", "導入", "Import")
         EditConfig_1.CName = GetLanString("油压低停机阈值", "油壓低停機閾值", "Low limit shutdown")
         ReadValue()
     End Sub
