@@ -207,7 +207,9 @@ Partial Public Class FrmMain
             Case "Remote control"
                 fr = FrmWW_RemoteControl
             Case Else
-                Exit Sub
+                If Not FrmWW_Entries.Blocks.ContainsKey(e.Node.Name) Then Exit Sub
+                FrmWW_Entries.NodeKey = e.Node.Name
+                fr = FrmWW_Entries
         End Select
         fr.Text = e.Node.Text
         Label1.Text = e.Node.Text
