@@ -37,12 +37,18 @@ Public Class X800EntriesPageTests
         Assert.Equal(114D, CType(page.Editors(17), NumericUpDown).Value)
         CType(page.Editors(17), NumericUpDown).Value = 110
 
-        ' The function of input 1 is chosen from the model's list of input functions.
+        ' The function of input 1 is chosen from the model's list of input functions; its label is
+        ' one text, kept in Config_string, which the write encodes into its ten entries.
+        Config_string.开关量输入口1显示字符串 = "Door"
         Main.TreeView1.SelectedNode = Main.TreeView1.Nodes("PARAMETER").Nodes("Configure application")
         Assert.Equal(110US, IndataConfig(17))
-        Assert.Equal(ConfigControl.Input_E(3), CType(CType(fr, FrmWW_Entries).Editors(504), ComboBox).Text)
+        page = CType(fr, FrmWW_Entries)
+        Assert.Equal(ConfigControl.Input_E(3), CType(page.Editors(504), ComboBox).Text)
+        Assert.Equal("Door", page.Editors(509).Text)
+        page.Editors(509).Text = "Gate"
 
         Main.TreeView1.SelectedNode = frequency
+        Assert.Equal("Gate", Config_string.开关量输入口1显示字符串)
         Assert.Equal(110D, CType(CType(fr, FrmWW_Entries).Editors(17), NumericUpDown).Value)
     End Sub
 

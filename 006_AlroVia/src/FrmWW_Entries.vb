@@ -2,7 +2,8 @@
 ''' The page of each 800/700 tree node that no page of its own binds: one row per entry of the node's
 ''' block (Blocks), named as Fun_Name_init names it in the current language (by its index where it
 ''' has no name), with its value from IndataConfig, chosen from the model's list where Choices has
-''' one and else a number in the register's range. Like the other pages it reads the values on open
+''' one and else a number in the register's range. The ten entries of a label are one text, the
+''' Config_string field that the write encodes into them. Like the other pages it reads the values on open
 ''' and when enabled again after a read, and writes them back to IndataConfig when enabled again
 ''' before a write or a save and when it closes. On Configure HMI it also offers the start-up picture.
 ''' </summary>
@@ -33,13 +34,23 @@ Public Class FrmWW_Entries
         {"Power", {125, 134}}, {"Engine", {42, 58}}, {"Loading speed", {42, 42}}, {"speed", {43, 58}}, {"CAN interface", {149, 150}},
         {"Other monitoring", {59, 67}}, {"Battery voltage", {59, 67}},
         {"Configure interfaces", {143, 143, 146, 258, 934, 957}}, {"Configure maintenance", {267, 269, 1255, 1314}},
-        {"Configure counters", {1062, 1067}}, {"Switchable parameter sets", {870, 899}},
+        {"Configure counters", {}}, {"Switchable parameter sets", {870, 899}},
         {"Alternative set 1", {870, 879}}, {"Alternative set 2", {880, 889}}, {"Alternative set 3", {890, 899}},
         {"Configure language / clock", {144, 144}}, {"Configure HMI", {1161, 1162}}}
 
     ''' <summary>Each entry shown, with the control that edits it.</summary>
     Friend ReadOnly Editors As New Dictionary(Of Integer, Control)
     Friend WithEvents Button1 As New Button With {.Location = New Point(8, 8), .Width = 200}
+
+    ''' <summary>The label whose text the write encodes into the ten entries from i (Config_string_Conversion_A), or Nothing.</summary>
+    Private Shared Function LabelField(ByVal i As Integer) As Reflection.FieldInfo
+        Dim name As String = ""
+        If i >= 509 AndAlso i < 684 AndAlso (i - 509) Mod 15 = 0 Then name = "开关量输入口" & (i - 509) \ 15 + 1 & "显示字符串"
+        If i >= 1322 AndAlso i < 1557 AndAlso (i - 1322) Mod 15 = 0 Then name = "扩展输入口" & (i - 1322) \ 15 + 1 & "显示字符串"
+        If i = 1265 OrElse i = 1285 OrElse i = 1305 Then name = "维护" & (i - 1245) \ 20 & "报警显示字符串"
+        If i = 451 OrElse i = 494 Then name = "传感器" & (i - 279) \ 43 & "字符串"
+        Return GetType(_Config_string).GetField(name)
+    End Function
 
     ''' <summary>
     ''' The model's list for an entry in the current language: the input functions for the function of
@@ -72,11 +83,14 @@ Public Class FrmWW_Entries
                 If list IsNot Nothing Then
                     editor = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
                     CType(editor, ComboBox).Items.AddRange(list)
+                ElseIf LabelField(i) IsNot Nothing Then
+                    editor = New TextBox
                 End If
                 editor.SetBounds(400, y, 260, 22)
                 Controls.Add(New Label With {.Text = If(String.IsNullOrEmpty(GetName(i)), CStr(i), GetName(i)), .Location = New Point(8, y + 3), .Width = 390})
                 Controls.Add(editor)
                 Editors.Add(i, editor)
+                If TypeOf editor Is TextBox Then i += 9
                 y += 28
             Next
         Next
@@ -102,6 +116,8 @@ Public Class FrmWW_Entries
             If TypeOf entry.Value Is ComboBox Then
                 ' A value outside the list selects nothing.
                 CType(entry.Value, ComboBox).SelectedIndex = If(IndataConfig(entry.Key) < CType(entry.Value, ComboBox).Items.Count, IndataConfig(entry.Key), -1)
+            ElseIf TypeOf entry.Value Is TextBox Then
+                entry.Value.Text = LabelField(entry.Key).GetValue(Config_string)
             Else
                 CType(entry.Value, NumericUpDown).Value = IndataConfig(entry.Key)
             End If
@@ -112,6 +128,11 @@ Public Class FrmWW_Entries
         For Each entry As KeyValuePair(Of Integer, Control) In Editors
             If TypeOf entry.Value Is NumericUpDown Then
                 IndataConfig(entry.Key) = CType(entry.Value, NumericUpDown).Value
+            ElseIf TypeOf entry.Value Is TextBox Then
+                ' Config_string is a structure: the field is set on a boxed copy, which is put back.
+                Dim labels As ValueType = Config_string
+                LabelField(entry.Key).SetValue(labels, entry.Value.Text)
+                Config_string = labels
             ElseIf CType(entry.Value, ComboBox).SelectedIndex >= 0 Then
                 IndataConfig(entry.Key) = CType(entry.Value, ComboBox).SelectedIndex
             End If
