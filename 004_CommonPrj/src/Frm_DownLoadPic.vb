@@ -1,7 +1,9 @@
 ''' <summary>
 ''' The start-up picture editor: shows Common.PicData, the picture the configuration writes to the
 ''' controller, in black and white (one row per first index, each byte eight pixels across with the
-''' leftmost in the high bit, a set bit dark). Open loads a picture file into it, scaled to the
+''' leftmost in the high bit, a set bit dark; where a row would hold more bytes than there are rows,
+''' as the 700's 16 × 240, one band of eight rows per first index, one byte per column with the top
+''' row in bit 0, as the controllers' glyphs). Open loads a picture file into it, scaled to the
 ''' size of the display; OK keeps it, Cancel keeps the previous picture.
 ''' </summary>
 Public Class Frm_DownLoadPic
@@ -56,26 +58,34 @@ Public Class Frm_DownLoadPic
     ''' <summary>Scales the file to the display and keeps each pixel darker than middle grey as a set bit.</summary>
     Private Sub LoadPicture(ByVal fileName As String)
         Dim h As Integer = Work.GetLength(0), w As Integer = Work.GetLength(1) * 8
+        If Bands Then h = Work.GetLength(0) * 8 : w = Work.GetLength(1)
         Using src As New Bitmap(fileName), bmp As New Bitmap(src, w, h)
             For y As Integer = 0 To h - 1
                 For x As Integer = 0 To w - 1
-                    Dim bit As Byte = CByte(&H80 >> (x Mod 8))
+                    Dim i As Integer = If(Bands, y \ 8, y), j As Integer = If(Bands, x, x \ 8)
+                    Dim bit As Byte = CByte(If(Bands, 1 << (y Mod 8), &H80 >> (x Mod 8)))
                     If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then
-                        Work(y, x \ 8) = Work(y, x \ 8) Or bit
+                        Work(i, j) = Work(i, j) Or bit
                     Else
-                        Work(y, x \ 8) = Work(y, x \ 8) And Not bit
+                        Work(i, j) = Work(i, j) And Not bit
                     End If
                 Next
             Next
         End Using
     End Sub
 
+    Private Function Bands() As Boolean
+        Return Work.GetLength(1) > Work.GetLength(0)
+    End Function
+
     Private Sub ShowPicture()
         Dim h As Integer = Work.GetLength(0), w As Integer = Work.GetLength(1) * 8
+        If Bands Then h = Work.GetLength(0) * 8 : w = Work.GetLength(1)
         Dim bmp As New Bitmap(w, h)
         For y As Integer = 0 To h - 1
             For x As Integer = 0 To w - 1
-                bmp.SetPixel(x, y, If((Work(y, x \ 8) And (&H80 >> (x Mod 8))) <> 0, Color.Black, Color.White))
+                Dim dark As Boolean = If(Bands, (Work(y \ 8, x) And (1 << (y Mod 8))) <> 0, (Work(y, x \ 8) And (&H80 >> (x Mod 8))) <> 0)
+                bmp.SetPixel(x, y, If(dark, Color.Black, Color.White))
             Next
         Next
         If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
