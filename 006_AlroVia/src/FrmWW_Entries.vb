@@ -2,10 +2,11 @@
 ''' The page of each 800/700 tree node that no page of its own binds: one row per entry of the node's
 ''' block (Blocks), named as Fun_Name_init names it in the current language (by its index where it
 ''' has no name), with its value from IndataConfig, chosen from the model's list where Choices has
-''' one and else a number in the register's range. The ten entries of a label are one text, the
-''' Config_string field that the write encodes into them. Like the other pages it reads the values on open
-''' and when enabled again after a read, and writes them back to IndataConfig when enabled again
-''' before a write or a save and when it closes. On Configure HMI it also offers the start-up picture.
+''' one and else a number in the register's range; the ten entries of a label are one text, the
+''' Config_string field that the write encodes into them. Like the other pages it reads the values
+''' on open and when enabled again after a read, and writes them back to IndataConfig when enabled
+''' again before a write or a save and when it closes. On Configure HMI it also offers the start-up
+''' picture.
 ''' </summary>
 Public Class FrmWW_Entries
     Inherits System.Windows.Forms.Form
@@ -42,7 +43,10 @@ Public Class FrmWW_Entries
     Friend ReadOnly Editors As New Dictionary(Of Integer, Control)
     Friend WithEvents Button1 As New Button With {.Location = New Point(8, 8), .Width = 200}
 
-    ''' <summary>The label whose text the write encodes into the ten entries from i (Config_string_Conversion_A), or Nothing.</summary>
+    ''' <summary>
+    ''' The label whose text the write encodes into the ten entries from i
+    ''' (Config_string_Conversion_A), or Nothing.
+    ''' </summary>
     Private Shared Function LabelField(ByVal i As Integer) As Reflection.FieldInfo
         Dim name As String = ""
         If i >= 509 AndAlso i < 684 AndAlso (i - 509) Mod 15 = 0 Then name = "开关量输入口" & (i - 509) \ 15 + 1 & "显示字符串"
