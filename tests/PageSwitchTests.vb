@@ -23,6 +23,8 @@ Public Class PageSwitchTests
         IO.File.Delete(IO.Path.Combine(Application.StartupPath, "init.xml"))
         Main = Global.AlroVia.My.MyProject.Forms.FrmMain
         Main.Show()
+        ' No controller here: the link cycle would otherwise reach the stand-in another test class left on USB.
+        Main.TmrMain.Enabled = False
         Assert.Equal("PARAMETER", Main.TreeView1.SelectedNode.Name)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()

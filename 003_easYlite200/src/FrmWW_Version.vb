@@ -37,9 +37,6 @@ Public Class FrmWW_Version
 
     Private Sub FrmWW_Version_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.ReadMonitorData = False
-    End Sub
-
-    Private Sub FrmWW_Version_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
         Timer1.Enabled = False
     End Sub
 
