@@ -39,8 +39,10 @@ Partial Public Class FrmMain
                 ToolStripTextBox4.Visible = False
                 ToolStripTextBox4.Text = ""
                 系统工具TToolStripMenuItem.Visible = False
-                打印PToolStripMenuItem.Visible = False
-                ToolStripMenuItem2.Visible = False
+                ' Print and Export stay for 400/1400, as at start and after File → New.
+                Dim isX400 As Boolean = Define.CurrentMonitorModuleName = "easYgen-400" Or Define.CurrentMonitorModuleName = "easYgen-1400"
+                打印PToolStripMenuItem.Visible = isX400
+                ToolStripMenuItem2.Visible = isX400
                 打开dat文件ToolStripMenuItem.Visible = False
                 ' The controller object and tree are rebuilt only when the selected model changes.
                 ' Otherwise the existing CurrentContr and tree are reused. InitValue(0) is updated
