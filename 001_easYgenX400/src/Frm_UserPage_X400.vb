@@ -220,7 +220,12 @@ Partial Public Class Frm_UserPage_X400
 
         Next
 
-        ' Existing pages are dropped before the rebuilt list is added.
+        ' Existing pages are dropped before the rebuilt list is added. They are disposed, not only
+        ' taken off: under Mono a mouse-enter queued for one (the file dialog closing over it)
+        ' would reach it after it has left the panel, and its buttons need the panel.
+        For Each oldPage As Control In FLP.Controls.Cast(Of Control).ToArray()
+            oldPage.Dispose()
+        Next
         FLP.Controls.Clear()
         FLP.SuspendLayout()
         FLP.Controls.AddRange(DefinePagelist.ToArray)
