@@ -173,7 +173,8 @@ Partial Public Class Frm_UserPage_HGM6100N
     Private Sub Button4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' The flag stays set only while the picture editor is shown modally.
         warnFrmShow = True
-        frm_EditPic.ShowDialog()
+        ' An edited picture is written with the next configuration write (Main_BigCycle case 6).
+        If frm_EditPic.ShowDialog() = DialogResult.OK Then ComCmd.WritePicture = True
         warnFrmShow = False
     End Sub
 End Class

@@ -2,7 +2,8 @@
 ''' The start-up picture editor: shows Common.PicData, the picture the configuration writes to the
 ''' controller, in black and white (one row per first index, each byte eight pixels across with the
 ''' leftmost in the high bit, a set bit dark). Open loads a picture file into it, scaled to the
-''' size of the display; OK keeps it, Cancel keeps the previous picture.
+''' size of the display, or at the file's own size where the model has no picture yet; OK keeps
+''' it, Cancel keeps the previous picture.
 ''' </summary>
 Public Class Frm_DownLoadPic
     Inherits System.Windows.Forms.Form
@@ -37,8 +38,8 @@ Public Class Frm_DownLoadPic
     End Sub
 
     Private Sub Frm_DownLoadPic_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        ' Without a picture of the model (PicData not set) there is nothing to edit.
-        Button1.Enabled = Common.PicData IsNot Nothing
+        ' Without a picture of the model (PicData not set) Open gives the size.
+        Work = Nothing
         If Common.PicData Is Nothing Then Return
         Work = CType(Common.PicData.Clone(), Byte(,))
         ShowPicture()
@@ -55,18 +56,21 @@ Public Class Frm_DownLoadPic
 
     ''' <summary>Scales the file to the display and keeps each pixel darker than middle grey as a set bit.</summary>
     Private Sub LoadPicture(ByVal fileName As String)
-        Dim h As Integer = Work.GetLength(0), w As Integer = Work.GetLength(1) * 8
-        Using src As New Bitmap(fileName), bmp As New Bitmap(src, w, h)
-            For y As Integer = 0 To h - 1
-                For x As Integer = 0 To w - 1
-                    Dim bit As Byte = CByte(&H80 >> (x Mod 8))
-                    If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then
-                        Work(y, x \ 8) = Work(y, x \ 8) Or bit
-                    Else
-                        Work(y, x \ 8) = Work(y, x \ 8) And Not bit
-                    End If
+        Using src As New Bitmap(fileName)
+            If Work Is Nothing Then ReDim Work(src.Height - 1, (src.Width + 7) \ 8 - 1)
+            Dim h As Integer = Work.GetLength(0), w As Integer = Work.GetLength(1) * 8
+            Using bmp As New Bitmap(src, w, h)
+                For y As Integer = 0 To h - 1
+                    For x As Integer = 0 To w - 1
+                        Dim bit As Byte = CByte(&H80 >> (x Mod 8))
+                        If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then
+                            Work(y, x \ 8) = Work(y, x \ 8) Or bit
+                        Else
+                            Work(y, x \ 8) = Work(y, x \ 8) And Not bit
+                        End If
+                    Next
                 Next
-            Next
+            End Using
         End Using
     End Sub
 
@@ -83,6 +87,6 @@ Public Class Frm_DownLoadPic
     End Sub
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
-        If Work IsNot Nothing Then Array.Copy(Work, Common.PicData, Work.Length)
+        If Work IsNot Nothing Then Common.PicData = Work
     End Sub
 End Class
