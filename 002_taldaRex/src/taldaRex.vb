@@ -436,9 +436,12 @@ Public Class taldaRex
         ReadValueFlag = False
         ' Setting Enabled off and back on raises the page's EnabledChanged twice and leaves it
         ' enabled. ReadValueFlag is set just before, False here and True in LoadFile, so the page
-        ' sees the matching flag. fr is used without a check, so a page must be open.
-        fr.Enabled = False
-        fr.Enabled = True
+        ' sees the matching flag. fr is used without a check, so a page must be open. A converted
+        ' file keeps its own values: the open page is not of it.
+        If Not Converting Then
+            fr.Enabled = False
+            fr.Enabled = True
+        End If
 
         Dim MySettings As New XmlWriterSettings
 
@@ -605,6 +608,9 @@ Public Class taldaRex
     ''' This fills the 1000 and 1106 blocks from an older fixed-width text and saves them under a
     ''' new numbered name beside Filename. The result follows SaveFile.
     ''' </summary>
+    ''' <summary>Set while ConvertConfigFile saves, so SaveFile leaves the open page out.</summary>
+    Private Converting As Boolean
+
     Public Overrides Function ConvertConfigFile(ByVal Filename As String, ByVal tempStr As String) As Boolean
         Try
             Dim i As Integer
@@ -637,12 +643,15 @@ Public Class taldaRex
             While (File.Exists(Name + "_" + CStr(i) + ".wsct"))
                 i = i + 1
             End While
+            Converting = True
             If (SaveFile(Name + "_" + CStr(i) + ".wsct")) Then
                 Return True
             End If
             Return False
         Catch ex As Exception
             Return False
+        Finally
+            Converting = False
         End Try
     End Function
 
