@@ -693,8 +693,10 @@ Public Class easYgenX400
 
         ' This is the number of lines that fit below Y, minus one. For example, a printable height
         ' of 1100, a top margin of 100 (so Y is 50) and a line height of 18 give CInt(1050 / 18) -
-        ' 1 = 57 lines.
-        MaxLineOfPage = CInt((e.PageSettings.PrintableArea.Height - Y) / font_Content.GetHeight(e.Graphics)) - 1
+        ' 1 = 57 lines. Where the printable area is empty (Mono), the page ends at its bottom margin.
+        Dim PageHeight As Single = e.PageSettings.PrintableArea.Height
+        If PageHeight <= 0 Then PageHeight = e.MarginBounds.Bottom
+        MaxLineOfPage = CInt((PageHeight - Y) / font_Content.GetHeight(e.Graphics)) - 1
         '初始化变量
 
         PageNum += 1 : tempStr = "Page:" + CStr(PageNum)
