@@ -4,7 +4,8 @@
 ''' leftmost in the high bit, a set bit dark; where a row would hold more bytes than there are rows,
 ''' as the 700's 16 × 240, one band of eight rows per first index, one byte per column with the top
 ''' row in bit 0, as the controllers' glyphs). Open loads a picture file into it, scaled to the
-''' size of the display; OK keeps it, Cancel keeps the previous picture.
+''' size of the display, or at the file's own size where the model has no picture yet; OK keeps
+''' it, Cancel keeps the previous picture.
 ''' </summary>
 Public Class Frm_DownLoadPic
     Inherits System.Windows.Forms.Form
@@ -39,8 +40,8 @@ Public Class Frm_DownLoadPic
     End Sub
 
     Private Sub Frm_DownLoadPic_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
-        ' Without a picture of the model (PicData not set) there is nothing to edit.
-        Button1.Enabled = Common.PicData IsNot Nothing
+        ' Without a picture of the model (PicData not set) Open gives the size.
+        Work = Nothing
         If Common.PicData Is Nothing Then Return
         Work = CType(Common.PicData.Clone(), Byte(,))
         ShowPicture()
@@ -57,20 +58,23 @@ Public Class Frm_DownLoadPic
 
     ''' <summary>Scales the file to the display and keeps each pixel darker than middle grey as a set bit.</summary>
     Private Sub LoadPicture(ByVal fileName As String)
-        Dim h As Integer = Work.GetLength(0), w As Integer = Work.GetLength(1) * 8
-        If Bands Then h = Work.GetLength(0) * 8 : w = Work.GetLength(1)
-        Using src As New Bitmap(fileName), bmp As New Bitmap(src, w, h)
-            For y As Integer = 0 To h - 1
-                For x As Integer = 0 To w - 1
-                    Dim i As Integer = If(Bands, y \ 8, y), j As Integer = If(Bands, x, x \ 8)
-                    Dim bit As Byte = CByte(If(Bands, 1 << (y Mod 8), &H80 >> (x Mod 8)))
-                    If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then
-                        Work(i, j) = Work(i, j) Or bit
-                    Else
-                        Work(i, j) = Work(i, j) And Not bit
-                    End If
+        Using src As New Bitmap(fileName)
+            If Work Is Nothing Then ReDim Work(src.Height - 1, (src.Width + 7) \ 8 - 1)
+            Dim h As Integer = Work.GetLength(0), w As Integer = Work.GetLength(1) * 8
+            If Bands Then h = Work.GetLength(0) * 8 : w = Work.GetLength(1)
+            Using bmp As New Bitmap(src, w, h)
+                For y As Integer = 0 To h - 1
+                    For x As Integer = 0 To w - 1
+                        Dim i As Integer = If(Bands, y \ 8, y), j As Integer = If(Bands, x, x \ 8)
+                        Dim bit As Byte = CByte(If(Bands, 1 << (y Mod 8), &H80 >> (x Mod 8)))
+                        If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then
+                            Work(i, j) = Work(i, j) Or bit
+                        Else
+                            Work(i, j) = Work(i, j) And Not bit
+                        End If
+                    Next
                 Next
-            Next
+            End Using
         End Using
     End Sub
 
@@ -93,6 +97,8 @@ Public Class Frm_DownLoadPic
     End Sub
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
-        If Work IsNot Nothing Then Array.Copy(Work, Common.PicData, Work.Length)
+        ' Into the model's own array (800/700 write theirs), or the picture itself where there was none.
+        If Work Is Nothing Then Return
+        If Common.PicData Is Nothing Then Common.PicData = Work Else Array.Copy(Work, Common.PicData, Work.Length)
     End Sub
 End Class
