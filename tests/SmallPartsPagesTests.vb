@@ -40,6 +40,8 @@ Public Class SmallPartsPagesTests
             Dim page As New TORDAREL.FrmWW_SMS
             CommonPrj.Common.fr = page
             page.Show()
+            ' An SMS language of the list: the shared stand-in keeps what other parts' writes left at 1127.
+            link.Server.Controller.Holding(1127) = 0
             CommonPrj.Common.ComCmd.RConfig = True
             link.RunUntilDone(c, Function() CommonPrj.Common.ComCmd.RConfig)
 
