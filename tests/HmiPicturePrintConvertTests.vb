@@ -23,6 +23,9 @@ Public Class HmiPicturePrintConvertTests
 
     Public Sub New()
         Directory.CreateDirectory(Dir)
+        ' Where the last folder Mono keeps in ~/.mono is gone, its file dialog opens the desktop
+        ' folder, and stops at a message box where that is missing too.
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Dir)
         CommonPrj.Common.ComCmd = New CommonPrj.Common.Cmd
         Application.AddMessageFilter(Me)
         Dialogs.Enabled = True
@@ -40,6 +43,7 @@ Public Class HmiPicturePrintConvertTests
         If CommonPrj.Common.fr IsNot Nothing Then CommonPrj.Common.fr.Close()
         CommonPrj.Common.fr = Nothing
         Directory.Delete(Dir, True)
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Nothing)
     End Sub
 
     ''' <summary>One dialog a tick: a file dialog may close onto the editor that opened it.</summary>
