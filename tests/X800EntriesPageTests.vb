@@ -83,7 +83,7 @@ Public Class X800EntriesPageTests
         page.Show()
         ' Connected first: the start of a link clears the picture request.
         WorkNum = 0
-        RunUntil(Function() RealTimeData(170) > 0 AndAlso Not ComCmd.ReadUcode)
+        X800JobsTests.RunUntil(Function() RealTimeData(170) > 0 AndAlso Not ComCmd.ReadUcode, New Queue(Of String))
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                If CommonPrj.Common.frm_EditPic.Visible Then CType(CommonPrj.Common.frm_EditPic.AcceptButton, Button).PerformClick()
@@ -94,31 +94,8 @@ Public Class X800EntriesPageTests
 
         ComCmd.WConfig = True
         WorkNum = 6
-        RunUntil(Function() Not ComCmd.WConfig)
+        X800JobsTests.RunUntil(Function() Not ComCmd.WConfig, New Queue(Of String)({CStr(ControllerStandIn.Controller.Password)}))
         Assert.Equal(CByte(&HA5), ctrl.Flash(WritePic_Addr))
         Assert.Equal(CByte(&H3C), ctrl.Flash(WritePic_Addr + 272 * 60 - 1))
-    End Sub
-
-    ''' <summary>Runs the work cycle until done() holds, giving the password dialog the controller password.</summary>
-    Private Shared Sub RunUntil(ByVal done As Func(Of Boolean))
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If Not f.Visible Then Continue For
-                                   If TypeOf f Is CommonPrj.InPW Then
-                                       f.Controls("TextBox1").Text = CStr(ControllerStandIn.Controller.Password)
-                                       CType(f.AcceptButton, Button).PerformClick()
-                                   ElseIf f.Modal AndAlso f.DialogResult = DialogResult.None Then
-                                       f.Close()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        For i As Integer = 1 To 40
-            If done() Then Exit For
-            HGM7200_Main()
-        Next
-        t.Dispose()
-        Assert.True(done())
     End Sub
 End Class

@@ -44,17 +44,21 @@ Public Class X800JobsTests
         Server.Stop()
     End Sub
 
+    Private Sub RunUntil(ByVal done As Func(Of Boolean))
+        RunUntil(done, Passwords)
+    End Sub
+
     ''' <summary>
-    ''' Runs the work cycle until done() holds. The password dialog gets the next of Passwords (then
+    ''' Runs the work cycle until done() holds. The password dialog gets the next of passwords (then
     ''' Cancel when it stays open); message boxes are closed.
     ''' </summary>
-    Private Sub RunUntil(ByVal done As Func(Of Boolean))
+    Friend Shared Sub RunUntil(ByVal done As Func(Of Boolean), ByVal passwords As Queue(Of String))
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                    If Not f.Visible Then Continue For
                                    If TypeOf f Is CommonPrj.InPW Then
-                                       f.Controls("TextBox1").Text = If(Passwords.Count > 0, Passwords.Dequeue(), "")
+                                       f.Controls("TextBox1").Text = If(passwords.Count > 0, passwords.Dequeue(), "")
                                        CType(f.AcceptButton, Button).PerformClick()
                                        If f.DialogResult = DialogResult.None Then CType(f.CancelButton, Button).PerformClick()
                                    ElseIf f.Modal AndAlso f.DialogResult = DialogResult.None Then
