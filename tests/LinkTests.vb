@@ -29,6 +29,31 @@ Public Class LinkTests
     End Sub
 
     <Fact>
+    Public Sub Tcp_controller_that_closes_the_link_is_a_read_failure_and_drops_the_socket()
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim client As New ModbusTCP("127.0.0.1", CUShort(CType(listener.LocalEndpoint, Net.IPEndPoint).Port))
+        Try
+            client.Connect()
+            listener.AcceptSocket().Close()
+            Dim t0 As Date = Now
+            While Not client.Connected AndAlso (Now - t0).TotalSeconds < 5
+                Threading.Thread.Sleep(10)
+            End While
+            client.WriteAsyncData(1000, 1, 3)
+            t0 = Now
+            While client.Connected AndAlso (Now - t0).TotalSeconds < 5
+                Threading.Thread.Sleep(10)
+            End While
+            Assert.False(client.Connected)
+            Assert.False(client.ReadSuccess)
+        Finally
+            client.DisConnect()
+            listener.Stop()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Usb_identification_gives_model_name()
         Dim srv As New ControllerStandIn.StandInServer(New ControllerStandIn.Controller("easYgenX800", 800, JianKongAddr), 0, 0)
         srv.Start()

@@ -2927,8 +2927,8 @@ Partial Module Initial_Value
             GetName(j + 22) = "Maintenance 2 Time to ActionType"
             GetName(j + 23) = "Maintenance 2 Early warning A Time"
             GetName(j + 24) = "Maintenance 2 Early warningA Action"
-            GetName(j + 25) = "Maintenance 2 Early warningB时间"
-
+            GetName(j + 25) = "Maintenance 2 Early warning B Time"
+            GetName(j + 26) = "Maintenance 2 Early warning B Action"
             GetName(j + 27) = "Maintenance 2 Chronograph mode"
             GetName(j + 28) = "Maintenance 2 Reset MaintenanceTime enable"
             GetName(j + 40) = "Maintenance 3 enable"

@@ -238,9 +238,17 @@ Public Class ModbusTCP
         End If
     End Sub
     Private Sub OnReceive(ByVal result As IAsyncResult)
-        If Not result.IsCompleted Then
+        ' A receive that fails or ends with no bytes (the controller closed the link) drops the
+        ' socket, so Connected turns False and OpenCom makes a new client.
+        Dim count As Integer = 0
+        Try
+            count = CType(result.AsyncState, Socket).EndReceive(result)
+        Catch ex As System.Exception
+        End Try
+        If Not result.IsCompleted OrElse count = 0 Then
             ReadSuccess = False
             CallReturnInfo(255, Byte.MaxValue, InfoNum.Err_ReadFail)
+            DisConnect()
         Else
             ' ReadData is filled before ReadSuccess is set, so a poller that sees True gets the
             ' new data.
