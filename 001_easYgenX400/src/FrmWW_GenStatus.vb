@@ -2,16 +2,31 @@ Imports CommonPrj.Common
 
 ''' <summary>
 ''' The generator set's state from the monitor registers (RealTimeData) and its active alarms from
-''' the status bits: RealTimeByteData(k) holds the eight flags of JianKong(k + 1), RealTimeByte1(0
-''' to 2) those of JianKong12 to JianKong14.
+''' the status bits: RealTimeByteData(k) holds the eight flags of AlarmGroups(k), RealTimeByte1(0
+''' to 2) those of AlarmGroups1. One file for 001 and 002 (002 links it); the Chinese names are
+''' those of 001's JianKong1 to JianKong11, JianKong12 and JianKong14.
 ''' </summary>
 Public Class FrmWW_GenStatus
-    Private Shared ReadOnly AlarmGroups() As Type = {GetType(JianKong1), GetType(JianKong2), GetType(JianKong3), GetType(JianKong4), GetType(JianKong5), GetType(JianKong6),
-                                                     GetType(JianKong7), GetType(JianKong8), GetType(JianKong9), GetType(JianKong10), GetType(JianKong11)}
-    ''' <summary>RealTimeByte1(1) has no flag enum (JianKongBytes1 lists JianKong13, which stands nowhere).</summary>
-    Private Shared ReadOnly AlarmGroups1() As Type = {GetType(JianKong12), Nothing, GetType(JianKong14)}
+    ''' <summary>The names of the eight flags of each status byte (bit 0 first); 保留 marks an unused bit.</summary>
+    Private Shared ReadOnly AlarmGroups()() As String = {
+        New String() {"公共报警", "公共警告报警", "公共停机报警", "远程模式", "保留", "保留1", "市电带负载", "发电带负载"},
+        New String() {"紧急停机", "超速报警停机", "欠速报警停机", "速度信号丢失停机", "过频报警停机", "欠频报警停机", "过压报警停机", "欠压报警停机"},
+        New String() {"发电过流停机", "起动失败", "水温高报警停机", "油压低报警停机", "频率丢失报警", "输入口停机报警", "燃油位低停机报警", "冷却液低停机报警"},
+        New String() {"水温高警告报警", "油压低警告报警", "发电过流警告报警", "停机失败警告报警", "油位低警告", "充电失败警告", "电池电压过低警告报警", "电池电压过高警告报警"},
+        New String() {"输入口警告报警", "速度信号丢失警告", "冷却液低警告", "温度传感器开路警告", "油压传感器开路警告", "维护时间到警告", "充电器充电失败警告", "过功率警告"},
+        New String() {"系统在半自动模式", "系统在自动模式", "系统在手动模式", "系统在停机模式", "温度传感器器开路停机", "油压传感器开路停机", "维护时间到停机报警", "过功率停机报警"},
+        New String() {"紧急停机输入", "可编程输入口1", "可编程输入口2", "可编程输入口3", "可编程输入口4", "可编程输入口5", "发电开关失败警告", "市电开关失败警告"},
+        New String() {"起动继电器输出", "燃油继电器输出", "可编程输出口1", "可编程输出口2", "可编程输出口3", "可编程输出口4", "保留3", "保留4"},
+        New String() {"市电故障", "市电正常", "市电过压", "市电欠压", "市电缺相", "保留1", "可编程传感器1开路警告", "可编程传感器1警告报警"},
+        New String() {"发电正常", "发电过压", "发电欠压", "发电过频", "发电欠频", "发电过流警告", "定时不开机时间内", "ECU警告"},
+        New String() {"ECU停机报警", "ECU通信失败报警", "可编程传感器1开路停机", "可编程传感器1停机报警", "扩展灯板1通信失败停机", "扩展灯板2通信失败停机", "保留5", "保留6"}}
+    ''' <summary>RealTimeByte1(0 to 2); byte 1 has no flag names.</summary>
+    Private Shared ReadOnly AlarmGroups1()() As String = {
+        New String() {"扩展灯板1通信失败警告", "扩展灯板2通信失败警告", "超速警告", "欠速警告", "过频警告", "欠频警告", "发电过压警告", "发电欠压警告"},
+        Nothing,
+        New String() {"电池过压停机报警", "电池欠压停机报警", "充电失败停机报警", "保留1", "保留2", "保留3", "保留4", "保留5"}}
 
-    ''' <summary>The flags of each group in Traditional Chinese and English (the Chinese are the enum names), shown by GetLanString like the ParaSet tables.</summary>
+    ''' <summary>The same flags in Traditional Chinese and English, shown by GetLanString like the ParaSet tables.</summary>
     Private Shared ReadOnly AlarmGroups_TW()() As String = {
         New String() {"公共報警", "公共警告報警", "公共停機報警", "遠程模式", "保留", "保留1", "市電帶負載", "發電帶負載"},
         New String() {"緊急停機", "超速報警停機", "欠速報警停機", "速度信號丟失停機", "過頻報警停機", "欠頻報警停機", "過壓報警停機", "欠壓報警停機"},
@@ -75,7 +90,7 @@ Public Class FrmWW_GenStatus
         ValueLabel(6).Text = GetLanString("累计电能", "累計電能", "Energy") & " = " & Long32(Monitor.累计电能高位) & "kWh"
         ValueLabel(7).Text = GetLanString("维护倒计时", "維護倒計時", "Maintenance due in") & " = " & RealTimeData(Monitor.维护倒计时小时) & "h " & RealTimeData(Monitor.维护倒计时分) & "min"
         ValueLabel(8).Text = GetLanString("软件版本", "軟件版本", "Software version") & " = " & Format(RealTimeData(Monitor.软件版本) / 10, "0.0")
-        ' The flags set now, by name in the chosen language; a JianKong name 保留 marks an unused bit.
+        ' The flags set now, by name.
         Dim active As New List(Of String)
         For k As Integer = 0 To AlarmGroups.Length - 1
             AddFlags(active, AlarmGroups(k), AlarmGroups_TW(k), AlarmGroups_E(k), RealTimeByteData(k))
@@ -89,9 +104,9 @@ Public Class FrmWW_GenStatus
         End If
     End Sub
 
-    Private Sub AddFlags(ByVal active As List(Of String), ByVal group As Type, ByVal group_TW() As String, ByVal group_E() As String, ByVal flags As Byte)
+    Private Sub AddFlags(ByVal active As List(Of String), ByVal group() As String, ByVal group_TW() As String, ByVal group_E() As String, ByVal flags As Byte)
         For bit As Integer = 0 To 7
-            Dim name As String = [Enum].GetName(group, bit)
+            Dim name As String = group(bit)
             If BitByteN(flags, bit) AndAlso Not name.StartsWith("保留") Then active.Add(GetLanString(name, group_TW(bit), group_E(bit)))
         Next
     End Sub
