@@ -59,19 +59,7 @@ Public Class X800EntriesPageTests
         Server.Start()
         Environment.SetEnvironmentVariable("ALROVIA_USB_PORT", CStr(Server.UsbPort))
         Dim programMain As Form = Global.AlroVia.My.MyProject.Forms.FrmMain
-        InitValue(0) = "easYgen-1800"
-        InitValue(1) = "1"
-        InitValue(2) = "USB"
-        ComStyle = CommonPrj.Common.eComType.USB
-        USB_Com = True
-        Com_Err = False
-        ComCmd = Nothing
-        InputPassword = 65535
-        ReadWriteFlag = False
-        ReDim IndataConfig(2704)
-        ReDim ModConfig(2704)
-        ReDim RealTimeData(265)
-        CommonPrj.Common.ProgressBar = New ToolStripProgressBar
+        X800JobsTests.StartState("USB", CommonPrj.Common.eComType.USB)
         ' As the program's start creates it (FrmMain Load).
         CommonPrj.Common.frm_EditPic = New CommonPrj.Frm_DownLoadPic()
         PicData_X800(0, 0) = &HA5

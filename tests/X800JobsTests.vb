@@ -22,11 +22,16 @@ Public Class X800JobsTests
         While Not TCPClient.Connected AndAlso (Now - t0).TotalSeconds < 5
             Application.DoEvents()
         End While
+        StartState("TCP/IP", CommonPrj.Common.eComType.TCPIP)
+    End Sub
+
+    ''' <summary>The program's state after its start for an easYgen-1800 on the given link.</summary>
+    Friend Shared Sub StartState(ByVal port As String, ByVal style As CommonPrj.Common.eComType)
         InitValue(0) = "easYgen-1800"
         InitValue(1) = "1"
-        InitValue(2) = "TCP/IP"
-        ComStyle = CommonPrj.Common.eComType.TCPIP
-        USB_Com = False
+        InitValue(2) = port
+        ComStyle = style
+        USB_Com = (style = CommonPrj.Common.eComType.USB)
         Com_Err = False
         ComCmd = Nothing
         InputPassword = 65535
