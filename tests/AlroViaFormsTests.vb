@@ -11,6 +11,7 @@ Public Class AlroViaFormsTests
     Private ReadOnly Ctrl As New ControllerStandIn.Controller("easYgenX800", 1800, JianKongAddr)
     Private ReadOnly Server As New ControllerStandIn.StandInServer(Ctrl, 0, 0)
     Private ReadOnly Main As Form
+    Private ReadOnly Bar As New ToolStripProgressBar
 
     Public Sub New()
         ' The work cycle shows its progress on the main window, which is made before the link, as
@@ -31,7 +32,7 @@ Public Class AlroViaFormsTests
         CommonPrj.Common.Language = CommonPrj.Common._Language.en_US
         ComCmd = Nothing
         InputPassword = 65535
-        CommonPrj.Common.ProgressBar = New ToolStripProgressBar
+        CommonPrj.Common.ProgressBar = Bar
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -39,6 +40,7 @@ Public Class AlroViaFormsTests
         TCPClient = Nothing
         Server.Stop()
         Main.Dispose()
+        Bar.Dispose()
     End Sub
 
     ''' <summary>

@@ -27,6 +27,7 @@ Public Class DialogTests
             CommonPrj.Common.ComCmd.WConfig = True
             link.RunUntilDone(c, Function() CommonPrj.Common.ComCmd.WConfig)
             Assert.Equal(before, ctrl.Holding(1002))
+            CommonPrj.Common.fr.Close()
             CommonPrj.Common.fr = Nothing
         End Using
     End Sub

@@ -49,6 +49,7 @@ Public Class HelpAndUpdateTests
         server.Stop()
 
         Assert.Equal("No update server is reachable.", OnlineUpdate())
+        Global.AlroVia.My.MyProject.Forms.FrmMain.Dispose()
     End Sub
 
     <Fact>

@@ -192,6 +192,7 @@ Public Class HmiPicturePrintConvertTests
             CommonPrj.Common.ComCmd.WConfig = True
             link.RunUntilDone(c, Function() CommonPrj.Common.ComCmd.WConfig)
             Assert.Equal(New Byte() {&HFF, 0, 0, &HFF}, Enumerable.Range(0, 4).Select(Function(k) link.Server.Controller.Flash(k)).ToArray())
+            CommonPrj.Common.frm_EditPic.Dispose()
             CommonPrj.Common.PicData = Nothing
         End Using
     End Sub

@@ -100,6 +100,7 @@ Public Class SmallPartsPagesTests
             CommonPrj.Common.ComCmd.ReadMonitorData = False
             Assert.Equal(20, CommonPrj.Common.GSMSignal)
             Assert.True(CommonPrj.Common.RS485Signal)
+            main.Dispose()
         End Using
     End Sub
 End Class

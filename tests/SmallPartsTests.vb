@@ -2,6 +2,22 @@ Imports System.Windows.Forms
 
 ' The tests show forms and dialogs, which must not run on several threads at once.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+' Pending finalizers run while the test thread waits, before and after each test: under Mono, WinForms
+' lays out and measures text when it finalizes controls, and libgdiplus is not thread-safe.
+<Assembly: RunFinalizers>
+
+Public NotInheritable Class RunFinalizersAttribute
+    Inherits Xunit.Sdk.BeforeAfterTestAttribute
+
+    Public Overrides Sub Before(ByVal methodUnderTest As Reflection.MethodInfo)
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+    End Sub
+
+    Public Overrides Sub After(ByVal methodUnderTest As Reflection.MethodInfo)
+        Before(methodUnderTest)
+    End Sub
+End Class
 
 ''' <summary>
 ''' The shared controller stand-in (UsbStandIn) on the USB link, for the tests that run a part's
@@ -14,17 +30,19 @@ Friend Class StandInLink
     Friend ReadOnly Server As ControllerStandIn.StandInServer = UsbStandIn.Server
     Friend Password As String = ""
     Private WithEvents Answer As New Timer With {.Interval = 100}
+    Private ReadOnly Bar As New ToolStripProgressBar
 
     Public Sub New()
         CommonPrj.Common.USB_Com = True
         CommonPrj.Common.Com_Err = False
         CommonPrj.Common.ModAddr = 1
-        CommonPrj.Common.ProgressBar = New ToolStripProgressBar
+        CommonPrj.Common.ProgressBar = Bar
         Answer.Enabled = True
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Answer.Enabled = False
+        Bar.Dispose()
     End Sub
 
     Private Sub Answer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answer.Tick

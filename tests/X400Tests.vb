@@ -7,12 +7,13 @@ Public Class X400Tests
 
     Private ReadOnly Server As ControllerStandIn.StandInServer = UsbStandIn.Server
     Private WithEvents Dialogs As New Timer With {.Interval = 100}
+    Private ReadOnly Bar As New ToolStripProgressBar
 
     Public Sub New()
         CommonPrj.Common.USB_Com = True
         CommonPrj.Common.Com_Err = False
         CommonPrj.Common.ComCmd = New CommonPrj.Common.Cmd
-        CommonPrj.Common.ProgressBar = New ToolStripProgressBar
+        CommonPrj.Common.ProgressBar = Bar
         ' The controller password the write asks for (Config_1000 entry 73).
         Server.Controller.Holding(1073) = ControllerStandIn.Controller.Password
         Dialogs.Enabled = True
@@ -23,6 +24,7 @@ Public Class X400Tests
         CommonPrj.Common.ComCmd = New CommonPrj.Common.Cmd
         If CommonPrj.Common.fr IsNot Nothing Then CommonPrj.Common.fr.Close()
         CommonPrj.Common.fr = Nothing
+        Bar.Dispose()
     End Sub
 
     ''' <summary>The password dialog gets the stand-in's password; message boxes are closed.</summary>
@@ -75,6 +77,7 @@ Public Class X400Tests
         Dim c As New easYgenX400.easYgenX400("easYgen-400")
         OpenPage(New easYgenX400.FrmWW_Engine_Speed)(0).CValue = 1650
         Assert.True(c.SaveFile(Path.Combine(dir, "a.wsct")))
+        CommonPrj.Common.fr.Close()
 
         ' A new controller starts from the defaults; the file brings the edited value back.
         c = New easYgenX400.easYgenX400("easYgen-400")

@@ -44,6 +44,7 @@ Public Class X600Tests
         ' Saving refreshes the open page's values into the configuration first, so a page is open.
         CommonPrj.Common.fr = New Form
         Assert.True(New taldaRex.taldaRex("easYgen-1600").ConvertConfigFile(Path.Combine(dir, "cfg.hgm"), text))
+        CommonPrj.Common.fr.Close()
 
         ' A new controller starts from the defaults; opening the file shows its value on the page.
         Dim c As New taldaRex.taldaRex("easYgen-1600")

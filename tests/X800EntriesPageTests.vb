@@ -11,6 +11,7 @@ Public Class X800EntriesPageTests
     Private ReadOnly InitXml As String = IO.Path.Combine(Application.StartupPath, "init.xml")
     Private Main As FrmMain
     Private Server As ControllerStandIn.StandInServer
+    Private Bar As ToolStripProgressBar
 
     Public Sub Dispose() Implements IDisposable.Dispose
         fr.Close()
@@ -20,6 +21,7 @@ Public Class X800EntriesPageTests
         TCPClient = Nothing
         IO.File.Delete(InitXml)
         If Server IsNot Nothing Then Server.Stop()
+        If Bar IsNot Nothing Then Bar.Dispose()
     End Sub
 
     <Fact>
@@ -58,8 +60,8 @@ Public Class X800EntriesPageTests
         Server = New ControllerStandIn.StandInServer(ctrl, 0, 0)
         Server.Start()
         Environment.SetEnvironmentVariable("ALROVIA_USB_PORT", CStr(Server.UsbPort))
-        Dim programMain As Form = Global.AlroVia.My.MyProject.Forms.FrmMain
-        X800JobsTests.StartState("USB", CommonPrj.Common.eComType.USB)
+        Main = Global.AlroVia.My.MyProject.Forms.FrmMain
+        Bar = X800JobsTests.StartState("USB", CommonPrj.Common.eComType.USB)
         ' As the program's start creates it (FrmMain Load).
         CommonPrj.Common.frm_EditPic = New CommonPrj.Frm_DownLoadPic()
         PicData_X800(0, 0) = &HA5
@@ -85,5 +87,6 @@ Public Class X800EntriesPageTests
         X800JobsTests.RunUntil(Function() Not ComCmd.WConfig, New Queue(Of String)({CStr(ControllerStandIn.Controller.Password)}))
         Assert.Equal(CByte(&HA5), ctrl.Flash(WritePic_Addr))
         Assert.Equal(CByte(&H3C), ctrl.Flash(WritePic_Addr + 272 * 60 - 1))
+        CommonPrj.Common.frm_EditPic.Dispose()
     End Sub
 End Class

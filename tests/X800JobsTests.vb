@@ -11,10 +11,12 @@ Public Class X800JobsTests
     Private ReadOnly Ctrl As New ControllerStandIn.Controller("easYgenX800", 1800, JianKongAddr)
     Private ReadOnly Server As New ControllerStandIn.StandInServer(Ctrl, 0, 0)
     Private ReadOnly Passwords As New Queue(Of String)
+    Private ReadOnly Main As Form
+    Private ReadOnly Bar As ToolStripProgressBar
 
     Public Sub New()
         ' The main window exists before the link, as in the program (its IP box reopens a link).
-        Dim main As Form = Global.AlroVia.My.MyProject.Forms.FrmMain
+        Main = Global.AlroVia.My.MyProject.Forms.FrmMain
         Server.Start()
         TCPClient = New ModbusTCP("127.0.0.1", CUShort(Server.TcpPort))
         TCPClient.Connect()
@@ -22,11 +24,11 @@ Public Class X800JobsTests
         While Not TCPClient.Connected AndAlso (Now - t0).TotalSeconds < 5
             Application.DoEvents()
         End While
-        StartState("TCP/IP", CommonPrj.Common.eComType.TCPIP)
+        Bar = StartState("TCP/IP", CommonPrj.Common.eComType.TCPIP)
     End Sub
 
-    ''' <summary>The program's state after its start for an easYgen-1800 on the given link.</summary>
-    Friend Shared Sub StartState(ByVal port As String, ByVal style As CommonPrj.Common.eComType)
+    ''' <summary>The program's state after its start for an easYgen-1800 on the given link; gives the progress bar it made.</summary>
+    Friend Shared Function StartState(ByVal port As String, ByVal style As CommonPrj.Common.eComType) As ToolStripProgressBar
         InitValue(0) = "easYgen-1800"
         InitValue(1) = "1"
         InitValue(2) = port
@@ -40,13 +42,16 @@ Public Class X800JobsTests
         ReDim ModConfig(2704)
         ReDim RealTimeData(265)
         CommonPrj.Common.ProgressBar = New ToolStripProgressBar
-    End Sub
+        Return CommonPrj.Common.ProgressBar
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         fr.Close()
         TCPClient.DisConnect()
         TCPClient = Nothing
         Server.Stop()
+        Main.Dispose()
+        Bar.Dispose()
     End Sub
 
     Private Sub RunUntil(ByVal done As Func(Of Boolean))
