@@ -705,6 +705,8 @@ ERR_ReadData:
         Catch e As Exception
             ' On any error the widest width found so far is still applied.
             Com.DropDownWidth = ComoldW
+        Finally
+            comGraph.Dispose()
         End Try
     End Sub
 End Module

@@ -1932,6 +1932,8 @@ jup:
             Com.DropDownWidth = w
         Catch ex As Exception
             Com.DropDownWidth = w
+        Finally
+            Grap1.Dispose()
         End Try
     End Sub
     ''' <summary>
