@@ -333,6 +333,9 @@ Public Class DefinePage_X400
         If dialog = MsgBoxResult.Cancel Then Exit Sub
         Dim Myparent As FlowLayoutPanel = CType(Me.Parent, FlowLayoutPanel)
         Myparent.Controls.Remove(Me)
+        If UserPageDefine_X400.CurrentPage Is Me Then
+            UserPageDefine_X400.CurrentPage = Nothing
+        End If
         ' After a delete, 11 pages with no placeholder at the end get a new placeholder. Example:
         ' 12 real pages, delete one, and 11 pages plus the placeholder make 12 again.
         If Myparent.Controls.Count = 11 Then
@@ -346,6 +349,7 @@ Public Class DefinePage_X400
 
         ' 重新设定节点号
         Call SetPageID(Myparent)
+        Myparent.BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
     End Sub
 
     Private Sub TableLayoutPanel1_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TableLayoutPanel1.DragEnter
@@ -506,6 +510,7 @@ Public Class DefinePage_X400
             Dim NewPage As DefinePage_X400 = CType(Myparent.Controls(Myparent.Controls.Count - 1), DefinePage_X400)
             If NewPage.PageType = Enum_PageType.NewPage Then
                 Myparent.Controls.Remove(NewPage)
+                NewPage.Dispose()
             Else
                 Exit Sub
             End If
@@ -540,6 +545,7 @@ Public Class DefinePage_X400
             Dim NewPage As DefinePage_X400 = CType(Myparent.Controls(Myparent.Controls.Count - 1), DefinePage_X400)
             If NewPage.PageType = Enum_PageType.NewPage Then
                 Myparent.Controls.Remove(NewPage)
+                NewPage.Dispose()
             Else
                 Exit Sub
             End If
