@@ -71,6 +71,27 @@ Public Class X400Tests
     End Sub
 
     <Fact>
+    Public Sub Page_with_a_stored_type_past_its_list_still_reads_and_writes_its_other_values()
+        Dim c As New easYgenX400.easYgenX400("easYgen-1400")
+        ' Oil pressure curve type (Config_1000 entry 82) past the page's list, and the low pressure
+        ' shutdown limit (entry 30) after it on the page.
+        Server.Controller.Holding(1082) = 200
+        Server.Controller.Holding(1030) = 150
+        Dim page As New easYgenX400.FrmWW_PressureSensor
+        OpenPage(page)
+        Dim limit As UserControl.EditConfig_ = CType(page.GetType().GetProperty("EditConfig_1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(page), UserControl.EditConfig_)
+        CommonPrj.Common.ComCmd.RConfig = True
+        RunUntilDone(c, Function() CommonPrj.Common.ComCmd.RConfig)
+        Assert.Equal(150L, limit.CValue)
+
+        limit.CValue = 160
+        CommonPrj.Common.ComCmd.WConfig = True
+        RunUntilDone(c, Function() CommonPrj.Common.ComCmd.WConfig)
+        Assert.Equal(160US, Server.Controller.Holding(1030))
+        Assert.Equal(200US, Server.Controller.Holding(1082))
+    End Sub
+
+    <Fact>
     Public Sub Saved_file_opens_to_the_same_configuration()
         Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(dir)

@@ -30,10 +30,10 @@ Public Class FrmWW_PressureSensor
     End Sub
     Private Sub ReadValue()
         Try
-            ' An out-of-range stored value throws here. The fields after it are then not read.
-            Me.ComboBox1.SelectedIndex = BigConfig_1000.ConfigList(82).IndataValue
-            Me.ComboBox2.SelectedIndex = BigConfig_1000.ConfigList(44).IndataValue
-            Me.ComboBox3.SelectedIndex = BigConfig_1000.ConfigList(69).IndataValue
+            ' An out-of-range stored value leaves its combo unselected. The other fields are still read.
+            SetComboIndex(Me.ComboBox1, BigConfig_1000.ConfigList(82).IndataValue)
+            SetComboIndex(Me.ComboBox2, BigConfig_1000.ConfigList(44).IndataValue)
+            SetComboIndex(Me.ComboBox3, BigConfig_1000.ConfigList(69).IndataValue)
             Me.EditConfig_1.CValue = BigConfig_1000.ConfigList(30).IndataValue
             Me.EditConfig_2.CValue = BigConfig_5000.ConfigList(1).IndataValue
         Catch ex As Exception
@@ -42,12 +42,20 @@ Public Class FrmWW_PressureSensor
         End Try
     End Sub
 
+    Private Sub SetComboIndex(ByVal box As ComboBox, ByVal value As Integer)
+        If value >= 0 And value < box.Items.Count Then
+            box.SelectedIndex = value
+        Else
+            box.SelectedIndex = -1
+        End If
+    End Sub
+
     Private Sub WriteValue()
         Try
             ' If a write throws, the values already written stay applied.
-            BigConfig_1000.ConfigList(82).IndataValue = Me.ComboBox1.SelectedIndex
-            BigConfig_1000.ConfigList(44).IndataValue = Me.ComboBox2.SelectedIndex
-            BigConfig_1000.ConfigList(69).IndataValue = Me.ComboBox3.SelectedIndex
+            If Me.ComboBox1.SelectedIndex >= 0 Then BigConfig_1000.ConfigList(82).IndataValue = Me.ComboBox1.SelectedIndex
+            If Me.ComboBox2.SelectedIndex >= 0 Then BigConfig_1000.ConfigList(44).IndataValue = Me.ComboBox2.SelectedIndex
+            If Me.ComboBox3.SelectedIndex >= 0 Then BigConfig_1000.ConfigList(69).IndataValue = Me.ComboBox3.SelectedIndex
             BigConfig_1000.ConfigList(30).IndataValue = Me.EditConfig_1.CValue
             BigConfig_5000.ConfigList(1).IndataValue = Me.EditConfig_2.CValue
 
