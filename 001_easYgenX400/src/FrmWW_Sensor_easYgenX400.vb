@@ -265,6 +265,8 @@ Public Class FrmWW_Sensor_easYgenX400
                 Me.EditConfig_1.CUnit = "%"
                 Me.EditConfig_2.CRange = "(0-1000)%"
                 Me.EditConfig_2.CUnit = "%"
+                Me.EditConfig_1.CView = ""
+                Me.EditConfig_2.CView = ""
             Case Else
         End Select
     End Sub
