@@ -615,12 +615,12 @@ Public Class easYgenX400
             ' Picks the first free name from "_1" to "_30". If all thirty exist, the loop ends
             ' with intCounter at 31 and "_31" is used.
             For intCounter = 1 To 30
-                If IO.File.Exists(str + "_" + CStr(intCounter) + ".hgm") = False Then Exit For
+                If IO.File.Exists(str + "_" + CStr(intCounter) + ".wsct") = False Then Exit For
             Next
 
             ' The converted values are written through SaveFile, so its file-name rule and its
             ' need for an open page in fr apply here too.
-            If SaveFile(str + "_" + CStr(intCounter) + ".hgm") = True Then
+            If SaveFile(str + "_" + CStr(intCounter) + ".wsct") = True Then
                 ConvertConfigFile = True
             Else
 
