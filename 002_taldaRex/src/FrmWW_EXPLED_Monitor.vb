@@ -180,7 +180,17 @@ Public Class FrmWW_EXPLED_Monitor
         Label28.Text = tempStr2(14)
         Label29.Text = tempStr2(15)
 
-        ' Pictures on the second board are set back to Green_Ulight.
+        ' Pictures on both boards are set back to Green_Ulight.
+        For Each ctr As Object In Panel2.Controls
+            If ctr.GetType Is GetType(PictureBox) Then
+                CType(ctr, PictureBox).Image = My.Resources.Green_Ulight
+            End If
+        Next
+        For Each ctr As Object In Panel4.Controls
+            If ctr.GetType Is GetType(PictureBox) Then
+                CType(ctr, PictureBox).Image = My.Resources.Green_Ulight
+            End If
+        Next
         For Each ctr As Object In Panel3.Controls
             If ctr.GetType Is GetType(PictureBox) Then
                 CType(ctr, PictureBox).Image = My.Resources.Green_Ulight
