@@ -128,7 +128,7 @@ Public Class FrmWW_PressureSensor
         FrmCurve.ShowDialog()
         ' The curve dialog may change Curve_Index, so the selection is updated from it.
         Me.ComboBox1.SelectedIndex = CurveDefine.Curve_Index
-        FrmCurve.Close()
+        FrmCurve.Dispose()
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged

@@ -166,7 +166,7 @@ Public Class FrmWW_Sensor_easYgenX400
         FrmTemp.ShowDialog()
         ' The dialog may change Curve_Index, and this copies its choice back to the combo.
         Me.ComboBox1.SelectedIndex = CurveDefine.Curve_Index
-        FrmTemp.Close()
+        FrmTemp.Dispose()
 
     End Sub
 

@@ -155,7 +155,7 @@ Public Class FrmWW_TemperatureSensor
         FrmCurve.ShowDialog()
         ' The curve dialog may pick another type, so the selection is read back from CurveDefine.
         ComboBox1.SelectedIndex = CurveDefine.Curve_Index
-        FrmCurve.Close()
+        FrmCurve.Dispose()
 
     End Sub
 

@@ -80,7 +80,7 @@ Public Class FrmWW_LevelSensor
         Dim FrmCurve As New Frm_curve
         FrmCurve.ShowDialog()
         ComboBox2.SelectedIndex = CurveDefine.Curve_Index
-        FrmCurve.Close()
+        FrmCurve.Dispose()
     End Sub
 
     Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged

@@ -66,7 +66,7 @@ Public Class FrmWW_PressureSensor
         Dim FrmCurve As New Frm_curve
         FrmCurve.ShowDialog()
         ComboBox1.SelectedIndex = CurveDefine.Curve_Index
-        FrmCurve.Close()
+        FrmCurve.Dispose()
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged

@@ -152,7 +152,7 @@ Public Class FrmWW_TemperatureSensor
         ' The curve dialog may change Curve_Index, and setting it here also refreshes the button
         ' states.
         ComboBox1.SelectedIndex = CurveDefine.Curve_Index
-        FrmCurve.Close()
+        FrmCurve.Dispose()
 
     End Sub
 
