@@ -331,17 +331,19 @@ Module WorkMain_X600
                         COMMON.ProgressBar.Value = 16
                         If BigConfig_4000.ReadModValue = False Then
                             WorkNum = 0
-                            ComCmd.RConfig = False
+                            ComCmd.WConfig = False
                             COMMON.ProgressBar.Visible = False
-                            MsgBox(Info(ParaSet_X600.info_Text.读取数据失败), MsgBoxStyle.Information, Info(ParaSet_X600.info_Text.读配置))
+                            RestoreInitPassword()
+                            MsgBox(Info(ParaSet_X600.info_Text.写入数据失败), MsgBoxStyle.Information, Info(ParaSet_X600.info_Text.写配置))
                             Exit Sub
                         Else
                             COMMON.ProgressBar.Value = 20
                             If BigConfig_4100.ReadModValue = False Then
                                 WorkNum = 0
-                                ComCmd.RConfig = False
+                                ComCmd.WConfig = False
                                 COMMON.ProgressBar.Visible = False
-                                MsgBox(Info(ParaSet_X600.info_Text.读取数据失败), MsgBoxStyle.Information, Info(ParaSet_X600.info_Text.读配置))
+                                RestoreInitPassword()
+                                MsgBox(Info(ParaSet_X600.info_Text.写入数据失败), MsgBoxStyle.Information, Info(ParaSet_X600.info_Text.写配置))
                                 Exit Sub
                             End If
                         End If
