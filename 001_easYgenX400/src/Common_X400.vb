@@ -35,7 +35,7 @@ Module Common_X400
             Else
                 uintGoonReadByteNum = 93
             End If
-            If DataLeng > uintGoonReadByteNum And FunNum = 3 Then
+            If DataLeng > uintGoonReadByteNum And (FunNum = 3 Or FunNum = 4) Then
                 uintFrameDataLen = uintGoonReadByteNum
             Else
                 uintFrameDataLen = DataLeng
@@ -124,7 +124,7 @@ Module Common_X400
 
                 ' Function codes outside 1, 3, 4, 5 and 6 with no reply length given are sent
                 ' without waiting for a reply and return False.
-                If ByteNum = 0 Then Return blnEchoData
+                If ByteNum = 0 Then Com_Hold = False : Return blnEchoData
 
                 ReDim bytSendBuf(ByteNum - 1)
                 '接收数据
@@ -197,9 +197,9 @@ Module Common_X400
                 If GetDelyTimes <= 0 Then GoTo Err_ReadData
             Loop
 
-            ' Only function 3 is capped at 93 registers per frame; e.g. 200 registers are read as
-            ' frames of 93, 93 and 14 at offsets 0, 93 and 186, and InData grows to hold all of
-            ' them.
+            ' Only functions 3 and 4 are capped at 93 registers per frame; e.g. 200 registers are
+            ' read as frames of 93, 93 and 14 at offsets 0, 93 and 186, and InData grows to hold
+            ' all of them.
             If DataLeng > uintGoonReadByteNum And (FunNum <> 1) And FunNum <> 5 And FunNum <> 6 Then
                 '数据包长度超出限制,分帧接收
                 uintDataNum = uintDataNum + uintGoonReadByteNum

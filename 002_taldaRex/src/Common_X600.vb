@@ -38,9 +38,9 @@ start:      If USB_Com = True Then
             Else
                 MaxSend = 93   ''------一次最多读50个，占用100个字节，所以规定一次最大就读50个      
             End If
-            ' Only function 3 is split: at most 93 registers per frame, and NumGet shifts both the
-            ' start address and the InData index for the next chunk.
-            If DataLeng > MaxSend And FunNum = 3 Then
+            ' Only functions 3 and 4 are split: at most 93 registers per frame, and NumGet shifts
+            ' both the start address and the InData index for the next chunk.
+            If DataLeng > MaxSend And (FunNum = 3 Or FunNum = 4) Then
                 SendLeng = MaxSend
             Else
                 SendLeng = DataLeng
@@ -130,6 +130,7 @@ start:      If USB_Com = True Then
                 End If
 
                 If ByteNum = 0 Then
+                    Com_Hold = False
                     Return result
                 End If
 

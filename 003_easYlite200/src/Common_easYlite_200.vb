@@ -40,9 +40,9 @@ Public Module Common_easYlite_200
         Else
             FastRxChar = 93
         End If
-        ' Only function 3 caps a request at 93 registers. The rest is fetched by jumping back to
-        ' ReadRepeat.
-        If DataLeng > FastRxChar And FunNum = 3 Then
+        ' Only functions 3 and 4 cap a request at 93 registers. The rest is fetched by jumping back
+        ' to ReadRepeat.
+        If DataLeng > FastRxChar And (FunNum = 3 Or FunNum = 4) Then
             OnceLeng = FastRxChar
         Else
             OnceLeng = DataLeng
@@ -135,9 +135,9 @@ Public Module Common_easYlite_200
                 COM.Write(SendArray, 0, 8)
             End If
             ' For function codes with no known reply length, the call ends after sending and
-            ' returns False. It returns before errQ, so ComData_Err and Com_Hold are left as they
-            ' were.
-            If ByteNum = 0 Then Return ReadWriteData
+            ' returns False. It returns before errQ, so ComData_Err is left as it was; Com_Hold
+            ' is released.
+            If ByteNum = 0 Then Com_Hold = False : Return ReadWriteData
 
             ' The same array becomes the zero-filled reply buffer. On a timeout it stays zero and
             ' fails the CRC check.
