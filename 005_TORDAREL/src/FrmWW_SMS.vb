@@ -200,6 +200,7 @@ Public Class FrmWW_SMS
         ' The dialog gets the localized button caption through Tag.
         tempform.Tag = Button1.Text
         tempform.ShowDialog()
+        tempform.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -207,5 +208,6 @@ Public Class FrmWW_SMS
 
         tempform.Tag = Button2.Text
         tempform.ShowDialog()
+        tempform.Dispose()
     End Sub
 End Class
