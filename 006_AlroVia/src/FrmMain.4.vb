@@ -33,9 +33,9 @@ Partial Class FrmMain
             ' read the file back, so both checks must agree.
             If InitValue(1) = 0 Then
                 Print(FNum, "控制器型号=" & InitValue(0) & vbNewLine)
-                ' IndataConfig is read at every index from 0 to 694, so it must hold at least 695
+                ' IndataConfig is read at every index from 0 to 695, so it must hold at least 696
                 ' entries.
-                For i = 0 To 694
+                For i = 0 To 695
                     If i >= 277 And i < 684 Then
                         ' Only values above 32768 go through Cint16; 32768 and below print as
                         ' stored. Indices outside 277 to 683 never take this path.
@@ -239,7 +239,7 @@ out1:
             ElseIf InitValue(1) = 2 Then
 
                 Print(FNum, "控制器型號=" & InitValue(0) & vbNewLine)
-                For i = 0 To 694
+                For i = 0 To 695
                     If i >= 277 And i < 684 Then
                         If IndataConfig(i) > 32768 Then
                             file_line = GetName(i) & "=" & CStr(Cint16(IndataConfig(i)))
@@ -408,7 +408,7 @@ out2:
                 Next
             Else
                 Print(FNum, "Controller Type=" & InitValue(0) & vbNewLine)
-                For i = 0 To 694
+                For i = 0 To 695
                     If i >= 277 And i < 684 Then
                         If IndataConfig(i) > 32768 Then
                             file_line = GetName(i) & "=" & CStr(Cint16(IndataConfig(i)))
@@ -808,29 +808,29 @@ out3:
                 file_line = Nothing
 
                 If InitValue(1) = 0 Then
-                    Temp_file_line(500) = "网络使能=" & (IIf(IndataConfig(i) = 0, "不使能", "使能"))
+                    Temp_file_line(500) = "网络使能=" & (IIf(IndataConfig(934) = 0, "不使能", "使能"))
                     Temp_file_line(501) = "模块MAC地址 =" & CStr(IndataConfig(935)) & "." & CStr(IndataConfig(936)) & "." & CStr(IndataConfig(937)) & "." & CStr(IndataConfig(938))
                     Temp_file_line(502) = "模块ip地址 =" & CStr(IndataConfig(941)) & "." & CStr(IndataConfig(942)) & "." & CStr(IndataConfig(943)) & "." & CStr(IndataConfig(944))
                     Temp_file_line(503) = "子网掩码 =" & CStr(IndataConfig(945)) & "." & CStr(IndataConfig(946)) & "." & CStr(IndataConfig(947)) & "." & CStr(IndataConfig(948))
                     Temp_file_line(504) = "网关地址 =" & CStr(IndataConfig(949)) & "." & CStr(IndataConfig(950)) & "." & CStr(IndataConfig(951)) & "." & CStr(IndataConfig(952))
                     Temp_file_line(505) = "DNS地址 =" & CStr(IndataConfig(953)) & "." & CStr(IndataConfig(954)) & "." & CStr(IndataConfig(955)) & "." & CStr(IndataConfig(956))
-                    Temp_file_line(506) = "SD卡使能=" & (IIf(IndataConfig(i) = 0, "不使能", "使能"))
+                    Temp_file_line(506) = "SD卡使能=" & (IIf(IndataConfig(957) = 0, "不使能", "使能"))
                 ElseIf InitValue(1) = 2 Then
-                    Temp_file_line(500) = "網絡使能=" & (IIf(IndataConfig(i) = 0, "不使能", "使能"))
+                    Temp_file_line(500) = "網絡使能=" & (IIf(IndataConfig(934) = 0, "不使能", "使能"))
                     Temp_file_line(501) = "模塊MAC地址 =" & CStr(IndataConfig(935)) & "." & CStr(IndataConfig(936)) & "." & CStr(IndataConfig(937)) & "." & CStr(IndataConfig(938))
                     Temp_file_line(502) = "模塊ip地址 =" & CStr(IndataConfig(941)) & "." & CStr(IndataConfig(942)) & "." & CStr(IndataConfig(943)) & "." & CStr(IndataConfig(944))
                     Temp_file_line(503) = "子網掩碼 =" & CStr(IndataConfig(945)) & "." & CStr(IndataConfig(946)) & "." & CStr(IndataConfig(947)) & "." & CStr(IndataConfig(948))
                     Temp_file_line(504) = "網關地址 =" & CStr(IndataConfig(949)) & "." & CStr(IndataConfig(950)) & "." & CStr(IndataConfig(951)) & "." & CStr(IndataConfig(952))
                     Temp_file_line(505) = "DNS地址 =" & CStr(IndataConfig(953)) & "." & CStr(IndataConfig(954)) & "." & CStr(IndataConfig(955)) & "." & CStr(IndataConfig(956))
-                    Temp_file_line(506) = "SD卡使能=" & (IIf(IndataConfig(i) = 0, "不使能", "使能"))
+                    Temp_file_line(506) = "SD卡使能=" & (IIf(IndataConfig(957) = 0, "不使能", "使能"))
                 Else
-                    Temp_file_line(500) = "Network=" & (IIf(IndataConfig(i) = 0, "Disable", "Enable"))
+                    Temp_file_line(500) = "Network=" & (IIf(IndataConfig(934) = 0, "Disable", "Enable"))
                     Temp_file_line(501) = "MAC =" & CStr(IndataConfig(935)) & "." & CStr(IndataConfig(936)) & "." & CStr(IndataConfig(937)) & "." & CStr(IndataConfig(938))
                     Temp_file_line(502) = "IP Address =" & CStr(IndataConfig(941)) & "." & CStr(IndataConfig(942)) & "." & CStr(IndataConfig(943)) & "." & CStr(IndataConfig(944))
                     Temp_file_line(503) = "Subnet mask =" & CStr(IndataConfig(945)) & "." & CStr(IndataConfig(946)) & "." & CStr(IndataConfig(947)) & "." & CStr(IndataConfig(948))
                     Temp_file_line(504) = "Gateway =" & CStr(IndataConfig(949)) & "." & CStr(IndataConfig(950)) & "." & CStr(IndataConfig(951)) & "." & CStr(IndataConfig(952))
                     Temp_file_line(505) = "DNS =" & CStr(IndataConfig(953)) & "." & CStr(IndataConfig(954)) & "." & CStr(IndataConfig(955)) & "." & CStr(IndataConfig(956))
-                    Temp_file_line(506) = "SD card=" & (IIf(IndataConfig(i) = 0, "Disable", "Enable"))
+                    Temp_file_line(506) = "SD card=" & (IIf(IndataConfig(957) = 0, "Disable", "Enable"))
                 End If
 
             End If
