@@ -218,6 +218,8 @@ Partial Public Class FrmMain
         End If
 
         gs.Dispose()
+        f.Dispose()
+        b.Dispose()
 
     End Sub
 
