@@ -413,11 +413,13 @@ Partial Public Class FrmMain
                 .Add("GSM", "GSM设置")
                 .Add("Alternative", "选择性配置")
             End With
-            With Me.TreeView1.Nodes(0).Nodes("Mains").Nodes
-                .Add("市电选项")
-                .Add("市电电压")
-                .Add("市电频率")
-            End With
+            If Define.InitValue(0).EndsWith("20") Then
+                With Me.TreeView1.Nodes(0).Nodes("Mains").Nodes
+                    .Add("市电选项")
+                    .Add("市电电压")
+                    .Add("市电频率")
+                End With
+            End If
             With Me.TreeView1.Nodes(0).Nodes("Engine").Nodes
                 .Add("发动机选项")
                 .Add("发动机电池电压")
@@ -496,11 +498,13 @@ Partial Public Class FrmMain
                 .Add("GSM", "GSM設置")
                 .Add("Alternative", "選擇性配置")
             End With
-            With Me.TreeView1.Nodes(0).Nodes("Mains").Nodes
-                .Add("市電選項")
-                .Add("市電電壓")
-                .Add("市電頻率")
-            End With
+            If Define.InitValue(0).EndsWith("20") Then
+                With Me.TreeView1.Nodes(0).Nodes("Mains").Nodes
+                    .Add("市電選項")
+                    .Add("市電電壓")
+                    .Add("市電頻率")
+                End With
+            End If
             With Me.TreeView1.Nodes(0).Nodes("Engine").Nodes
                 .Add("發動機選項")
                 .Add("發動機電池電壓")
