@@ -569,7 +569,7 @@ Partial Public Class FrmMain
                 MsgBox(Info(ParaSet.info_Text.文件类型错误), MsgBoxStyle.Exclamation, Info(ParaSet.info_Text.提示))
                 Exit Sub
             End If
-            Dim c As New taldaRex.taldaRex("taldaRex", True)
+            Dim c As New taldaRex.taldaRex("easYgen-600", True)
             ' The text already read is passed along with the path, so the file is read only once
             ' here.
             Dim ret As Boolean = c.ConvertConfigFile(OpenFilePath, buf)
