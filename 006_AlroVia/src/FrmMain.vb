@@ -198,7 +198,7 @@ Partial Public Class FrmMain
         ' Values outside 1..254 become 1, and that includes non-numeric text, where Val gives 0.
         ' For example, "300" becomes 1 and "12.7" rounds to 13 on the Byte conversion.
         ModAddr = CType(IIf(Val(ToolStripTextBox3.Text) > 254 Or Val(ToolStripTextBox3.Text) < 1, 1, Val(ToolStripTextBox3.Text)), Byte)
-        If Not ToolStripTextBox3.Text = Str(ModAddr) Then
+        If Not ToolStripTextBox3.Text = CStr(ModAddr) Then
             ToolStripTextBox3.Text = ModAddr
         End If
         '设置模块地址
