@@ -146,6 +146,8 @@ Public Class FrmWW_Configure_system_management
                 Me.GroupBox1.Text = "系統"
                 Me.Label1.Text = "模塊上電模式"
                 Me.CheckBox1.Text = "口令設置"
+                Me.Label25.Text = "控制器描述1"
+                Me.Label26.Text = "控制器描述2"
             Else
                 If Define.InitValue(1) = 1 Then
                     Me.GroupBox1.Text = "Configure system management"
