@@ -171,4 +171,26 @@ Public Class AlroViaFormsTests
         Assert.Equal(CUShort(65536 - 40), IndataConfig(328 + 17 + 8 + 2))
         page.Close()
     End Sub
+
+    <Fact>
+    Public Sub Output_page_with_a_stored_type_past_its_list_keeps_it_and_saves_the_other_outputs()
+        ReDim IndataConfig(2704)
+        IndataConfig(1557) = 2
+        IndataConfig(1557 + Mod_ComProtocol.Config_EXPOutput.开关量输出口1有效类型) = 9
+        SetCurrentControl()
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.Modal Then f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Dim page As FrmWW_EXPOutput = Global.AlroVia.My.MyProject.Forms.FrmWW_EXPOutput
+        page.Show()
+        t.Dispose()
+        page.ComboBox2.SelectedIndex = 1
+        page.Close()
+        Assert.Equal(9US, IndataConfig(1557 + Mod_ComProtocol.Config_EXPOutput.开关量输出口1有效类型))
+        Assert.Equal(1US, IndataConfig(1557 + Mod_ComProtocol.Config_EXPOutput.开关量输出口1设置))
+    End Sub
 End Class

@@ -66,7 +66,7 @@ Public Class FrmWW_Config_Engine
     ''' Keep these indices matched with ReadValue: 39 type, 41 rated speed, 40 teeth, 1187 ECU step.
     ''' </summary>
     Public Sub WriteValue()
-        Define.IndataConfig(39) = ComboBox1.SelectedIndex
+        If ComboBox1.SelectedIndex >= 0 Then Define.IndataConfig(39) = ComboBox1.SelectedIndex
         Define.IndataConfig(41) = EditConfig_1.CValue
         Define.IndataConfig(40) = EditConfig_2.CValue
         Define.IndataConfig(1187) = EditConfig_3.CValue

@@ -78,7 +78,7 @@ Public Class FrmWW_Configure_system_management
     Public Sub WriteValue()    '参数写入
         Dim i As Byte
         ' The mode is saved as a list position, not as the item text.
-        Define.IndataConfig(142) = ComboBox1.SelectedIndex
+        If ComboBox1.SelectedIndex >= 0 Then Define.IndataConfig(142) = ComboBox1.SelectedIndex
         Define.TempContrPassword = TextBox1.Text
         ' The password is kept twice: as text, and as a number in slot 145. Val gives 0 for empty
         ' text.

@@ -210,9 +210,9 @@ Public Class FrmWW_EXPOutput
         ComboAll(30) = ComboBox30
         ComboAll(31) = ComboBox31
 
-        ' Nothing here catches errors. A combo with no selection has SelectedIndex -1, which
-        ' CUShort cannot convert.
-        Define.IndataConfig(1557) = CUShort(ComboBox41.SelectedIndex)
+        ' A combo with no selection (SelectedIndex -1, which CUShort cannot convert) leaves its
+        ' stored value as it is.
+        If ComboBox41.SelectedIndex >= 0 Then Define.IndataConfig(1557) = CUShort(ComboBox41.SelectedIndex)
         Dim Count As Integer = 0
         Dim Count1 As Integer = 0
         Dim Count2 As Integer = 0
@@ -220,11 +220,11 @@ Public Class FrmWW_EXPOutput
             Count += 1
             If Count Mod 2 <> 0 Then
                 Count1 += 1
-                Define.IndataConfig(1557 + CInt([Enum].Parse(GetType(Mod_ComProtocol.Config_EXPOutput), "开关量输出口" & Count1 & "有效类型"))) = CUShort(MyCombo.SelectedIndex)
+                If MyCombo.SelectedIndex >= 0 Then Define.IndataConfig(1557 + CInt([Enum].Parse(GetType(Mod_ComProtocol.Config_EXPOutput), "开关量输出口" & Count1 & "有效类型"))) = CUShort(MyCombo.SelectedIndex)
             End If
             If Count Mod 2 = 0 Then
                 Count2 += 1
-                Define.IndataConfig(1557 + CInt([Enum].Parse(GetType(Mod_ComProtocol.Config_EXPOutput), "开关量输出口" & Count2 & "设置"))) = CUShort(MyCombo.SelectedIndex)
+                If MyCombo.SelectedIndex >= 0 Then Define.IndataConfig(1557 + CInt([Enum].Parse(GetType(Mod_ComProtocol.Config_EXPOutput), "开关量输出口" & Count2 & "设置"))) = CUShort(MyCombo.SelectedIndex)
             End If
         Next
     End Sub

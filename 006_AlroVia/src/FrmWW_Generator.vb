@@ -48,7 +48,7 @@ Public Class FrmWW_Generator
 
     Private Sub WriteValue()
         Try
-            IndataConfig(77) = ComboBox1.SelectedIndex
+            If ComboBox1.SelectedIndex >= 0 Then IndataConfig(77) = ComboBox1.SelectedIndex
             IndataConfig(79) = EditConfig_2.CValue
             IndataConfig(78) = EditConfig_1.CValue
             IndataConfig(83) = IIf(CheckBox1.Checked, 1, 0)

@@ -41,9 +41,9 @@ Public Class FrmWW_Mains
 
     Private Sub WriteValue()
         Try
-            ' With nothing selected, SelectedIndex is -1, which CUShort rejects; the Catch then
-            ' skips slots 1, 5, 6 and 7.
-            IndataConfig(0) = CUShort(ComboBox1.SelectedIndex)
+            ' With nothing selected (SelectedIndex -1, which CUShort rejects) slot 0 keeps its
+            ' stored value.
+            If ComboBox1.SelectedIndex >= 0 Then IndataConfig(0) = CUShort(ComboBox1.SelectedIndex)
             IndataConfig(1) = CUShort(EditConfig_2.CValue)
             IndataConfig(5) = CUShort(IIf(CheckBox1.Checked, 1, 0))
             IndataConfig(6) = CUShort(EditConfig_3.CValue)

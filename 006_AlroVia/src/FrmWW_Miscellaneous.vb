@@ -50,8 +50,8 @@ Public Class FrmWW_Miscellaneous
     Private Sub WriteValue()
         Try
             IndataConfig(924) = IIf(CheckBox1.Checked, 1, 0)
-            ' Writes -1 if nothing is selected.
-            IndataConfig(928) = ComboBox1.SelectedIndex
+            ' Nothing selected (-1) leaves slot 928 as it is.
+            If ComboBox1.SelectedIndex >= 0 Then IndataConfig(928) = ComboBox1.SelectedIndex
             IndataConfig(925) = EditConfig_1.CValue
             IndataConfig(926) = EditConfig_2.CValue
 

@@ -59,10 +59,10 @@ Partial Public Class FrmWW_Sensor1_3
         ' input 2 goes to 328 + 9 = 337. Keep all three cases in step when a control is added.
         Select Case Define.AnalogInputNum
             Case 1
-                ' SelectedIndex is -1 when nothing is selected, and that value is stored as is.
-                Define.IndataConfig(277) = ComboBox1.SelectedIndex
-                Define.IndataConfig(278) = ComboBox2.SelectedIndex
-                Define.IndataConfig(279) = ComboBox3.SelectedIndex
+                ' A combo with nothing selected (-1) leaves its stored value as it is.
+                If ComboBox1.SelectedIndex >= 0 Then Define.IndataConfig(277) = ComboBox1.SelectedIndex
+                If ComboBox2.SelectedIndex >= 0 Then Define.IndataConfig(278) = ComboBox2.SelectedIndex
+                If ComboBox3.SelectedIndex >= 0 Then Define.IndataConfig(279) = ComboBox3.SelectedIndex
                 Define.IndataConfig(280) = IIf(CheckBox4.Checked, 1, 0)
                 Define.IndataConfig(281) = TrackBar7.Value
                 Define.IndataConfig(282) = TrackBar6.Value
@@ -79,9 +79,9 @@ Partial Public Class FrmWW_Sensor1_3
                 Define.IndataConfig(293) = TrackBar1.Value
 
             Case 2
-                Define.IndataConfig(328) = ComboBox1.SelectedIndex
-                Define.IndataConfig(329) = ComboBox2.SelectedIndex
-                Define.IndataConfig(330) = ComboBox3.SelectedIndex
+                If ComboBox1.SelectedIndex >= 0 Then Define.IndataConfig(328) = ComboBox1.SelectedIndex
+                If ComboBox2.SelectedIndex >= 0 Then Define.IndataConfig(329) = ComboBox2.SelectedIndex
+                If ComboBox3.SelectedIndex >= 0 Then Define.IndataConfig(330) = ComboBox3.SelectedIndex
                 Define.IndataConfig(331) = IIf(CheckBox4.Checked, 1, 0)
                 Define.IndataConfig(332) = TrackBar7.Value
                 Define.IndataConfig(333) = TrackBar6.Value
@@ -99,9 +99,9 @@ Partial Public Class FrmWW_Sensor1_3
                 Define.IndataConfig(343) = TrackBar2.Value
                 Define.IndataConfig(344) = TrackBar1.Value
             Case 3
-                Define.IndataConfig(371) = ComboBox1.SelectedIndex
-                Define.IndataConfig(372) = ComboBox2.SelectedIndex
-                Define.IndataConfig(373) = ComboBox3.SelectedIndex
+                If ComboBox1.SelectedIndex >= 0 Then Define.IndataConfig(371) = ComboBox1.SelectedIndex
+                If ComboBox2.SelectedIndex >= 0 Then Define.IndataConfig(372) = ComboBox2.SelectedIndex
+                If ComboBox3.SelectedIndex >= 0 Then Define.IndataConfig(373) = ComboBox3.SelectedIndex
                 Define.IndataConfig(374) = IIf(CheckBox4.Checked, 1, 0)
                 Define.IndataConfig(375) = TrackBar7.Value
                 Define.IndataConfig(376) = TrackBar6.Value
