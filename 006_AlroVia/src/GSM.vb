@@ -199,7 +199,7 @@ Module GSM
                     If i <= Len(GSMString) Then
                         ' Format pads to five decimal digits, and assigning the string back yields
                         ' the same number: 65 → "00065" → 65.
-                        tempValue = Format(Cuint16(Cint16(AscW(Mid(GSMString, i, 1)))), "00000")            '取第i个字符
+                        tempValue = Format(CUShort(AscW(Mid(GSMString, i, 1))), "00000")            '取第i个字符
                         i += 1
                         Define.IndataConfig(210 - 2 + (BytePos \ 2)) = tempValue
                     Else
