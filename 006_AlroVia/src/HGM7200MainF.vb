@@ -118,6 +118,7 @@ Module HGM7200MainF
                         CwwN1 = InStr(OtherStrWord, TestWord) + Len(StrWord)
                         If CwwN1 = Len(StrWord) Then
                             CwwN1 = InStr(LabelStrWord, TestWord) + Len(StrWord) + Len(OtherStrWord)
+                            If CwwN1 = Len(StrWord) + Len(OtherStrWord) Then CwwN1 = 0
                         End If
                     End If
                     If CwwN1 = 0 Then
@@ -616,7 +617,7 @@ Module HGM7200MainF
     Public Function WriteConfig() As Boolean
         If Com_Hold Then Exit Function
 
-        Dim I As UInt16
+        Dim I As Integer
         Dim ct As UInt16 = 0
         Dim writeFlag As Boolean = True
         WriteConfig = False
@@ -960,7 +961,12 @@ Module HGM7200MainF
         ' The StrWord length at offset 0 is written only when WStrWordUcodeFlag is set.
         If WStrWordUcodeFlag Then
             ct = 2
-            ReadWriteData(0, 6, ChineseUcode_Addr, Len(StrWord), 0)
+            If ReadWriteData(0, 6, ChineseUcode_Addr, Len(StrWord), 0) = False Then
+                MsgBox(Info(ParaSet.info_Text.写入数据失败), MsgBoxStyle.OkOnly, Nothing)
+                Frm_Translate.Button2.Enabled = True
+                WorkNum = 0
+                Exit Sub
+            End If
         Else
             ct = 2
         End If
@@ -988,7 +994,7 @@ Module HGM7200MainF
             End If
         End If
 
-        ' The flag is cleared only after both writes succeed, so a failed attempt sends StrWord
+        ' The flag is cleared only after every write succeeds, so a failed attempt sends StrWord
         ' again next time.
         WStrWordUcodeFlag = False
         '转换成功后   读取码表。
@@ -1003,7 +1009,7 @@ Module HGM7200MainF
         ' MenuString is a hex string, so each 4096-character chunk is 2048 bytes and the address
         ' advances by 2048 per chunk.
         ByteNum = MenuString
-        Dim BB As Integer = Len(ByteNum) / 4096
+        Dim BB As Integer = Len(ByteNum) \ 4096
 
         If ComCmd.WConfig Then
             FrmMain.ToolStripProgressBar1.Value = 30
