@@ -2067,11 +2067,11 @@ Partial Module Initial_Value
         InitConfig(i + 6) = 5
         'Lining1
         Dim AA_ReadConfig As Integer
-        ' Each pass fills a 43-slot record. Offsets i + 9 to i + 50 of record k are moved 43 × k
+        ' Each pass fills a 43-slot record. Offsets i + 8 to i + 50 of record k are moved 43 × k
         ' further on. The tenth record therefore ends at i + 50 + 387 = i + 437, which gives the
         ' advance of 438. Slot i + 7 is not written and keeps its ReDim default.
         For AA_ReadConfig = 0 To 9
-            InitConfig(i + 8 + (43 * AA_ReadConfig) + (43 * AA_ReadConfig)) = 0
+            InitConfig(i + 8 + (43 * AA_ReadConfig)) = 0
 
             InitConfig(i + 9 + (43 * AA_ReadConfig)) = 0
             InitConfig(i + 10 + (43 * AA_ReadConfig)) = 0
