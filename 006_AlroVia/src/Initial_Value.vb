@@ -601,8 +601,8 @@ Partial Module Initial_Value
             Next
             Define.GetActionName(i + 8) = "扩展灯板1通信失败"
             Define.GetActionName(i + 9) = "扩展灯板2通信失败"
-            Define.GetActionName(i + 10) = "保留2"
-            Define.GetActionName(i + 11) = "保留2"
+            Define.GetActionName(i + 10) = "输入口11警告"
+            Define.GetActionName(i + 11) = "输入口12警告"
             Define.GetActionName(i + 12) = "PLC功能1"
             Define.GetActionName(i + 13) = "PLC功能2"
             Define.GetActionName(i + 14) = "PLC功能3"
