@@ -81,14 +81,15 @@ Partial Public Class easYgenX700
         ' Counted before drawing so the first page shows 1. This relies on pd_BeginPrint resetting
         ' the shared counter before each job.
         PageNum += 1 ' 第几页了
+        Dim titleFont As New Font("Arial", 14), pageFont As New Font("Arial", 10)
         If Define.InitValue(Define.VALUE.语言) = 0 Then
 
             ' 在纸张最上方写一个标题--模板配置清单，并写明打印列。
             ' 在这一行的开始打印标题
-            ev.Graphics.DrawString(Define.ConfigControl.ConName + "模块配置清单", New Font("Arial", 14), Brushes.Black, leftMargin, CSng(10), New StringFormat())
+            ev.Graphics.DrawString(Define.ConfigControl.ConName + "模块配置清单", titleFont, Brushes.Black, leftMargin, CSng(10), New StringFormat())
 
             ' 在行尾打印页数
-            ev.Graphics.DrawString("第" + PageNum.ToString + "页", New Font("Arial", 10), Brushes.Black, CSng(ev.MarginBounds.Width - 100), CSng(30), New StringFormat())
+            ev.Graphics.DrawString("第" + PageNum.ToString + "页", pageFont, Brushes.Black, CSng(ev.MarginBounds.Width - 100), CSng(30), New StringFormat())
 
             ' 打印配置清单的各行
             While count < linesPerPage
@@ -123,10 +124,10 @@ Partial Public Class easYgenX700
 
             ' 在纸张最上方写一个标题--模板配置清单，并写明打印列。
             ' 在这一行的开始打印标题
-            ev.Graphics.DrawString(Define.ConfigControl.ConName + "模塊配置清單", New Font("Arial", 14), Brushes.Black, leftMargin, CSng(10), New StringFormat())
+            ev.Graphics.DrawString(Define.ConfigControl.ConName + "模塊配置清單", titleFont, Brushes.Black, leftMargin, CSng(10), New StringFormat())
 
             ' 在行尾打印页数
-            ev.Graphics.DrawString("第" + PageNum.ToString + "頁", New Font("Arial", 10), Brushes.Black, CSng(ev.MarginBounds.Width - 100), CSng(30), New StringFormat())
+            ev.Graphics.DrawString("第" + PageNum.ToString + "頁", pageFont, Brushes.Black, CSng(ev.MarginBounds.Width - 100), CSng(30), New StringFormat())
 
             ' 打印配置清单的各行
             While count < linesPerPage
@@ -151,10 +152,10 @@ Partial Public Class easYgenX700
             End While
         Else
 
-            ev.Graphics.DrawString(Define.ConfigControl.ConName + " Configuration", New Font("Arial", 14), Brushes.Black, leftMargin, CSng(10), New StringFormat())
+            ev.Graphics.DrawString(Define.ConfigControl.ConName + " Configuration", titleFont, Brushes.Black, leftMargin, CSng(10), New StringFormat())
 
             ' 在行尾打印页数
-            ev.Graphics.DrawString("Page " + PageNum.ToString, New Font("Arial", 10), Brushes.Black, CSng(ev.MarginBounds.Width - 100), CSng(30), New StringFormat())
+            ev.Graphics.DrawString("Page " + PageNum.ToString, pageFont, Brushes.Black, CSng(ev.MarginBounds.Width - 100), CSng(30), New StringFormat())
 
             ' 打印配置清单的各行
             While count < linesPerPage
@@ -179,6 +180,8 @@ Partial Public Class easYgenX700
             End While
 
         End If
+        titleFont.Dispose()
+        pageFont.Dispose()
 
         ' 一定要加上此行，判段是否有更多页
         If Not streamToPrint.EndOfStream Then

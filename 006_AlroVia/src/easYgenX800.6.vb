@@ -48,9 +48,10 @@ Partial Public Class easYgenX800
         linesPerPage = 2 * (CInt(CSng(ev.MarginBounds.Height / printFont.GetHeight(ev.Graphics))) + 7)
         ' Incremented before the header is drawn, so the first page shows 1.
         PageNum += 1
+        Dim titleFont As New System.Drawing.Font("Arial", 14), pageFont As New System.Drawing.Font("Arial", 10)
         If InitValue(1) = 0 Then
-            ev.Graphics.DrawString(ConfigControl.ConName & "模块配置清单", New System.Drawing.Font("Arial", 14), System.Drawing.Brushes.Black, leftMargin, CSng(10), New StringFormat)
-            ev.Graphics.DrawString("第" & PageNum & "页", New System.Drawing.Font("Arial", 10), System.Drawing.Brushes.Black, ev.MarginBounds.Width - 100, CSng(30), New StringFormat)
+            ev.Graphics.DrawString(ConfigControl.ConName & "模块配置清单", titleFont, System.Drawing.Brushes.Black, leftMargin, CSng(10), New StringFormat)
+            ev.Graphics.DrawString("第" & PageNum & "页", pageFont, System.Drawing.Brushes.Black, ev.MarginBounds.Width - 100, CSng(30), New StringFormat)
             While i < linesPerPage
                 line = streamToPrint.ReadLine
                 If line Is Nothing Then
@@ -76,8 +77,8 @@ Partial Public Class easYgenX800
                 i += 1
             End While
         ElseIf InitValue(1) = 2 Then
-            ev.Graphics.DrawString(ConfigControl.ConName & "模塊配置清單", New System.Drawing.Font("Arial", 14), System.Drawing.Brushes.Black, leftMargin, CSng(10), New StringFormat)
-            ev.Graphics.DrawString("第" & PageNum & "頁", New System.Drawing.Font("Arial", 10), System.Drawing.Brushes.Black, ev.MarginBounds.Width - 100, CSng(30), New StringFormat)
+            ev.Graphics.DrawString(ConfigControl.ConName & "模塊配置清單", titleFont, System.Drawing.Brushes.Black, leftMargin, CSng(10), New StringFormat)
+            ev.Graphics.DrawString("第" & PageNum & "頁", pageFont, System.Drawing.Brushes.Black, ev.MarginBounds.Width - 100, CSng(30), New StringFormat)
             While i < linesPerPage
                 line = streamToPrint.ReadLine
                 If line Is Nothing Then
@@ -99,8 +100,8 @@ Partial Public Class easYgenX800
                 i += 1
             End While
         Else
-            ev.Graphics.DrawString(ConfigControl.ConName & " Configuration", New System.Drawing.Font("Arial", 14), System.Drawing.Brushes.Black, leftMargin, CSng(10), New StringFormat)
-            ev.Graphics.DrawString("Page " & PageNum, New System.Drawing.Font("Arial", 10), System.Drawing.Brushes.Black, ev.MarginBounds.Width - 100, CSng(30), New StringFormat)
+            ev.Graphics.DrawString(ConfigControl.ConName & " Configuration", titleFont, System.Drawing.Brushes.Black, leftMargin, CSng(10), New StringFormat)
+            ev.Graphics.DrawString("Page " & PageNum, pageFont, System.Drawing.Brushes.Black, ev.MarginBounds.Width - 100, CSng(30), New StringFormat)
             While i < linesPerPage
                 line = streamToPrint.ReadLine
                 If line Is Nothing Then
@@ -122,6 +123,8 @@ Partial Public Class easYgenX800
                 i += 1
             End While
         End If
+        titleFont.Dispose()
+        pageFont.Dispose()
 
 
         ' A page that takes exactly the last line ends the job here, so no blank trailing page is
