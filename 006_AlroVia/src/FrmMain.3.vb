@@ -42,14 +42,13 @@ Partial Public Class FrmMain
                 Select Case InitValue(0)
                     Case "HGM9120", "HGM9210", "HGM9220", "HGM9310", "HGM9320", "easYgen-800", "easYgen-1800", "easYgen-700", "easYgen-1700", "HGM9410", "HGM9420", "HGM9510", "HGM9520", "HGM9560", "HGM9580", "HGM9610", "HGM9620", "HGM9530", "HGM9540"
                         If SaveFile(Me.ToolStripTextBox4.Text) Then
-                            ' Style 48 is MsgBoxStyle.Exclamation.
-                            MsgBox(Info(ParaSet.info_Text.文件保存成功), 48, Info(ParaSet.info_Text.保存))
+                            MsgBox(Info(ParaSet.info_Text.文件保存成功), MsgBoxStyle.Exclamation, Info(ParaSet.info_Text.保存))
                         Else
                             MsgBox(Info(ParaSet.info_Text.错误), MsgBoxStyle.OkOnly)
                         End If
                     Case Else
                         If CurrentContr.SaveFile(ToolStripTextBox4.Text) Then
-                            MsgBox(Info(ParaSet.info_Text.文件保存成功), 48, Info(ParaSet.info_Text.保存))
+                            MsgBox(Info(ParaSet.info_Text.文件保存成功), MsgBoxStyle.Exclamation, Info(ParaSet.info_Text.保存))
                         Else
                             MsgBox(Info(ParaSet.info_Text.错误), MsgBoxStyle.OkOnly)
                         End If
