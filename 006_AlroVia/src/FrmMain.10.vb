@@ -65,7 +65,7 @@ Partial Public Class FrmMain
             ToolStripMenuItem2.Visible = False
             ' Clearing every Checked flag in both menus first leaves only the two 1800 items
             ' checked below.
-            SetMenuTypeVisibleFalse()
+            UncheckMenuTypes()
 
             easYGen1800New_Menu.Checked = True
             easYgen1800New_Tool.Checked = True
@@ -90,7 +90,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 #End Region
-    Private Sub SetMenuTypeVisibleFalse()
+    Private Sub UncheckMenuTypes()
         ' Only ToolStripMenuItem entries carry Checked, so separators and other item types are
         ' skipped.
         For Each ItemInfo As ToolStripItem In Me.NewToolStripMenuItem.DropDownItems

@@ -691,10 +691,9 @@ Partial Public Class FrmMain
             系统工具TToolStripMenuItem.Visible = True
             Me.打印PToolStripMenuItem.Visible = False
             Me.ToolStripMenuItem2.Visible = False
-            SetMenuTypeVisibleFalse()
+            UncheckMenuTypes()
 
-            ' These check marks are set after SetMenuTypeVisibleFalse, so that call cannot undo
-            ' them.
+            ' These check marks are set after UncheckMenuTypes, so that call cannot undo them.
             easYGen1700New_Menu.Checked = True
             easYgen1700New_Tool.Checked = True
             fr.Close()

@@ -280,7 +280,7 @@ Partial Public Class FrmMain
     Public Sub Display_MenuTypeName(ByVal cName As String)
         ' The menu and toolbar entries are checked in pairs. A name not listed here checks
         ' nothing.
-        SetMenuTypeVisibleFalse()
+        UncheckMenuTypes()
         If cName = "easYgen-800" Then
             easYGen800New_Menu.Checked = True
             easYgen800New_Tool.Checked = True
