@@ -92,7 +92,7 @@ Public Class HmiPicturePrintConvertTests
         Return String.Join("|", view.Controls.Cast(Of easYgenX400.DefinePage_X400).Select(
             Function(p)
                 Dim grid As TableLayoutPanel = Member(Of TableLayoutPanel)(p, "TableLayoutPanel1")
-                Return p.PageType.ToString() & ":" & String.Join(",", grid.Controls.OfType(Of easYgenX400.DefineRow_X400).Select(Function(r) grid.GetCellPosition(r).ToString() & r.DispalyText))
+                Return p.PageType.ToString() & ":" & String.Join(",", grid.Controls.OfType(Of easYgenX400.DefineRow_X400).Select(Function(r) grid.GetCellPosition(r).ToString() & r.DisplayText))
             End Function))
     End Function
 

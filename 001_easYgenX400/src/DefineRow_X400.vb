@@ -38,7 +38,7 @@ Public Class DefineRow_X400
         Me.NodeType = NodeType
     End Sub
 
-    Public Property DispalyText As String
+    Public Property DisplayText As String
         Get
             Return Label1.Text
         End Get

@@ -25,11 +25,11 @@ Partial Public Class Frm_UserPage_X400
                 Case Common._Language.Chinese_simplified
                     ' The trailing spaces are part of the displayed text. Keep the padding when
                     ' changing wording.
-                    tempDefineRow.DispalyText = "停机模式              "
+                    tempDefineRow.DisplayText = "停机模式              "
                 Case Common._Language.Chinese_traditional
-                    tempDefineRow.DispalyText = "停機模式              "
+                    tempDefineRow.DisplayText = "停機模式              "
                 Case Else
-                    tempDefineRow.DispalyText = "Stop mode             "
+                    tempDefineRow.DisplayText = "Stop mode             "
             End Select
 
             ' After conversion the row no longer counts as a StatusRow, so a second call leaves it

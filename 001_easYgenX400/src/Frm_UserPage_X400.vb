@@ -176,7 +176,7 @@ Partial Public Class Frm_UserPage_X400
                     node = TreeView1.Nodes.Find((UserPageData(i + j) And &HFF00) >> 8, True)(0)
 
                     pageRow.NodeType = node.Tag
-                    pageRow.DispalyText = node.Text
+                    pageRow.DisplayText = node.Text
                     pageRow.NodeIndex = Val(node.Name)
                     pageRow.PictureBox1.Image = ImageList1.Images(node.ImageIndex)
                     pageRow.ParentPage = page
@@ -197,7 +197,7 @@ Partial Public Class Frm_UserPage_X400
                     pageRow = New DefineRow_X400
                     node = TreeView1.Nodes.Find(UserPageData(i + j) And &HFF, True)(0) ' right data
                     pageRow.NodeType = node.Tag
-                    pageRow.DispalyText = node.Text
+                    pageRow.DisplayText = node.Text
                     pageRow.NodeIndex = Val(node.Name)
                     pageRow.PictureBox1.Image = ImageList1.Images(node.ImageIndex)
                     pageRow.ParentPage = page
@@ -385,7 +385,7 @@ Partial Public Class Frm_UserPage_X400
                         ' ReadValue builds rows. The drag offers only Copy, so the tree keeps its
                         ' node.
                         Dim rowPlaceHolder As DefineRow_X400 = New DefineRow_X400(CType(Node.Tag, Enum_NodeType))
-                        rowPlaceHolder.DispalyText = Node.Text
+                        rowPlaceHolder.DisplayText = Node.Text
                         rowPlaceHolder.NodeIndex = Val(Node.Name)
                         rowPlaceHolder.PictureBox1.Image = ImageList1.Images(Node.ImageIndex)
                         SetStatusRow(rowPlaceHolder)
