@@ -26,7 +26,7 @@ Public Module Common_easYlite_200
         ' Three failed attempts in total end the call. RevErr is set before ReadRepeat and never
         ' reset, so all chunks of one call share these attempts.
         Dim RevErr As Int16 = 3
-        Dim Abgb As Byte = 3
+        Dim DataOffset As Byte = 3
         On Error GoTo errQ
         Com_Hold = True
         ReadRepeat:
@@ -65,32 +65,32 @@ Public Module Common_easYlite_200
                         ByteNum = OnceLeng \ 8 + IIf(OnceLeng Mod 8 <> 0, 1, 0) + 5
                     End If
                     UseByteNum = ByteNum - 5 '对应的数据字节长度
-                    Abgb = 3
+                    DataOffset = 3
                 ElseIf FunNum = 3 Or FunNum = 4 Then  '将数据放在指定的数组变量
                     ' Two bytes per register. For example, 10 registers give a 25-byte reply.
                     ByteNum = OnceLeng * 2 + 5
                     UseByteNum = ByteNum - 5 '对应的数据字节长度
-                    Abgb = 3
+                    DataOffset = 3
                 ElseIf FunNum = 5 Then   '单个线圈
                     ' Functions 5 and 6 answer with an 8-byte echo. The 2-byte value field starts
                     ' at offset 4.
                     ByteNum = 8
                     UseByteNum = ByteNum - 6 '对应的数据字节长度
-                    Abgb = 4
+                    DataOffset = 4
                 ElseIf FunNum = 6 Then   '单保持寄存器
                     ByteNum = 8
                     UseByteNum = ByteNum - 6 '对应的数据字节长度
-                    Abgb = 4
+                    DataOffset = 4
                 End If
             Else
                 ' A caller-given ByteNum is used as is. Function 12 data starts at offset 2 with 4
                 ' overhead bytes; all others start at offset 3.
                 If FunNum = 12 Then
                     UseByteNum = ByteNum - 4 '对应的数据字节长度
-                    Abgb = 2
+                    DataOffset = 2
                 Else
                     UseByteNum = ByteNum - 5 '对应的数据字节长度
-                    Abgb = 3
+                    DataOffset = 3
                 End If
             End If
             Dim SendArray(7) As Byte
@@ -181,8 +181,8 @@ Public Module Common_easYlite_200
             If (SendArray(ByteNum - 2) = CRCL And SendArray(ByteNum - 1) = CRCH) Then
                 For AddrTmp As UInt16 = 0 To UseByteNum - 1 Step 2
                     ' Each register arrives high byte first. For example, 0x01, 0x2C gives 300.
-                    InData(AddrTmp / 2 + BAddr) = SendArray(AddrTmp + Abgb)
-                    InData(AddrTmp / 2 + BAddr) = (InData(AddrTmp / 2 + BAddr) << 8) + SendArray(AddrTmp + Abgb + 1)
+                    InData(AddrTmp / 2 + BAddr) = SendArray(AddrTmp + DataOffset)
+                    InData(AddrTmp / 2 + BAddr) = (InData(AddrTmp / 2 + BAddr) << 8) + SendArray(AddrTmp + DataOffset + 1)
                 Next
                 ReadWriteData = True
             End If
@@ -217,7 +217,7 @@ errQ:
         Dim I As UInt16 = 0
         Dim RegLeng, NowDataLeng, pickiD As UInt16
         Dim RevErr As Byte = 3
-        Dim Abgb As Byte = 3
+        Dim DataOffset As Byte = 3
         NowDataLeng = 0
         pickiD = 0
         Dim DLen As Integer = DataLeng
