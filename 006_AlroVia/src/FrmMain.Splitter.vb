@@ -112,8 +112,8 @@ Partial Public Class FrmMain
         fr.Show()
     End Sub
     Private Sub IpAddr1_IpAddr_ValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IpAddr1.IpAddr_ValueChange
-        If ComStyle = 3 Then
-            ' The connection is reopened on the new address only when ComStyle is 3 and a TCP
+        If ComStyle = CommonPrj.Common.eComType.TCPIP Then
+            ' The connection is reopened on the new address only on a TCP/IP link where a TCP
             ' client already exists. Otherwise the new value is used the next time a connection
             ' opens.
             If (Not TCPClient Is Nothing) Then

@@ -246,7 +246,7 @@ Partial Public Class FrmMain
                 End If
             End If
 
-            If Not ComStyle = 2 Then
+            If Not ComStyle = CommonPrj.Common.eComType.USB Then
                 CommonPrj.Common.Com_Err = False
                 OpenCom()
             End If
