@@ -181,29 +181,14 @@ Public Class FrmWW_EXPLED_Monitor
         Label29.Text = tempStr2(15)
 
         ' Pictures on both boards are set back to Green_Ulight.
-        For Each ctr As Object In Panel2.Controls
-            If ctr.GetType Is GetType(PictureBox) Then
-                CType(ctr, PictureBox).Image = My.Resources.Green_Ulight
-            End If
-        Next
-        For Each ctr As Object In Panel4.Controls
-            If ctr.GetType Is GetType(PictureBox) Then
-                CType(ctr, PictureBox).Image = My.Resources.Green_Ulight
-            End If
-        Next
-        For Each ctr As Object In Panel3.Controls
-            If ctr.GetType Is GetType(PictureBox) Then
-                CType(ctr, PictureBox).Image = My.Resources.Green_Ulight
-            ElseIf ctr.GetType Is GetType(Button) Then
-                CType(ctr, Button).Visible = False
-            End If
-        Next
-        For Each ctr As Object In Panel5.Controls
-            If ctr.GetType Is GetType(PictureBox) Then
-                CType(ctr, PictureBox).Image = My.Resources.Green_Ulight
-            ElseIf ctr.GetType Is GetType(Button) Then
-                CType(ctr, Button).Visible = False
-            End If
+        For Each board As Panel In {Panel2, Panel4, Panel3, Panel5}
+            For Each ctr As Object In board.Controls
+                If ctr.GetType Is GetType(PictureBox) Then
+                    CType(ctr, PictureBox).Image = My.Resources.Green_Ulight
+                ElseIf ctr.GetType Is GetType(Button) Then
+                    CType(ctr, Button).Visible = False
+                End If
+            Next
         Next
     End Sub
 
