@@ -44,10 +44,9 @@ Public Class AlroViaFormsTests
     End Sub
 
     ''' <summary>
-    ''' Runs one step of the work cycle. The password dialog gets password; it and the message boxes
-    ''' are closed.
+    ''' Until it is disposed, the password dialog gets password; it and the message boxes are closed.
     ''' </summary>
-    Private Shared Sub RunStep(ByVal stepNum As Byte, Optional ByVal password As String = Nothing)
+    Private Shared Function AnswerDialogs(Optional ByVal password As String = Nothing) As Timer
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -59,6 +58,12 @@ Public Class AlroViaFormsTests
                                Next
                            End Sub
         t.Start()
+        Return t
+    End Function
+
+    ''' <summary>Runs one step of the work cycle, with the dialogs answered as AnswerDialogs does.</summary>
+    Private Shared Sub RunStep(ByVal stepNum As Byte, Optional ByVal password As String = Nothing)
+        Dim t As Timer = AnswerDialogs(password)
         WorkNum = stepNum - 1
         HGM7200_Main()
         t.Dispose()
@@ -178,13 +183,7 @@ Public Class AlroViaFormsTests
         IndataConfig(1557) = 2
         IndataConfig(1557 + Mod_ComProtocol.Config_EXPOutput.开关量输出口1有效类型) = 9
         SetCurrentControl()
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.Modal Then f.Close()
-                               Next
-                           End Sub
-        t.Start()
+        Dim t As Timer = AnswerDialogs()
         Dim page As FrmWW_EXPOutput = Global.AlroVia.My.MyProject.Forms.FrmWW_EXPOutput
         page.Show()
         t.Dispose()
