@@ -54,6 +54,42 @@ Public Class LinkTests
     End Sub
 
     <Fact>
+    Public Sub Tcp_sync_read_of_124_registers_takes_a_reply_that_arrives_in_two_parts()
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim reply(9 + 248 - 1) As Byte
+        reply(7) = 3 : reply(8) = 248
+        For k As Integer = 9 To reply.Length - 1
+            reply(k) = CByte(k And &HFF)
+        Next
+        Threading.Tasks.Task.Run(
+            Sub()
+                Using s As Net.Sockets.Socket = listener.AcceptSocket()
+                    s.Receive(New Byte(11) {})
+                    s.Send(reply, 0, 100, Net.Sockets.SocketFlags.None)
+                    Threading.Thread.Sleep(200)
+                    s.Send(reply, 100, reply.Length - 100, Net.Sockets.SocketFlags.None)
+                    Threading.Thread.Sleep(200)
+                End Using
+            End Sub)
+        Dim client As New ModbusTCP("127.0.0.1", CUShort(CType(listener.LocalEndpoint, Net.IPEndPoint).Port))
+        Try
+            client.Connect()
+            Dim t0 As Date = Now
+            While Not client.Connected AndAlso (Now - t0).TotalSeconds < 5
+                Threading.Thread.Sleep(10)
+            End While
+            Assert.True(client.WriteSyncData(0, 124, 3))
+            Dim data() As Byte = Nothing
+            Assert.True(client.ReadSyncData(data))
+            Assert.Equal(reply.Skip(9), data)
+        Finally
+            client.DisConnect()
+            listener.Stop()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Usb_identification_gives_model_name()
         Dim srv As New ControllerStandIn.StandInServer(New ControllerStandIn.Controller("easYgenX800", 800, JianKongAddr), 0, 0)
         srv.Start()

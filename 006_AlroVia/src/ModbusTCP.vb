@@ -16,9 +16,9 @@ Public Class ModbusTCP
     Private write_data As Byte()        'TCP模式下的写数据头
     Private tcpSyncClBuffer(256) As Byte '同步方式读写时收发数据的缓冲，TCP会为每个客户分配256字节的缓冲
     Private tcpSyncBuffer As Byte() '同步方式读写时收发数据的缓冲，TCP会为每个客户分配256字节的缓冲
-    Private ReadByteLen As Byte = 2
+    Private ReadByteLen As UShort = 2
     Private StartByte As Byte = 9
-    Private DataByteLen As Byte = 2
+    Private DataByteLen As UShort = 2
     Public Delegate Sub RetrunInfo(ByVal id As UInt16, ByVal funNum As Byte, ByVal ErrorNum As Byte)
     Public Event OnRetrunInfo As RetrunInfo
     Public AsynConnecting As Boolean = False                ' 异步连接
@@ -151,11 +151,10 @@ Public Class ModbusTCP
         Select Case (write_data(7))
             Case 3' funNum                                                                '数据：03功能号（03=读，16=写）
                 ' A response has 7 header bytes, the function and a byte count, then the data. For
-                ' example, 10 registers give 29 bytes with data at 9 to 28. Above 123 registers,
-                ' CByte overflows outside the Try.
-                ReadByteLen = CByte(write_data(11) * 2 + 9)
+                ' example, 10 registers give 29 bytes with data at 9 to 28.
+                ReadByteLen = CUShort(write_data(11) * 2 + 9)
                 StartByte = 9
-                DataByteLen = CByte(write_data(11) * 2)
+                DataByteLen = CUShort(write_data(11) * 2)
             Case 6
                 ' Functions 5 and 6 echo address and value; the 2 value bytes sit at 10 and 11.
                 ReadByteLen = 12
@@ -166,14 +165,20 @@ Public Class ModbusTCP
                 StartByte = 10
                 DataByteLen = 2
             Case Else
-                ReadByteLen = CByte(write_data(11) * 2 + 9)
+                ReadByteLen = CUShort(write_data(11) * 2 + 9)
                 StartByte = 9
-                DataByteLen = CByte(write_data(11) * 2)
+                DataByteLen = CUShort(write_data(11) * 2)
         End Select
         If (tcpAsyCl IsNot Nothing) AndAlso tcpAsyCl.Connected Then
             Try
                 ReDim tcpSyncClBuffer(ReadByteLen - 1)
-                tcpAsyCl.Receive(tcpSyncClBuffer, tcpSyncClBuffer.Length, SocketFlags.None) '从摸个数据源读取数据
+                ' A reply may arrive in several segments, so reading goes on until it is whole.
+                Dim got As Integer = 0
+                Do
+                    Dim n As Integer = tcpAsyCl.Receive(tcpSyncClBuffer, got, tcpSyncClBuffer.Length - got, SocketFlags.None) '从摸个数据源读取数据
+                    If n = 0 Then Throw New SocketException(CInt(SocketError.ConnectionReset))
+                    got += n
+                Loop While got < tcpSyncClBuffer.Length
                 ReDim inData(DataByteLen - 1)
                 Array.Copy(tcpSyncClBuffer, StartByte, inData, 0, inData.Length)
                 Return True
@@ -198,9 +203,9 @@ Public Class ModbusTCP
                 tcpAsyCl.BeginSend(write_data, 0, write_data.Length, SocketFlags.None, New AsyncCallback(AddressOf OnSend), Nothing)
                 Select Case (write_data(7))
                     Case 3' funNum                                                                '数据：03功能号（03=读，16=写）
-                        ReadByteLen = CByte(write_data(11) * 2 + 9)
+                        ReadByteLen = CUShort(write_data(11) * 2 + 9)
                         StartByte = 9
-                        DataByteLen = CByte(write_data(11) * 2)
+                        DataByteLen = CUShort(write_data(11) * 2)
                     Case 6
                         ReadByteLen = 12
                         StartByte = 10
@@ -216,9 +221,9 @@ Public Class ModbusTCP
                         StartByte = 9
                         DataByteLen = CByte(write_data(11) * 30 * 2)
                     Case Else
-                        ReadByteLen = CByte(write_data(11) * 2 + 9)
+                        ReadByteLen = CUShort(write_data(11) * 2 + 9)
                         StartByte = 9
-                        DataByteLen = CByte(write_data(11) * 2)
+                        DataByteLen = CUShort(write_data(11) * 2)
                 End Select
                 ReDim tcpSyncClBuffer(ReadByteLen - 1)
                 tcpAsyCl.BeginReceive(tcpSyncClBuffer, 0, tcpSyncClBuffer.Length, SocketFlags.None, New AsyncCallback(AddressOf OnReceive), tcpAsyCl)
