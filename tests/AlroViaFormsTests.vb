@@ -192,4 +192,32 @@ Public Class AlroViaFormsTests
         Assert.Equal(9US, IndataConfig(1557 + Mod_ComProtocol.Config_EXPOutput.开关量输出口1有效类型))
         Assert.Equal(1US, IndataConfig(1557 + Mod_ComProtocol.Config_EXPOutput.开关量输出口1设置))
     End Sub
+
+    <Theory>
+    <InlineData("easYgen-1800")>
+    <InlineData("easYgen-1700")>
+    Public Sub Configuration_printout_gives_each_input_and_output_setting_once_in_register_order(ByVal model As String)
+        InitValue(0) = model
+        ReDim IndataConfig(2704)
+        SetCurrentControl()
+        Fun_Name_init()
+        fr = New Form
+        Dim file As String = IO.Path.Combine(Application.StartupPath, "PrintConfigHGM7XXXTemp.hgm")
+        Dim t As Timer = AnswerDialogs()
+        If model = "easYgen-1800" Then easYgenX800.PrintConfig() Else easYgenX700.PrintConfig()
+        t.Dispose()
+        ' The preview, closed at once, can leave its reader of the file open, and the next print
+        ' rewrites that file.
+        Dim reader As Reflection.FieldInfo = If(model = "easYgen-1800", GetType(easYgenX800), GetType(easYgenX700)).GetField("streamToPrint", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        CType(reader.GetValue(Nothing), IO.StreamReader)?.Close()
+        Dim names As List(Of String) = IO.File.ReadAllLines(file).Select(Function(l) Trim(Split(l, "=")(0))).ToList()
+        Dim regs As New List(Of Integer)
+        For n As Integer = 504 To 594 Step 15
+            regs.AddRange(If(n = 594, {n, n + 1}, {n, n + 1, n + 2, n + 3}))
+        Next
+        regs.AddRange(Enumerable.Range(684, 12))
+        Dim at As Integer = names.IndexOf(Trim(GetName(504)))
+        Assert.Equal(regs.Select(Function(r) Trim(GetName(r))), names.Skip(at).Where(Function(s) s <> "" AndAlso Not s.StartsWith("---")).Take(regs.Count))
+        Assert.Contains("Pressure Sensor upper limit warn enable", names)
+    End Sub
 End Class

@@ -865,13 +865,13 @@ Partial Public Class easYgenX700
                         End If
                         count += 1
                     Case 505, 520, 535, 550, 565, 580, 595
-                        Str(count) = GetName(i) + " = " + CH_EN_TW(IndataConfig(i), ParaSet.InputAv_C, ParaSet.InputAv_E, ParaSet.InputAv_TW)
+                        TempStr = GetName(i) + " = " + CH_EN_TW(IndataConfig(i), ParaSet.InputAv_C, ParaSet.InputAv_E, ParaSet.InputAv_TW)
                         count += 1
                     Case 506, 521, 536, 551, 566, 581
-                        Str(count) = GetName(i) + " = " + CH_EN_TW(IndataConfig(i), ParaSet.InputRanage_C, ParaSet.InputRanage_E, ParaSet.InputRanage_TW)
+                        TempStr = GetName(i) + " = " + CH_EN_TW(IndataConfig(i), ParaSet.InputRanage_C, ParaSet.InputRanage_E, ParaSet.InputRanage_TW)
                         count += 1
                     Case 507, 522, 537, 552, 567, 582
-                        Str(count) = GetName(i) + " = " + CH_EN_TW(IndataConfig(i), ParaSet.Action_C, ParaSet.Action_E, ParaSet.Action_TW)
+                        TempStr = GetName(i) + " = " + CH_EN_TW(IndataConfig(i), ParaSet.Action_C, ParaSet.Action_E, ParaSet.Action_TW)
                     Case 508, 509, 510, 511, 512, 513, 514, 515, 516, 517, 518 _
                         , 523, 524, 525, 526, 527, 528, 529, 530, 531, 532, 533 _
                         , 538, 539, 540, 541, 542, 543, 544, 545, 546, 547, 548 _
@@ -899,7 +899,7 @@ Partial Public Class easYgenX700
             For i = 684 To 769
                 Select Case i
                     Case 684, 686, 688, 690, 692, 694
-                        Str(count) = GetName(i) + " = " + CH_EN_TW(IndataConfig(i), ParaSet.OutputAv_C, ParaSet.OutputAv_E, ParaSet.OutputAv_TW)
+                        TempStr = GetName(i) + " = " + CH_EN_TW(IndataConfig(i), ParaSet.OutputAv_C, ParaSet.OutputAv_E, ParaSet.OutputAv_TW)
                     Case 685, 687, 689, 691, 693, 695
                         If InitValue(1) = 0 Then
                             TempStr = GetName(i) + "=" + Define.ConfigControl.Output_C(CInt(IndataConfig(i)))

@@ -923,13 +923,13 @@ Partial Public Class easYgenX800
                         End If
                         i = i + 1
                     Case 505, 520, 535, 550, 565, 580, 595
-                        PrintGj(i) = GetName(n) & " = " & CH_EN_TW(IndataConfig(n), InputAv_C, InputAv_E, InputAv_TW)
+                        tl = GetName(n) & " = " & CH_EN_TW(IndataConfig(n), InputAv_C, InputAv_E, InputAv_TW)
                         i = i + 1
                     Case 506, 521, 536, 551, 566, 581
-                        PrintGj(i) = GetName(n) & " = " & CH_EN_TW(IndataConfig(n), InputRanage_C, InputRanage_E, InputRanage_TW)
+                        tl = GetName(n) & " = " & CH_EN_TW(IndataConfig(n), InputRanage_C, InputRanage_E, InputRanage_TW)
                         i = i + 1
                     Case 507, 522, 537, 552, 567, 582
-                        PrintGj(i) = GetName(n) & " = " & CH_EN_TW(IndataConfig(n), Action_C, Action_E, Action_TW)
+                        tl = GetName(n) & " = " & CH_EN_TW(IndataConfig(n), Action_C, Action_E, Action_TW)
                     Case Else
                         Continue For
                 End Select
@@ -953,7 +953,7 @@ Partial Public Class easYgenX800
             For n = 684 To 769
                 Select Case (n)
                     Case 684, 686, 688, 690, 692, 694
-                        PrintGj(i) = GetName(n) & " = " & CH_EN_TW(IndataConfig(n), OutputAv_C, OutputAv_E, OutputAv_TW)
+                        tl = GetName(n) & " = " & CH_EN_TW(IndataConfig(n), OutputAv_C, OutputAv_E, OutputAv_TW)
                     Case 685, 687, 689, 691, 693, 695
                         If InitValue(1) = 0 Then
                             ' The output tables are indexed directly by the stored value in the
