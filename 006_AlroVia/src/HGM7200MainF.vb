@@ -1170,7 +1170,8 @@ Module HGM7200MainF
 
     ''' <summary>
     ''' Writes font data for the table characters. Model codes above 9500 and the easYgen codes use
-    ''' HGM9500_Chinese_Addr; the others use Chinese_Addr + &amp;H1800 and Other_Addr.
+    ''' HGM9500_Chinese_Addr and HGM9500_Other_Addr; the others use Chinese_Addr + &amp;H1800 and
+    ''' Other_Addr.
     ''' </summary>
     Sub WriteFlashZK()
         NowWriteZK = True
@@ -1202,12 +1203,12 @@ Module HGM7200MainF
             ElseIf WriteOther = True Then
                 ' In the WriteOther case ByteNum is sent as it stands, so the caller must have
                 ' filled it.
-                If ReadWriteZiKu(0, 10, HGM9500_Chinese_Addr, Len(ByteNum), ByteNum) = False Then
+                If ReadWriteZiKu(0, 10, HGM9500_Other_Addr, Len(ByteNum), ByteNum) = False Then
                     WorkNum = 0
 
                     Exit Sub
                 End If
-                If ReadWriteZiKu(0, 9, HGM9500_Chinese_Addr, 2, "0") = False Then
+                If ReadWriteZiKu(0, 9, HGM9500_Other_Addr, 2, "0") = False Then
                     WorkNum = 0
 
                     Exit Sub
