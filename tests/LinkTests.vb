@@ -5,6 +5,14 @@ Imports AlroVia
 ''' ReadWriteData over the USB link.
 ''' </summary>
 Public Class LinkTests
+    ''' <summary>Waits up to 5 s for the connect that client started.</summary>
+    Private Shared Sub WaitConnected(ByVal client As ModbusTCP)
+        Dim t0 As Date = Now
+        While Not client.Connected AndAlso (Now - t0).TotalSeconds < 5
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
     <Fact>
     Public Sub Tcp_written_register_reads_back()
         Dim srv As New ControllerStandIn.StandInServer(New ControllerStandIn.Controller("easYgenX800", 1800, JianKongAddr), 0, 0)
@@ -12,10 +20,7 @@ Public Class LinkTests
         TCPClient = New ModbusTCP("127.0.0.1", CUShort(srv.TcpPort))
         Try
             TCPClient.Connect()
-            Dim t0 As Date = Now
-            While Not TCPClient.Connected AndAlso (Now - t0).TotalSeconds < 5
-                Threading.Thread.Sleep(10)
-            End While
+            WaitConnected(TCPClient)
             ComStyle = CommonPrj.Common.eComType.TCPIP
             Com_Err = False
             Assert.True(ReadWriteData(0, 6, 1000, 4321))
@@ -36,12 +41,9 @@ Public Class LinkTests
         Try
             client.Connect()
             listener.AcceptSocket().Close()
-            Dim t0 As Date = Now
-            While Not client.Connected AndAlso (Now - t0).TotalSeconds < 5
-                Threading.Thread.Sleep(10)
-            End While
+            WaitConnected(client)
             client.WriteAsyncData(1000, 1, 3)
-            t0 = Now
+            Dim t0 As Date = Now
             While client.Connected AndAlso (Now - t0).TotalSeconds < 5
                 Threading.Thread.Sleep(10)
             End While
@@ -75,10 +77,7 @@ Public Class LinkTests
         Dim client As New ModbusTCP("127.0.0.1", CUShort(CType(listener.LocalEndpoint, Net.IPEndPoint).Port))
         Try
             client.Connect()
-            Dim t0 As Date = Now
-            While Not client.Connected AndAlso (Now - t0).TotalSeconds < 5
-                Threading.Thread.Sleep(10)
-            End While
+            WaitConnected(client)
             Assert.True(client.WriteSyncData(0, 124, 3))
             Dim data() As Byte = Nothing
             Assert.True(client.ReadSyncData(data))
